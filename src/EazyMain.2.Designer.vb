@@ -1,0 +1,51 @@
+Partial Public Class EazyMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuSDescending As System.Windows.Forms.MenuItem
+    Friend WithEvents tbrCChgDir As System.Windows.Forms.ToolBarButton
+    Friend WithEvents tbrSChgDir As System.Windows.Forms.ToolBarButton
+    Friend WithEvents LblBack As System.Windows.Forms.Label
+    Friend WithEvents mnuSAscending As System.Windows.Forms.MenuItem
+    Friend WithEvents CmnuDetails As System.Windows.Forms.ContextMenu
+    Friend WithEvents mnuLarge As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuSmall As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuSSort As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuList As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDetails As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuGridLines As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuCDescending As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuNoLines As System.Windows.Forms.MenuItem
+    Friend WithEvents tbrCFind As System.Windows.Forms.ToolBarButton
+    Friend WithEvents tbrSep2 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents mnuCAscending As System.Windows.Forms.MenuItem
+    Friend WithEvents tbrExecute As System.Windows.Forms.ToolBarButton
+    Friend WithEvents tbrFind As System.Windows.Forms.ToolBarButton
+    Friend WithEvents tbrCFilter As System.Windows.Forms.ToolBarButton
+    Friend WithEvents LblPercent As System.Windows.Forms.Label
+    Friend WithEvents mnuFind As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuMakeDir As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuChangeDir As System.Windows.Forms.MenuItem
+    Friend WithEvents TransFilePath As System.Windows.Forms.ColumnHeader
+    Friend WithEvents mnuFindNext As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuCChgDir As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuCMakeDir As System.Windows.Forms.MenuItem
+    Friend WithEvents CFileTime As System.Windows.Forms.ColumnHeader
+    Friend WithEvents mnuCDelete As System.Windows.Forms.MenuItem
+    Friend WithEvents btnSUP As System.Windows.Forms.Button
+    Friend WithEvents btnCUP As System.Windows.Forms.Button
+    Friend WithEvents mnuConStatus As System.Windows.Forms.MenuItem
+    Friend WithEvents tbrSFilter As System.Windows.Forms.ToolBarButton
+    Friend WithEvents mnuSelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuInverSelection As System.Windows.Forms.MenuItem
+    Friend WithEvents Sep3 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents LblSTitle As System.Windows.Forms.Label
+    Friend WithEvents LblCTitle As System.Windows.Forms.Label
+    Friend WithEvents LblTab As System.Windows.Forms.Label
+    Friend WithEvents ReconnectTimer As System.Windows.Forms.Timer
+    Friend WithEvents LblMode As System.Windows.Forms.Label
+    Friend WithEvents LblLogQue As System.Windows.Forms.Label
+    Friend WithEvents SpltLogQue As System.Windows.Forms.Splitter
+    Friend WithEvents TbrCustom As System.Windows.Forms.ToolBarButton
+    Friend WithEvents mnutransferque As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuremoveque As System.Windows.Forms.MenuItem
+End Class
