@@ -43,19 +43,19 @@ Partial Public Class EazyMain
 
                         Case 3  'USER WITH FIREWALL USER AND PWD
                             .FtpServer = ProxyAddress
-                            .Port = intPort
+                            .Port = Proxyport
                             .UserName = strUser & "@" & strServerAddress
                             .Password = strPwd
 
                         Case 6  'OPEN TCP
                             .FtpServer = ProxyAddress
-                            .Port = intPort
+                            .Port = Proxyport
                             .UserName = strUser & "@" & strServerAddress
                             .Password = strPwd
 
                         Case 4  'SITE HOST
                             .FtpServer = ProxyAddress
-                            .Port = intPort
+                            .Port = Proxyport
                             .UserName = strUser & "@" & strServerAddress & ":" & intPort
                             .Password = strPwd
                     End Select
@@ -288,7 +288,7 @@ Partial Public Class EazyMain
         Try
             Dim drvname As String
             Dim Nodecount As Integer
-            ' Each entry looks like "C:\". Mid(...,1,2) keeps "C:".
+            ' Each entry looks like "C:\", which gives the node "C:"; the Linux root "/" stays "/".
             Dim drives() As String = IO.Directory.GetLogicalDrives() ' FIND ALL DRIVES
             Dim TVNode As New TreeNode
             TVNode.Text = "Desktop"
@@ -300,11 +300,11 @@ Partial Public Class EazyMain
                 ' image 3.
                 If drvname = "A:\" Then
                     'ADDING THE SEPERATE DRIVES TO TREE
-                    TVNode.Nodes.Add(Mid(drvname, 1, 2)).ImageIndex = 1
+                    TVNode.Nodes.Add(drvname.TrimEnd("\"c)).ImageIndex = 1
                     TVNode.Nodes(Nodecount).SelectedImageIndex = 1
                 Else
                     'ADDING THE SEPERATE DRIVES TO TREE
-                    TVNode.Nodes.Add(Mid(drvname, 1, 2)).ImageIndex = 2
+                    TVNode.Nodes.Add(drvname.TrimEnd("\"c)).ImageIndex = 2
                     TVNode.Nodes(Nodecount).SelectedImageIndex = 2
                 End If
                 'ADDING EMPTY FOLDER TO EVERY DRIVE
@@ -336,9 +336,9 @@ Partial Public Class EazyMain
                 If e.Node.ImageIndex = 0 Then
                     ClientTV.Tag = GetSpecialFolder(0)
                 Else
-                    ' Substring(8) strips "Desktop\", e.g. "Desktop\C:\Temp" becomes "C:\Temp".
-                    ' This depends on the root text and a one-character path separator.
-                    ClientTV.Tag = e.Node.FullPath.Substring(8)
+                    ' Substring(8) strips "Desktop\", e.g. "Desktop\C:\Temp" becomes "C:\Temp", and
+                    ' "Desktop\/\home" becomes "/home" below the Linux root "/".
+                    ClientTV.Tag = e.Node.FullPath.Substring(8).Replace("/\", "/")
                 End If
 
                 ClientPath = CStr(ClientTV.Tag)
@@ -362,7 +362,7 @@ Partial Public Class EazyMain
     Private Sub EnumerateDirs(ByVal oParent As TreeNode)
         ' The node path minus "Desktop\" becomes the disk path. The root node itself would make
         ' Substring(8) throw.
-        oParent.Tag = oParent.FullPath.Substring(8)
+        oParent.Tag = oParent.FullPath.Substring(8).Replace("/\", "/")
 
         Dim oDir As IO.DirectoryInfo
         Dim oFile As IO.FileInfo

@@ -769,10 +769,12 @@ Partial Public Class EazyMain
                         CloseObject()
                         ' Interval is in milliseconds, so ReconnectTime is in seconds: 30 gives
                         ' 30000. The Windows Forms timer rejects an interval below 1, so
-                        ' ReconnectTime must be at least 1.
-                        ReconnectTimer.Interval = ReconnectTime * 1000
-                        ReconnectTimer.Enabled = True
-                        ReconnectTimer.Start()
+                        ' ReconnectTime must be at least 1. It runs only while Reconnect is ON.
+                        If RecTimeCheckstatus = "ON" Then
+                            ReconnectTimer.Interval = ReconnectTime * 1000
+                            ReconnectTimer.Enabled = True
+                            ReconnectTimer.Start()
+                        End If
                     End If
 
                 Case "isError"
@@ -816,7 +818,7 @@ Partial Public Class EazyMain
             Disconnect()
             CheckCompleteStatus = True
 
-        ElseIf CompleteStatus = "Disconnet and Close Program" Then
+        ElseIf CompleteStatus = "Disconnect and Close Program" Then
             ' End stops the program right after disconnecting, so control does not return to the
             ' caller.
             objftp.clearbufferdata(226)

@@ -469,7 +469,7 @@ Partial Public Class EazyMain
             Dim dom2 As New Xml.XmlDocument()
             ' This resets Up1.xml to an empty Directory root each time.
             dom2.LoadXml("<!DOCTYPE Directory[]><Directory></Directory>")
-            dom2.Save(Application.StartupPath & " \Up1.xml")
+            dom2.Save(Application.StartupPath & "\Up1.xml")
         Catch
             Err.Clear()
         End Try

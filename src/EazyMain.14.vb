@@ -41,7 +41,7 @@ Partial Public Class EazyMain
 
             ' The cut keeps the top folder's own name. For example, "C:\data\pics" gives 8, so
             ' "C:\data\pics\2007" becomes "pics\2007" and then "pics/2007" on the server.
-            leng = FolderPath.LastIndexOf("\") + 1
+            leng = FolderPath.TrimEnd("\"c, "/"c).LastIndexOfAny(New Char() {"\"c, "/"c}) + 1
             ' A parent path is a prefix of its subfolders' paths, so sorting puts it before them.
             ' Each remote parent is then created before its children.
             FolderList.Sort()
@@ -190,7 +190,7 @@ Partial Public Class EazyMain
                 End Try
                 If fExist = True Then
                     If File.Exists(StrFilePathName) = True Then
-                        bslash = StrFilePathName.LastIndexOf("\")
+                        bslash = StrFilePathName.LastIndexOfAny(New Char() {"\"c, "/"c})
                         StrFileName = StrFilePathName.Substring(bslash + 1)
 
                         dotindx = StrFileName.LastIndexOf(".")

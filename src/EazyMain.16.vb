@@ -264,14 +264,14 @@ Partial Public Class EazyMain
     End Sub
 
     Private Sub btnCUP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCUP.Click
-        ' A drive root such as "C:\" is 3 characters long, so there is nothing above it.
-        If ClientPath.Length > 3 Then
-            ' This keeps the text before the last backslash. For example, "C:\Data\Logs" becomes
-            ' "C:\Data", and "C:\Data" becomes "C:".
-            ClientPath = Mid(ClientPath, 1, ClientPath.LastIndexOf("\"))
-            ' A bare drive "C:" gets its backslash back, giving "C:\".
-            If ClientPath.Length = 2 Then
-                ClientPath = ClientPath & "\"
+        ' A root such as "C:\" or "/" has nothing above it.
+        If ClientPath.Length > Path.GetPathRoot(ClientPath).Length Then
+            ' This keeps the text before the last separator. For example, "C:\Data\Logs" becomes
+            ' "C:\Data", "C:\Data" becomes "C:", and "/home" becomes "".
+            ClientPath = Mid(ClientPath, 1, ClientPath.TrimEnd("\"c, "/"c).LastIndexOfAny(New Char() {"\"c, "/"c}))
+            ' A bare drive "C:" gets its backslash back, giving "C:\"; "" becomes "/".
+            If ClientPath.Length = 2 Or ClientPath.Length = 0 Then
+                ClientPath = ClientPath & Path.DirectorySeparatorChar
             End If
             TxtClientPath.Text = ClientPath
             SetFileIcons(ClientPath)

@@ -3,7 +3,6 @@ Imports System.IO
 Imports System.Runtime.Serialization.Formatters.Binary
 Imports System.Net.Sockets
 Imports System.Xml
-Imports System.Drawing.SystemIcons
 Imports System.Web
 Imports Microsoft.VisualBasic.Compatibility
 Partial Public Class EazyMain
@@ -108,6 +107,7 @@ Partial Public Class EazyMain
         ' Character 0 of the value is the transfer mode and character 2 is the double-click flag;
         ' character 1 is not read. A value shorter than three characters, or no value, throws and
         ' gives "U" and "T".
+        xmldoc.Load(Application.StartupPath + "\Sessions.xml")
         Try
             strtype = BrowserIntegration("TransferMode")
             GlobalMod.typemode = strtype.Substring(0, 1)
@@ -117,15 +117,14 @@ Partial Public Class EazyMain
             GlobalMod.DblClick = "T"
         End Try
 
-        ' A mode other than A, B or U calls no menu handler.
+        ' A mode other than A, I or U calls no menu handler.
         If GlobalMod.typemode = "A" Then
             Call mnuAscii_Click(sender, e)
-        ElseIf GlobalMod.typemode = "B" Then
+        ElseIf GlobalMod.typemode = "I" Then
             Call mnuBinary_Click(sender, e)
         ElseIf GlobalMod.typemode = "U" Then
             Call mnuAuto_Click(sender, e)
         End If
-        xmldoc.Load(Application.StartupPath + "\Sessions.xml")
         FileOptionsinfo(BrowserIntegration("FileTransferRules"))
         TransferFontcolor(BrowserIntegration("TransferFontColor"))
         ReconnectDetails(BrowserIntegration("Reconnect"))

@@ -404,7 +404,7 @@ Module GlobalMod
     ''' </summary>
     Function opengrp(ByVal group As String) As Array
         Dim xmlDoc As XmlDocument = New XmlDocument()
-        xmlDoc.Load(Application.StartupPath & " \schedule.xml")
+        xmlDoc.Load(Application.StartupPath & "\Schedule.xml")
         Dim rootNode As XmlNode = xmlDoc.DocumentElement
         Dim oList As XmlNodeList = xmlDoc.GetElementsByTagName(group)
         If oList.Count > 0 Then
@@ -433,27 +433,15 @@ Module GlobalMod
     End Sub
 
     ''' <summary>
-    ''' Returns the folder path with a trailing "\". Returns Nothing if either shell call fails. The
-    ''' item ID goes into the module-level cb, so it is shared by every caller.
+    ''' Returns the folder path with a trailing separator, or Nothing when the folder has no path.
+    ''' The CSIDL values are those of Environment.SpecialFolder.
     ''' </summary>
     Public Function GetSpecialFolder(ByRef CSIDL As Integer) As String
-        Dim r As Integer
-        Dim sPath As String
-
-        ' Get the special folder
-        r = SHGetSpecialFolderLocation(GetDesktopWindow(), CSIDL, cb)
-        If r = 0 Then
-            'Create a buffer
-            sPath = Space(260)
-
-            'Get the path from the ID
-            r = SHGetPathFromIDList(cb, sPath)
-            'Remove the unnecessary chr$(0)'s
-            If r Then
-                ' The call writes a NUL-terminated path, so everything from the first Chr(0)
-                ' onward is padding.
-                GetSpecialFolder = Left(sPath, InStr(sPath, Chr(0)) - 1) + "\"
-            End If
+        Dim sPath As String = Environment.GetFolderPath(CType(CSIDL, Environment.SpecialFolder))
+        If sPath <> "" Then
+            ' The folder is made where it is missing, as the desktop may be on Linux.
+            IO.Directory.CreateDirectory(sPath)
+            GetSpecialFolder = sPath + IO.Path.DirectorySeparatorChar
         End If
     End Function
 

@@ -156,7 +156,7 @@ Partial Public Class Sessionfrm
                 cmbcomplete.SelectedIndex = 0
             ElseIf CompleteStatus = "Disconnect the Connection" Then
                 cmbcomplete.SelectedIndex = 1
-            ElseIf CompleteStatus = "Disconnet and Close Program" Then
+            ElseIf CompleteStatus = "Disconnect and Close Program" Then
                 cmbcomplete.SelectedIndex = 2
             End If
         Catch
@@ -209,6 +209,7 @@ Partial Public Class Sessionfrm
             End If
 
             ProxyAddress = Me.txtProxyAddress.Text
+            Proxyport = CInt(Me.txtProxyport.Text)
 
             ' The saved layout is address|port|FirewallCon|ON or OFF.
             SaveSessionInfo("Proxy", Me.txtProxyAddress.Text & "|" & Me.txtProxyport.Text & "|" & FirewallCon & "|" & Firewall, 2)
@@ -221,8 +222,7 @@ Partial Public Class Sessionfrm
     Public Sub getProxyDetails()
         Try
             txtProxyAddress.Text = ProxyAddress
-            ' The port box is always reset to 21 here, whatever port was saved.
-            txtProxyport.Text = CStr(21)
+            txtProxyport.Text = CStr(Proxyport)
 
             If FirewallCon = 3 Then
                 rdUsersite.Checked = True

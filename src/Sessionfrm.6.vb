@@ -91,10 +91,12 @@ Partial Public Class Sessionfrm
                 'If reconnect checkbox is checked then error retried time is concatenated with ON
                 'and stored in sessiontable
                 Arrvalue = UDTime.Text & "|" & "ON"
+                RecTimeCheckstatus = "ON"
             ElseIf chkTime.Checked = False Then
                 'If reconnect checkbox is unchecked then error retried time is concatenated with OFF
                 'and stored in sessiontable
                 Arrvalue = UDTime.Text & "|" & "OFF"
+                RecTimeCheckstatus = "OFF"
             End If
             ReconnectTime = CInt(UDTime.Text)
             SaveSessionInfo("Reconnect", Arrvalue, 2)
@@ -366,20 +368,11 @@ Partial Public Class Sessionfrm
     End Sub
     Private Sub btnLogcolorDefault_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLogcolorDefault.Click
         'If Default button is clicled then application default transferfont area information will be set
-        Dim Arrvalue As String
         DefaultLogColor()
-        ' Six A,R,G,B groups are joined by "|" in this fixed order: To, From, Error, Session,
-        ' Status, Back. Session comes before Status here, which is not the order of the buttons.
-        ' DefaultLogColor must run first, because the string is built from the fields it resets.
-        Arrvalue = LogToclrA & "," & LogToclrR & "," & LogToclrG & "," & LogToclrB & "|" & _
-                   LogFromclrA & "," & LogFromclrR & "," & LogFromclrG & "," & LogFromclrB & "|" & _
-                   LogErrorclrA & "," & LogErrorclrR & "," & LogErrorclrG & "," & LogErrorclrB & "|" & _
-                   LogSessionclrA & "," & LogSessionclrR & "," & LogSessionclrG & "," & LogSessionclrB & "|" & _
-                   LogStatusclrA & "," & LogStatusclrR & "," & LogStatusclrG & "," & LogStatusclrB & "|" & _
-                   LogBackclrA & "," & LogBackclrR & "," & LogBackclrG & "," & LogBackclrB
-        SaveSessionInfo("LogColor", Arrvalue, 1)
-        SessionFlag = "ColorChanged"
-        Sessionchanges(SessionFlag)
+        ' Six A,R,G,B groups are saved in this fixed order: To, From, Error, Session, Status,
+        ' Back. DefaultLogColor must run first, because the string is built from the fields it
+        ' resets.
+        SaveLogColor()
         ' The buttons are repainted last, so they show the reset values rather than the old ones.
         GetLogColor()
     End Sub

@@ -1,0 +1,123 @@
+Imports System.Net.Sockets
+Imports System.Reflection
+
+''' <summary>A pyftpdlib server on 127.0.0.1 over a temporary folder, user "tester"/"secret".</summary>
+Public Class FtpServer
+    Implements IDisposable
+
+    Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "eazyftp-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Port As Integer
+    Private ReadOnly Server As Process
+
+    Public Sub New()
+        Directory.CreateDirectory(Root)
+        Dim probe As New TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim start As New ProcessStartInfo("/usr/bin/python3", "-m pyftpdlib -i 127.0.0.1 -p " & Port & " -w -d " & Root & " -u tester -P secret")
+        start.UseShellExecute = False
+        start.RedirectStandardError = True
+        Server = Process.Start(start)
+        Server.BeginErrorReadLine()
+        For tries As Integer = 1 To 100
+            Try
+                Using client As New TcpClient("127.0.0.1", Port)
+                    Return
+                End Using
+            Catch
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not Server.HasExited Then Server.Kill()
+        Server.WaitForExit()
+        Directory.Delete(Root, True)
+    End Sub
+End Class
+
+Public Module Program
+
+    ''' <summary>
+    ''' Creates the main window as Sub Main does and runs what its Load runs behind the licence
+    ''' gate: the local pane, then the settings of Sessions.xml through the window's own parsers.
+    ''' </summary>
+    Public Function StartMain() As EazyMain
+        ResetStartupFolder()
+        Dim main As New EazyMain
+        main.QuickPan.Visible = False
+        main.ClientPan.Visible = False
+        main.ServerPan.Visible = False
+        Invoke(main, "FindAllDrives")
+        Invoke(main, "SetFileIcons", GetSpecialFolder(0))
+        ClientPath = GetSpecialFolder(0)
+        ApplySettings(main)
+        Return main
+    End Function
+
+    ''' <summary>
+    ''' The program keeps its files in Application.StartupPath, which under the test runner is the
+    ''' runner's folder: each test starts there from the shipped Sessions.xml and no other file.
+    ''' </summary>
+    Public Sub ResetStartupFolder()
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sessions.xml"), Application.StartupPath & "/Sessions.xml", True)
+        For Each name As String In New String() {"Up1.xml", "Schedule.xml", "SchTimer.xml"}
+            File.Delete(Path.Combine(Application.StartupPath, name))
+        Next
+    End Sub
+
+    ''' <summary>Reads Sessions.xml into the window as Load does.</summary>
+    Public Sub ApplySettings(ByVal main As EazyMain)
+        Dim xml As New Xml.XmlDocument
+        xml.Load(Application.StartupPath & "\Sessions.xml")
+        SetField(main, "xmldoc", xml)
+        Dim mode As String = main.BrowserIntegration("TransferMode")
+        typemode = mode.Substring(0, 1)
+        DblClick = mode.Substring(2, 1)
+        Invoke(main, "mnu" & Choose(InStr("AIU", typemode), "Ascii", "Binary", "Auto") & "_Click", main, EventArgs.Empty)
+        Invoke(main, "FileOptionsinfo", main.BrowserIntegration("FileTransferRules"))
+        Invoke(main, "TransferFontcolor", main.BrowserIntegration("TransferFontColor"))
+        Invoke(main, "ReconnectDetails", main.BrowserIntegration("Reconnect"))
+        keepAliveCmdsarylist.Clear()
+        main.KeepALiveinfo(main.BrowserIntegration("KeepAlive"))
+        main.ConnectionRules(main.BrowserIntegration("ConnectionRules"))
+        main.ProxyRules(main.BrowserIntegration("Proxy"))
+        EnableSchedule = main.BrowserIntegration("Scheduler")
+        main.Titlecolor(main.BrowserIntegration("TitleColor"))
+        Invoke(main, "ListViewDetails", main.BrowserIntegration("List"))
+        Invoke(main, "SoundFiles", main.BrowserIntegration("Sounds"))
+        Invoke(main, "LogTextColor", main.BrowserIntegration("LogColor"))
+    End Sub
+
+    ''' <summary>Connects the window to the test server through ftpconnect, as a site would.</summary>
+    Public Sub Connect(ByVal main As EazyMain, ByVal server As FtpServer, Optional ByVal password As String = "secret")
+        StrSiteName = "test"
+        strServerAddress = "127.0.0.1"
+        intPort = server.Port
+        strUser = "tester"
+        strPwd = password
+        strServerPath = ""
+        Firewall = "OFF"
+        ConnectMode = "Normal"
+        main.ftpconnect()
+    End Sub
+
+    Public Function Invoke(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(target, args)
+    End Function
+
+    Public Function GetField(ByVal target As Object, ByVal name As String) As Object
+        Return target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
+    End Function
+
+    Public Sub SetField(ByVal target As Object, ByVal name As String, ByVal value As Object)
+        target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(target, value)
+    End Sub
+
+    Public Function Names(ByVal list As ListView) As String()
+        Return list.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
+    End Function
+
+End Module
