@@ -1,4 +1,15 @@
+''' <summary>The FTP engine, driven through EazyMain as the program joins it.</summary>
 Public Class FtpTests
+
+    Private Shared Function LocalFolder() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "eazylocal-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
+    Private Shared Function Log(ByVal main As EazyMain) As String
+        Return main.rtbMessages.Text
+    End Function
 
     <Fact>
     Public Sub LogsInAndListsTheStartFolder()
@@ -12,7 +23,92 @@ Public Class FtpTests
             Assert.Equal(New String() {"pub", "readme.txt"}, Names(main.lvserverfiles).OrderBy(Function(n) n).ToArray())
             main.Disconnect()
             Assert.False(ConnectFlag)
+            Assert.Contains("221", Log(main))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub DownloadsAFileWithItsBytes()
+        Using server As New FtpServer
+            Dim data(300000) As Byte
+            Call New Random(7).NextBytes(data)
+            File.WriteAllBytes(Path.Combine(server.Root, "data.zip"), data)
+            Dim main As EazyMain = StartMain()
+            Dim local As String = LocalFolder()
+            Invoke(main, "SetFileIcons", local)
+            Connect(main, server)
+            main.lvserverfiles.Items(0).Selected = True
+            SetField(main, "CSFlg", "Server")
+            main.mnuDownload.PerformClick()
+            Assert.Equal(data, File.ReadAllBytes(Path.Combine(local, "data.zip")))
+            Assert.Equal("data.zip", main.LVTransfered.Items(0).Text)
+            Assert.Equal(0, main.LVQueue.Items.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UploadsAFileToTheServerFolder()
+        Using server As New FtpServer
+            Dim main As EazyMain = StartMain()
+            Dim local As String = LocalFolder()
+            File.WriteAllText(Path.Combine(local, "notes.txt"), "to the server")
+            Invoke(main, "SetFileIcons", local)
+            Connect(main, server)
+            main.LVClient.Items(0).Selected = True
+            SetField(main, "CSFlg", "Client")
+            main.mnuUpload.PerformClick()
+            Assert.Equal("to the server", File.ReadAllText(Path.Combine(server.Root, "notes.txt")))
+            Assert.Contains("notes.txt", Names(main.lvserverfiles))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ResumesAPartialDownloadFromItsLength()
+        Using server As New FtpServer
+            File.WriteAllText(Path.Combine(server.Root, "part.zip"), "ABCDEFGHIJ")
+            Dim main As EazyMain = StartMain()
+            Dim local As String = LocalFolder()
+            File.WriteAllText(Path.Combine(local, "part.zip"), "abcd")
+            Invoke(main, "SetFileIcons", local)
+            Connect(main, server)
+            overwrite = "OFF"
+            fileRestart = True
+            fileResumePos = 4
+            main.lvserverfiles.Items(0).Selected = True
+            SetField(main, "CSFlg", "Server")
+            main.mnuDownload.PerformClick()
+            Assert.Equal("abcdEFGHIJ", File.ReadAllText(Path.Combine(local, "part.zip")))
+            Assert.Contains("REST 4", Log(main))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ARejectedPasswordIsRetriedThenGivenUp()
+        Using server As New FtpServer
+            Dim main As EazyMain = StartMain()
+            ConRetry = 1
+            Connect(main, server, "wrong")
+            Assert.False(ConnectFlag)
+            Assert.Equal(2, Split(Log(main), "530").Length - 1)
+            Assert.Equal(0, main.lvserverfiles.Items.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnUnreachableServerIsRetriedThenReported()
+        Dim main As EazyMain = StartMain()
+        Dim closed As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        closed.Start()
+        Dim port As Integer = CType(closed.LocalEndpoint, Net.IPEndPoint).Port
+        closed.Stop()
+        ConRetry = 2
+        strServerAddress = "127.0.0.1"
+        intPort = port
+        ConnectMode = "Normal"
+        Firewall = "OFF"
+        main.ftpconnect()
+        Assert.False(ConnectFlag)
+        Assert.Contains("Connection failed after 3 attempts", Log(main))
     End Sub
 
 End Class

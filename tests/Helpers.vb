@@ -47,6 +47,12 @@ Public Module Program
     Public Function StartMain() As EazyMain
         ResetStartupFolder()
         Dim main As New EazyMain
+        CreateHandles(main)
+        BehindGate(main)
+        Return main
+    End Function
+
+    Public Sub BehindGate(ByVal main As EazyMain)
         main.QuickPan.Visible = False
         main.ClientPan.Visible = False
         main.ServerPan.Visible = False
@@ -54,8 +60,7 @@ Public Module Program
         Invoke(main, "SetFileIcons", GetSpecialFolder(0))
         ClientPath = GetSpecialFolder(0)
         ApplySettings(main)
-        Return main
-    End Function
+    End Sub
 
     ''' <summary>
     ''' The program keeps its files in Application.StartupPath, which under the test runner is the
@@ -65,6 +70,14 @@ Public Module Program
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sessions.xml"), Application.StartupPath & "/Sessions.xml", True)
         For Each name As String In New String() {"Up1.xml", "Schedule.xml", "SchTimer.xml"}
             File.Delete(Path.Combine(Application.StartupPath, name))
+        Next
+    End Sub
+
+    ''' <summary>Gives the window and its controls their handles without showing it.</summary>
+    Public Sub CreateHandles(ByVal parent As Control)
+        Dim handle As IntPtr = parent.Handle
+        For Each child As Control In parent.Controls
+            CreateHandles(child)
         Next
     End Sub
 
