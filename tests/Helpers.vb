@@ -53,6 +53,7 @@ Public Module Program
     End Function
 
     Public Sub BehindGate(ByVal main As EazyMain)
+        Directory.CreateDirectory(Application.StartupPath & "/SiteExplorer/FTPSites")
         main.QuickPan.Visible = False
         main.ClientPan.Visible = False
         main.ServerPan.Visible = False
@@ -115,6 +116,30 @@ Public Module Program
         Firewall = "OFF"
         ConnectMode = "Normal"
         main.ftpconnect()
+    End Sub
+
+    ''' <summary>
+    ''' Runs action on the next form of type T that is shown (a modal dialog opened by the code
+    ''' under test), from a timer on the test's own thread, which the dialog's loop keeps running.
+    ''' </summary>
+    Public Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
+        Dim poll As New Timer
+        poll.Interval = 50
+        AddHandler poll.Tick, Sub()
+                                  For Each open As Form In Application.OpenForms
+                                      If TypeOf open Is T AndAlso open.Visible Then
+                                          poll.Stop()
+                                          action(CType(open, T))
+                                          Return
+                                      End If
+                                  Next
+                              End Sub
+        poll.Start()
+    End Sub
+
+    ''' <summary>Clicks a button of a window that is not shown (PerformClick needs it visible).</summary>
+    Public Sub Click(ByVal button As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(button, New Object() {EventArgs.Empty})
     End Sub
 
     Public Function Invoke(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
