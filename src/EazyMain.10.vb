@@ -343,8 +343,8 @@ Partial Public Class EazyMain
 
                 ClientPath = CStr(ClientTV.Tag)
                 ' Drive nodes yield "C:". The trailing "\" turns that into the drive root, and
-                ' SetFileIcons always gets a path ending in "\".
-                If ClientPath.EndsWith("\") = False Then
+                ' SetFileIcons always gets a path ending in "\", or the Linux root "/".
+                If ClientPath.EndsWith("\") = False And ClientPath.EndsWith("/") = False Then
                     ClientPath += "\"
                 Else
                     ClientPath = ClientPath
@@ -367,7 +367,7 @@ Partial Public Class EazyMain
         Dim oDir As IO.DirectoryInfo
         Dim oFile As IO.FileInfo
         'ROOT PATH
-        Dim oCurrentDirInfo As New IO.DirectoryInfo(oParent.Tag & "\")
+        Dim oCurrentDirInfo As New IO.DirectoryInfo(CStr(oParent.Tag).TrimEnd("/"c) & "\")
         Dim oNewNode As TreeNode
 
 

@@ -141,10 +141,11 @@ Partial Public Class EazyMain
         End If
     End Sub
 
+    ''' <summary>Closing the window that Sub Main runs ends the program.</summary>
     Private Sub mnuExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuExit.Click
         Closechanges()
         Disconnect()
-        Application.Exit()
+        Me.Close()
     End Sub
 
     Private Sub mnuEaZy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEaZy.Click

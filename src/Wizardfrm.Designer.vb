@@ -254,6 +254,7 @@ Partial Class Wizardfrm
         Me.TxtPort.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TxtPort.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TxtPort.Location = New System.Drawing.Point(145, 95)
+        Me.TxtPort.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.TxtPort.Name = "TxtPort"
         Me.TxtPort.Size = New System.Drawing.Size(56, 21)
         Me.TxtPort.TabIndex = 3

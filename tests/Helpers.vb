@@ -41,17 +41,34 @@ End Class
 Public Module Program
 
     ''' <summary>
-    ''' Creates the main window as Sub Main does and runs what its Load runs behind the licence
-    ''' gate: the local pane, then the settings of Sessions.xml through the window's own parsers.
+    ''' Every window a test opens is kept here: Mono's finalizer of an undisposed form that another
+    ''' collected form owns lays out the dead owner and ends the process.
+    ''' </summary>
+    Public ReadOnly Opened As New List(Of Form)
+
+    ''' <summary>
+    ''' Creates and shows the main window as Sub Main does, without the licence gate of its Load,
+    ''' and runs what Load runs behind the gate: the local pane, then the settings of Sessions.xml
+    ''' through the window's own parsers.
     ''' </summary>
     Public Function StartMain() As EazyMain
         ResetStartupFolder()
+        ConnectFlag = False
+        Frmflag = False
+        fileRestart = False
+        SavePath = ""
+        StrFind = ""
         Dim main As New EazyMain
-        CreateHandles(main)
+        Opened.Add(main)
+        Dim key As Object = GetType(Form).GetField("LoadEvent", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Dim events As ComponentModel.EventHandlerList = CType(GetType(ComponentModel.Component).GetProperty("Events", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(main), ComponentModel.EventHandlerList)
+        events.RemoveHandler(key, events(key))
+        main.Show()
         BehindGate(main)
         Return main
     End Function
 
+    ''' <summary>What Load runs behind the licence gate.</summary>
     Public Sub BehindGate(ByVal main As EazyMain)
         Directory.CreateDirectory(Application.StartupPath & "/SiteExplorer/FTPSites")
         main.QuickPan.Visible = False
@@ -71,14 +88,6 @@ Public Module Program
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sessions.xml"), Application.StartupPath & "/Sessions.xml", True)
         For Each name As String In New String() {"Up1.xml", "Schedule.xml", "SchTimer.xml"}
             File.Delete(Path.Combine(Application.StartupPath, name))
-        Next
-    End Sub
-
-    ''' <summary>Gives the window and its controls their handles without showing it.</summary>
-    Public Sub CreateHandles(ByVal parent As Control)
-        Dim handle As IntPtr = parent.Handle
-        For Each child As Control In parent.Controls
-            CreateHandles(child)
         Next
     End Sub
 
@@ -127,8 +136,9 @@ Public Module Program
         poll.Interval = 50
         AddHandler poll.Tick, Sub()
                                   For Each open As Form In Application.OpenForms
-                                      If TypeOf open Is T AndAlso open.Visible Then
+                                      If TypeOf open Is T AndAlso open.Visible AndAlso Not Opened.Contains(open) Then
                                           poll.Stop()
+                                          Opened.Add(open)
                                           action(CType(open, T))
                                           Return
                                       End If

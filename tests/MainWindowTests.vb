@@ -1,0 +1,147 @@
+Imports System.Reflection
+
+''' <summary>The main window's menus, toolbar and trees, through the events the form wires.</summary>
+Public Class MainWindowTests
+
+    Private Shared Sub RaiseToolbar(ByVal main As EazyMain, ByVal button As ToolBarButton)
+        GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main.TB, New Object() {New ToolBarButtonClickEventArgs(button)})
+    End Sub
+
+    Private Shared Sub ChooseSite(ByVal sites As Connectfrm, ByVal server As FtpServer)
+        sites.LblSiteName.Text = "local"
+        sites.LblHostAddress.Text = "127.0.0.1"
+        sites.LblUserName.Text = "tester"
+        sites.LblPwdDup.Text = "secret"
+        sites.LblPort.Text = CStr(server.Port)
+        sites.LblServerPath.Text = ""
+        Click(sites.BtnConnect)
+    End Sub
+
+    <Fact>
+    Public Sub FileConnectOpensTheSiteManagerAndConnectsToTheChosenSite()
+        Using server As New FtpServer
+            File.WriteAllText(Path.Combine(server.Root, "site.txt"), "x")
+            Dim main As EazyMain = StartMain()
+            WhenShown(Of Connectfrm)(Sub(sites) ChooseSite(sites, server))
+            main.mnuConnect.PerformClick()
+            Assert.True(ConnectFlag)
+            Assert.Equal(New String() {"site.txt"}, Names(main.lvserverfiles))
+            main.Disconnect()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ToolbarButtonsDoWhatTheirMenusDo()
+        Dim main As EazyMain = StartMain()
+        Dim shown As New List(Of String)
+        For Each button As ToolBarButton In New ToolBarButton() {main.TbrConnect, main.TbrCustom, main.TbrSchedule, main.TbrWizard, main.TbrAbout}
+            WhenShown(Of Form)(Sub(dialog)
+                                   shown.Add(dialog.GetType().Name)
+                                   dialog.Close()
+                               End Sub)
+            RaiseToolbar(main, button)
+        Next
+        Assert.Equal(New String() {"Connectfrm", "Sessionfrm", "Schedule", "Wizardfrm", "AboutUs"}, shown.ToArray())
+        RaiseToolbar(main, main.TbrEazyConnect)
+        Assert.True(main.QuickPan.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub EaZyConnectShowsTheQuickBarWhichConnects()
+        Using server As New FtpServer
+            Dim main As EazyMain = StartMain()
+            main.mnuEaZy.PerformClick()
+            Assert.True(main.QuickPan.Visible)
+            main.CmbHostAddress.Text = "127.0.0.1"
+            main.TxtPort.Text = CStr(server.Port)
+            main.TxtUser.Text = "tester"
+            main.TxtPwd.Text = "secret"
+            Click(main.BtnQuickConnect)
+            Assert.True(ConnectFlag)
+            Assert.Equal("/", main.TxtServerpath.Text)
+            main.Disconnect()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheWizardMakesASiteAndConnects()
+        Using server As New FtpServer
+            Dim main As EazyMain = StartMain()
+            WhenShown(Of Wizardfrm)(Sub(wizard)
+                                        wizard.TxtSiteName.Text = "wizsite"
+                                        Click(wizard.BtnNext)
+                                        wizard.TxtSvrAddress.Text = "127.0.0.1"
+                                        wizard.TxtPort.Value = server.Port
+                                        Click(wizard.BtnNext)
+                                        wizard.TxtUser.Text = "tester"
+                                        wizard.TxtPass.Text = "secret"
+                                        Click(wizard.BtnNext)
+                                        wizard.ChkConnect.Checked = True
+                                        wizard.ChkSave.Checked = True
+                                        Click(wizard.BtnNext)
+                                    End Sub)
+            main.mnuCWizard.PerformClick()
+            Assert.True(File.Exists(Application.StartupPath & "/SiteExplorer/FTPSites/wizsite"))
+            Assert.True(ConnectFlag)
+            main.Disconnect()
+            File.Delete(Application.StartupPath & "/SiteExplorer/FTPSites/wizsite")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheTreeButtonsShowTheTrees()
+        Dim main As EazyMain = StartMain()
+        Click(main.btnClientDrill)
+        Click(main.btnServertDrill)
+        Assert.True(main.ClientPan.Visible)
+        Assert.True(main.ServerPan.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub SelectingAFolderInTheServerTreeChangesTheRemoteFolder()
+        Using server As New FtpServer
+            Directory.CreateDirectory(Path.Combine(server.Root, "pub"))
+            File.WriteAllText(Path.Combine(server.Root, "pub", "in.txt"), "x")
+            Dim main As EazyMain = StartMain()
+            Connect(main, server)
+            Invoke(main, "ServerTV_MouseMove", main.ServerTV, New MouseEventArgs(MouseButtons.None, 0, 1, 1, 0))
+            main.ServerTV.SelectedNode = main.ServerTV.Nodes(0).Nodes(0)
+            Assert.Equal("/pub", main.TxtServerpath.Text)
+            Assert.Equal(New String() {"in.txt"}, Names(main.lvserverfiles))
+            main.Disconnect()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheLogKeepsItsNewestLineInView()
+        Dim main As EazyMain = StartMain()
+        For i As Integer = 1 To 40
+            main.DisplayMessages("line " & i & vbCrLf, 4)
+        Next
+        Assert.Equal(main.rtbMessages.TextLength, main.rtbMessages.SelectionStart)
+    End Sub
+
+    <Fact>
+    Public Sub OpeningALocalFolderOpensTheTreeDownToIt()
+        Dim main As EazyMain = StartMain()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "eazytree" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(folder, "inner"))
+        Invoke(main, "SetFileIcons", folder)
+        main.LVClient.Items(0).Selected = True
+        Invoke(main, "LVClient_DoubleClick", main, EventArgs.Empty)
+        Assert.Equal("inner", main.ClientTV.SelectedNode.Text)
+        Assert.Equal(folder & "/inner", main.ClientTV.SelectedNode.FullPath.Substring(8).Replace("\", "/").Replace("//", "/"))
+    End Sub
+
+    <Fact>
+    Public Sub FileExitClosesTheSessionAndTheWindow()
+        Using server As New FtpServer
+            Dim main As EazyMain = StartMain()
+            Connect(main, server)
+            main.mnuExit.PerformClick()
+            Assert.False(ConnectFlag)
+            Assert.True(main.IsDisposed)
+        End Using
+    End Sub
+
+End Class
