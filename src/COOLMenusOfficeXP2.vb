@@ -29,7 +29,7 @@ Module COOLMenusOfficeXP2
             e.ItemHeight = SystemInformation.MenuHeight
         Else
             Dim keys As String = ShortcutText(item)
-            e.ItemWidth = ImageColumn + 8 + CInt(textSize.Width) + 24 + CInt(e.Graphics.MeasureString(keys, font).Width)
+            e.ItemWidth = ImageColumn + 8 + CInt(textSize.Width) + 32 + CInt(e.Graphics.MeasureString(keys, font).Width)
             e.ItemHeight = Math.Max(22, font.Height + 8)
         End If
     End Sub
