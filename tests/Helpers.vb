@@ -85,6 +85,7 @@ Public Module Program
     ''' runner's folder: each test starts there from the shipped Sessions.xml and no other file.
     ''' </summary>
     Public Sub ResetStartupFolder()
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sessions.xml"), Application.StartupPath & "/Sessions.xml", True)
         For Each name As String In New String() {"Up1.xml", "Schedule.xml", "SchTimer.xml"}
             File.Delete(Path.Combine(Application.StartupPath, name))
