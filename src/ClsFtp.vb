@@ -37,7 +37,7 @@ Public Class ClsFtp
     Private ReadOnly Marshaller As New Control
 
     Public Sub New()
-        Marshaller.CreateControl()
+        Dim handle As IntPtr = Marshaller.Handle
     End Sub
 
     Public Sub Connect()

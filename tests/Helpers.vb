@@ -106,6 +106,7 @@ Public Module Program
         Invoke(main, "ReconnectDetails", main.BrowserIntegration("Reconnect"))
         keepAliveCmdsarylist.Clear()
         main.KeepALiveinfo(main.BrowserIntegration("KeepAlive"))
+        AddHandler CType(GetField(main, "KeepaliveTimer"), Timers.Timer).Elapsed, AddressOf main.KeepAliveTimerFired
         main.ConnectionRules(main.BrowserIntegration("ConnectionRules"))
         main.ProxyRules(main.BrowserIntegration("Proxy"))
         EnableSchedule = main.BrowserIntegration("Scheduler")
