@@ -176,6 +176,7 @@ Partial Public Class EazyMain
             Dim fileidex, dotindx, bslash As Integer
             If LVQueue.Items.Count > 0 Then
                 StrFilePathName = LVQueue.Items(0).Text
+                lngtotalBytes = LVQueue.Items(0).SubItems.Item(1).Text
                 fExist = True
                 Try
                     ' Opening the file checks that it can be read before anything is sent. File
