@@ -31,7 +31,6 @@ Public Class ClsFtp
     Private ReplyBuffer As String = ""
     Private Listing As String = ""
     Private RestPos As Long
-    Private Aborted As Boolean
     Private Busy As Integer
     Private ReadOnly UiThread As Integer = Thread.CurrentThread.ManagedThreadId
     Private ReadOnly Marshaller As New Control
@@ -86,6 +85,8 @@ Public Class ClsFtp
             Dim bytes() As Byte = Encoding.UTF8.GetBytes(Command)
             CtrlStream.Write(bytes, 0, bytes.Length)
             reply = ReadReply()
+            ' An aborted transfer answers ABOR twice: 426 for the transfer, then 225 or 226.
+            If Command.StartsWith("ABOR") AndAlso reply.StartsWith("426") Then reply &= ReadReply()
         Catch
             CloseControlConnection()
             Return
@@ -96,8 +97,7 @@ Public Class ClsFtp
     ''' <summary>Opens the passive data connection named in a 227 reply.</summary>
     Public Sub SendPortCommand(ByVal Reply As String, ByVal Tag As String)
         Try
-            DropData()
-            Aborted = False
+            CloseDataConnection()
             Listing = ""
             Dim open As Integer = Reply.IndexOf("(")
             Dim parts() As String = Reply.Substring(open + 1, Reply.IndexOf(")", open) - open - 1).Split(","c)
@@ -106,7 +106,7 @@ Public Class ClsFtp
             DataClient.Connect(host, CInt(parts(4)) * 256 + CInt(parts(5)))
             DataClient.ReceiveTimeout = 60000
         Catch
-            DropData()
+            CloseDataConnection()
         End Try
     End Sub
 
@@ -118,10 +118,9 @@ Public Class ClsFtp
     Public Sub SuccessfulArrival(ByVal Tag As String)
         If Tag = "LIST" Then
             Dim buffer As New MemoryStream
-            ReceiveData(buffer, Tag)
+            If Not ReceiveData(buffer, Tag) Then Return
             Listing = Encoding.UTF8.GetString(buffer.ToArray())
         End If
-        If Aborted Then Return
         Dim reply As String
         Try
             reply = ReadReply()
@@ -139,6 +138,7 @@ Public Class ClsFtp
     ''' </summary>
     Public Function GetDownloadedData() As Boolean
         Dim target As String
+        Dim completed As Boolean
         If State = "isViewFile" Then
             target = Path.Combine(Path.GetTempPath(), StrFileName)
             viewData = target
@@ -151,32 +151,33 @@ Public Class ClsFtp
             Using local As New FileStream(target, IO.FileMode.OpenOrCreate, FileAccess.Write)
                 local.SetLength(RestPos)
                 local.Position = RestPos
-                ReceiveData(local, "RETR")
+                completed = ReceiveData(local, "RETR")
             End Using
         Catch
-            DropData()
+            CloseDataConnection()
             Return False
         End Try
         RestPos = 0
-        Return Not Aborted
+        Return completed
     End Function
 
     ''' <summary>The file is written and closed by GetDownloadedData; this drops what is left.</summary>
     Public Sub RcvDownloadedData()
-        DropData()
+        CloseDataConnection()
     End Sub
 
     ''' <summary>Sends a local file over the data connection, then raises the STOR reply.</summary>
     Public Sub UploadData(ByVal LocalPath As String)
         Dim reply As String
+        Dim connection As TcpClient = DataClient
         Busy += 1
         Try
             Using local As New FileStream(LocalPath, IO.FileMode.Open, FileAccess.Read)
                 Dim chunk(32767) As Byte
                 Dim total As Long
                 Dim count As Integer = local.Read(chunk, 0, chunk.Length)
-                While count > 0 AndAlso Not DataClient Is Nothing
-                    DataClient.GetStream().Write(chunk, 0, count)
+                While count > 0 AndAlso DataClient Is connection AndAlso Not connection Is Nothing
+                    connection.GetStream().Write(chunk, 0, count)
                     total += count
                     RaiseEvent DataTransfer(total, "STOR")
                     count = local.Read(chunk, 0, chunk.Length)
@@ -186,8 +187,8 @@ Public Class ClsFtp
         Finally
             Busy -= 1
         End Try
-        If Aborted Then Return
-        DropData()
+        If Not DataClient Is connection Or connection Is Nothing Then Return
+        CloseDataConnection()
         Try
             reply = ReadReply()
         Catch
@@ -221,13 +222,8 @@ Public Class ClsFtp
         ReplyBuffer = ""
     End Function
 
+    ''' <summary>Closes the data connection; a transfer running on it stops.</summary>
     Public Sub CloseDataConnection()
-        If DataClient Is Nothing Then Return
-        Aborted = True
-        DropData()
-    End Sub
-
-    Private Sub DropData()
         If DataClient Is Nothing Then Return
         Try
             DataClient.Close()
@@ -237,7 +233,7 @@ Public Class ClsFtp
     End Sub
 
     Public Sub CloseControlConnection()
-        DropData()
+        CloseDataConnection()
         Try
             If Not CtrlClient Is Nothing Then CtrlClient.Close()
         Catch
@@ -260,27 +256,33 @@ Public Class ClsFtp
         End Try
     End Sub
 
-    ''' <summary>Copies the data connection into target until the server closes it.</summary>
-    Private Sub ReceiveData(ByVal Target As Stream, ByVal Tag As String)
-        If DataClient Is Nothing Then Return
+    ''' <summary>
+    ''' Copies the data connection into target until the server closes it. Returns False when the
+    ''' transfer was stopped: its connection was closed or replaced while it ran.
+    ''' </summary>
+    Private Function ReceiveData(ByVal Target As Stream, ByVal Tag As String) As Boolean
+        Dim connection As TcpClient = DataClient
+        If connection Is Nothing Then Return False
         Busy += 1
         Try
             Dim chunk(32767) As Byte
             Dim total As Long = Target.Position
-            Dim count As Integer = DataClient.GetStream().Read(chunk, 0, chunk.Length)
+            Dim count As Integer = connection.GetStream().Read(chunk, 0, chunk.Length)
             While count > 0
                 Target.Write(chunk, 0, count)
                 total += count
                 If Tag = "RETR" Then RaiseEvent DataTransfer(total, Tag)
-                If DataClient Is Nothing Then Exit While
-                count = DataClient.GetStream().Read(chunk, 0, chunk.Length)
+                If Not DataClient Is connection Then Return False
+                count = connection.GetStream().Read(chunk, 0, chunk.Length)
             End While
         Catch
+            Return False
         Finally
             Busy -= 1
         End Try
-        If Not Aborted Then DropData()
-    End Sub
+        CloseDataConnection()
+        Return True
+    End Function
 
     ''' <summary>Reads one whole reply; a multi-line reply ends with its code and a space.</summary>
     Private Function ReadReply() As String
