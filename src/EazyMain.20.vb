@@ -195,6 +195,11 @@ Partial Public Class EazyMain
         ServerPan.BringToFront()
     End Sub
 
+    ''' <summary>The close buttons of the two tree panels hide their panel.</summary>
+    Private Sub TreePanClose(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnClose.Click, Button1.Click
+        CType(sender, Control).Parent.Visible = False
+    End Sub
+
     Private Sub rtbMessages_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbMessages.TextChanged
         rtbMessages.SelectionStart = rtbMessages.TextLength
         rtbMessages.ScrollToCaret()

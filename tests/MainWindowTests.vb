@@ -95,6 +95,9 @@ Public Class MainWindowTests
         Click(main.btnServertDrill)
         Assert.True(main.ClientPan.Visible)
         Assert.True(main.ServerPan.Visible)
+        Click(main.Button1)
+        Click(main.BtnClose)
+        Assert.False(main.ClientPan.Visible Or main.ServerPan.Visible)
     End Sub
 
     <Fact>
