@@ -18,8 +18,7 @@ Public Class DialogTests
     <Fact>
     Public Sub FindAndFindNextSelectMatchingLocalFiles()
         Dim main As EazyMain = StartMain()
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "eazyfind" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(folder)
+        Dim folder As String = NewFolder()
         For Each name As String In New String() {"alpha.txt", "README", "report.doc", "zeta.txt"}
             File.WriteAllText(Path.Combine(folder, name), "x")
         Next
@@ -84,7 +83,7 @@ Public Class DialogTests
     Public Sub AScheduleMadeForThisMinuteIsRunByTheTimer()
         Using server As New FtpServer
             Dim main As EazyMain = StartMain()
-            Dim local As String = Path.Combine(Path.GetTempPath(), "eazysch" & Guid.NewGuid().ToString("N") & ".txt")
+            Dim local As String = Path.Combine(NewFolder(), "scheduled.txt")
             File.WriteAllText(local, "scheduled")
             Dim row As ListViewItem = main.LVQueue.Items.Add(local, 7)
             For Each cell As String In New String() {"9", "Upload", "/", "127.0.0.1", "tester", "secret"}

@@ -1,12 +1,6 @@
 ''' <summary>The FTP engine, driven through EazyMain as the program joins it.</summary>
 Public Class FtpTests
 
-    Private Shared Function LocalFolder() As String
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "eazylocal-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(folder)
-        Return folder
-    End Function
-
     Private Shared Function Log(ByVal main As EazyMain) As String
         Return main.rtbMessages.Text
     End Function
@@ -34,7 +28,7 @@ Public Class FtpTests
             Call New Random(7).NextBytes(data)
             File.WriteAllBytes(Path.Combine(server.Root, "data.zip"), data)
             Dim main As EazyMain = StartMain()
-            Dim local As String = LocalFolder()
+            Dim local As String = NewFolder()
             Invoke(main, "SetFileIcons", local)
             Connect(main, server)
             main.lvserverfiles.Items(0).Selected = True
@@ -50,7 +44,7 @@ Public Class FtpTests
     Public Sub UploadsAFileToTheServerFolder()
         Using server As New FtpServer
             Dim main As EazyMain = StartMain()
-            Dim local As String = LocalFolder()
+            Dim local As String = NewFolder()
             File.WriteAllText(Path.Combine(local, "notes.txt"), "to the server")
             Invoke(main, "SetFileIcons", local)
             Connect(main, server)
@@ -67,7 +61,7 @@ Public Class FtpTests
         Using server As New FtpServer
             File.WriteAllText(Path.Combine(server.Root, "part.zip"), "ABCDEFGHIJ")
             Dim main As EazyMain = StartMain()
-            Dim local As String = LocalFolder()
+            Dim local As String = NewFolder()
             File.WriteAllText(Path.Combine(local, "part.zip"), "abcd")
             Invoke(main, "SetFileIcons", local)
             Connect(main, server)

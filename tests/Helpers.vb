@@ -166,6 +166,12 @@ Public Module Program
         target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(target, value)
     End Sub
 
+    ''' <summary>A new empty folder under the temporary folder.</summary>
+    Public Function NewFolder() As String
+        NewFolder = Path.Combine(Path.GetTempPath(), "eazy" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(NewFolder)
+    End Function
+
     Public Function Names(ByVal list As ListView) As String()
         Return list.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
     End Function

@@ -1,12 +1,6 @@
 ''' <summary>The local pane and launched programs on this machine (Mono on Linux).</summary>
 Public Class LocalPaneTests
 
-    Private Shared Function NewFolder() As String
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "eazylocal" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(folder)
-        Return folder
-    End Function
-
     ''' <summary>Command lines of the running processes that name the given file.</summary>
     Private Shared Function ProcessesNaming(ByVal file As String) As List(Of Integer)
         Dim found As New List(Of Integer)

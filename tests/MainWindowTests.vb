@@ -127,7 +127,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub OpeningALocalFolderOpensTheTreeDownToIt()
         Dim main As EazyMain = StartMain()
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "eazytree" & Guid.NewGuid().ToString("N"))
+        Dim folder As String = NewFolder()
         Directory.CreateDirectory(Path.Combine(folder, "inner"))
         Invoke(main, "SetFileIcons", folder)
         main.LVClient.Items(0).Selected = True

@@ -52,8 +52,7 @@ Public Class RemoteCommandTests
             Dim data(20000000) As Byte
             File.WriteAllBytes(Path.Combine(server.Root, "huge.zip"), data)
             Dim main As EazyMain = StartMain()
-            Dim local As String = Path.Combine(Path.GetTempPath(), "eazystop" & Guid.NewGuid().ToString("N"))
-            Directory.CreateDirectory(local)
+            Dim local As String = NewFolder()
             Invoke(main, "SetFileIcons", local)
             Connect(main, server)
             Dim engine As ClsFtp = CType(GetField(main, "_objftp"), ClsFtp)

@@ -49,8 +49,7 @@ Public Class StubCallerTests
             Dim data(2000000) As Byte
             File.WriteAllBytes(Path.Combine(server.Root, "large.zip"), data)
             Dim main As EazyMain = StartMain()
-            Dim local As String = Path.Combine(Path.GetTempPath(), "eazybar" & Guid.NewGuid().ToString("N"))
-            Directory.CreateDirectory(local)
+            Dim local As String = NewFolder()
             Invoke(main, "SetFileIcons", local)
             Connect(main, server)
             Dim seen As New List(Of Integer)

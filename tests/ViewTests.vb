@@ -94,7 +94,7 @@ Public Class ViewTests
     <Fact>
     Public Sub AssociatedIconsGiveEveryItemAnIconAndKeepFoldersOnTop()
         Dim main As EazyMain = StartMain()
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "eazyicons" & Guid.NewGuid().ToString("N"))
+        Dim folder As String = NewFolder()
         Directory.CreateDirectory(Path.Combine(folder, "zfolder"))
         Directory.CreateDirectory(Path.Combine(folder, "bfolder"))
         File.WriteAllText(Path.Combine(folder, "a.txt"), "a")
