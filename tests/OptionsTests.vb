@@ -131,6 +131,15 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
+    Public Sub TransferFontAndColourAreSavedAndTheFontsApplied()
+        Dim main As EazyMain = StartMain()
+        Options(main, "Transfer Font Color", Sub(dialog) Click(dialog.btndefault))
+        Assert.Equal("255,128,0,0|Verdana,8,1|Verdana,8,0|Verdana,8,0|Verdana,8,1", Saved("TransferFontColor"))
+        Assert.True(main.rtbMessages.Font.Bold)
+        Assert.Equal(128, clrR)
+    End Sub
+
+    <Fact>
     Public Sub TitleColourIsSavedAndPainted()
         Dim main As EazyMain = StartMain()
         Options(main, "Title Color", Sub(dialog) dialog.CmbBClr.SelectedIndex = 1)
