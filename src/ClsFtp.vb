@@ -53,12 +53,7 @@ Public Class ClsFtp
             Return
         End Try
         ConnectFlag = True
-        Busy += 1
-        Try
-            RaiseEvent DataArrival(greeting, "", State)
-        Finally
-            Busy -= 1
-        End Try
+        RaiseReply(greeting, "")
     End Sub
 
     Public Sub ChangeMode(ByVal NewState As String)
