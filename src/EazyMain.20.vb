@@ -133,12 +133,15 @@ Partial Public Class EazyMain
         GlobalMod.Frmflag = False
         Dim sites As New Connectfrm
         sites.ShowDialog()
-        If GlobalMod.Frmflag = True Then
-            Disconnect()
-            GlobalMod.Frmflag = False
-            ConnectMode = "Normal"
-            ftpconnect()
-        End If
+        If GlobalMod.Frmflag = True Then ConnectChosenSite()
+    End Sub
+
+    ''' <summary>Closes a live session and connects to the site that a dialog chose.</summary>
+    Private Sub ConnectChosenSite()
+        Disconnect()
+        GlobalMod.Frmflag = False
+        ConnectMode = "Normal"
+        ftpconnect()
     End Sub
 
     ''' <summary>Closing the window that Sub Main runs ends the program.</summary>
@@ -158,12 +161,7 @@ Partial Public Class EazyMain
         Dim wizard As New Wizardfrm
         wizard.TV.Tag = "SiteExplorer\FTPSites"
         wizard.ShowDialog()
-        If GlobalMod.Frmflag = True And wizard.ChkConnect.Checked = True Then
-            Disconnect()
-            GlobalMod.Frmflag = False
-            ConnectMode = "Normal"
-            ftpconnect()
-        End If
+        If GlobalMod.Frmflag = True And wizard.ChkConnect.Checked = True Then ConnectChosenSite()
         GlobalMod.Frmflag = False
     End Sub
 
