@@ -43,11 +43,16 @@ Module COOLMenusOfficeXP2
         Dim format As New StringFormat
         format.HotkeyPrefix = Drawing.Text.HotkeyPrefix.Show
         format.LineAlignment = StringAlignment.Center
-        Dim textColor As Color = If(enabled, SystemColors.MenuText, SystemColors.GrayText)
+        Dim textColor As Color = SystemColors.GrayText
+        If enabled Then textColor = SystemColors.MenuText
 
         If IsTopLevel(item) Then
-            g.FillRectangle(New SolidBrush(If(selected, SelectColor, SystemColors.Control)), bounds)
-            If selected Then g.DrawRectangle(New Pen(SelectBorder), bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1)
+            If selected Then
+                g.FillRectangle(New SolidBrush(SelectColor), bounds)
+                g.DrawRectangle(New Pen(SelectBorder), bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1)
+            Else
+                g.FillRectangle(New SolidBrush(SystemColors.Control), bounds)
+            End If
             format.Alignment = StringAlignment.Center
             g.DrawString(item.Text, font, New SolidBrush(textColor), RectangleF.op_Implicit(bounds), format)
             Return

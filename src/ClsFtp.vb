@@ -3,41 +3,31 @@ Option Explicit On
 Imports System.IO
 Imports System.Net.Sockets
 Imports System.Text
-Imports System.Threading
 
 ''' <summary>
 ''' The FTP engine: one control connection and passive data connections over plain TCP. Every
 ''' command is sent and its whole reply read on the calling thread; the reply is then raised as
 ''' DataArrival with the state set by ChangeMode, so EazyMain's handler drives the next command
-''' from inside the event. Calls from another thread (the keep-alive timer) are carried over to
-''' the thread that created the object and are dropped while a command chain is running there.
+''' from inside the event.
 ''' </summary>
 Public Class ClsFtp
 
     Public Event DataArrival(ByVal ServerResponse As String, ByVal FtpCommand As String, ByVal InternalState As String)
     Public Event DataTransfer(ByVal bytestransfer As Long, ByVal status As String)
 
-    Public Property FtpServer As String
-    Public Property Port As Integer = 21
-    Public Property UserName As String
-    Public Property Password As String
-    Public Property viewData As String
+    Public FtpServer As String
+    Public Port As Integer = 21
+    Public UserName As String
+    Public Password As String
+    Public viewData As String
 
     Private CtrlClient As TcpClient
     Private CtrlStream As NetworkStream
     Private DataClient As TcpClient
     Private State As String = "isConnect"
-    Private ForeignState As String
     Private ReplyBuffer As String = ""
     Private Listing As String = ""
     Private RestPos As Long
-    Private Busy As Integer
-    Private ReadOnly UiThread As Integer = Thread.CurrentThread.ManagedThreadId
-    Private ReadOnly Marshaller As New Control
-
-    Public Sub New()
-        Dim handle As IntPtr = Marshaller.Handle
-    End Sub
 
     Public Sub Connect()
         Dim greeting As String
@@ -50,29 +40,17 @@ Public Class ClsFtp
         Catch ex As Exception
             CloseControlConnection()
             RaiseEvent DataArrival(ex.Message & vbCrLf, "", "isError")
-            Return
+            Exit Sub
         End Try
         ConnectFlag = True
         RaiseReply(greeting, "")
     End Sub
 
     Public Sub ChangeMode(ByVal NewState As String)
-        If IsForeign() Then
-            ForeignState = NewState
-        Else
-            State = NewState
-        End If
+        State = NewState
     End Sub
 
     Public Sub SendFTPCommands(ByVal Command As String, ByVal Tag As String)
-        If IsForeign() Then
-            Marshaller.Invoke(New MethodInvoker(Sub()
-                                                    If Busy > 0 OrElse CtrlStream Is Nothing Then Return
-                                                    If ForeignState <> "" Then State = ForeignState
-                                                    SendFTPCommands(Command, Tag)
-                                                End Sub))
-            Return
-        End If
         Dim reply As String
         Try
             If Command.StartsWith("REST ") Then RestPos = CLng(Command.Substring(5).Trim())
@@ -83,8 +61,9 @@ Public Class ClsFtp
             ' An aborted transfer answers ABOR twice: 426 for the transfer, then 225 or 226.
             If Command.StartsWith("ABOR") AndAlso reply.StartsWith("426") Then reply &= ReadReply()
         Catch
+            Err.Clear()
             CloseControlConnection()
-            Return
+            Exit Sub
         End Try
         RaiseReply(reply, Tag)
     End Sub
@@ -101,6 +80,7 @@ Public Class ClsFtp
             DataClient.Connect(host, CInt(parts(4)) * 256 + CInt(parts(5)))
             DataClient.ReceiveTimeout = 60000
         Catch
+            Err.Clear()
             CloseDataConnection()
         End Try
     End Sub
@@ -113,47 +93,49 @@ Public Class ClsFtp
     Public Sub SuccessfulArrival(ByVal Tag As String)
         If Tag = "LIST" Then
             Dim buffer As New MemoryStream
-            If Not ReceiveData(buffer, Tag) Then Return
+            If Not ReceiveData(buffer, Tag) Then Exit Sub
             Listing = Encoding.UTF8.GetString(buffer.ToArray())
         End If
         Dim reply As String
         Try
             reply = ReadReply()
         Catch
+            Err.Clear()
             CloseControlConnection()
-            Return
+            Exit Sub
         End Try
         RaiseReply(reply, Tag)
     End Sub
 
     ''' <summary>
-    ''' Receives the file of a RETR: into the temp folder under its remote name while viewing,
-    ''' else into the download folder (SavePath, or ClientPath) under dpath. After REST n the local
-    ''' file is continued from byte n.
+    ''' Receives the file of a RETR into the temp folder while viewing, else into the download
+    ''' folder (SavePath, or ClientPath), under StrFileName: the local name, which the overwrite
+    ''' prompt's Rename may have changed. After REST n the local file is continued from byte n.
     ''' </summary>
     Public Function GetDownloadedData() As Boolean
         Dim target As String
-        Dim completed As Boolean
+        Dim local As FileStream
         If State = "isViewFile" Then
             target = Path.Combine(Path.GetTempPath(), StrFileName)
             viewData = target
         ElseIf SavePath <> "" Then
-            target = Path.Combine(SavePath, dpath)
+            target = Path.Combine(SavePath, StrFileName)
         Else
-            target = Path.Combine(ClientPath, dpath)
+            target = Path.Combine(ClientPath, StrFileName)
         End If
         Try
-            Using local As New FileStream(target, IO.FileMode.OpenOrCreate, FileAccess.Write)
-                local.SetLength(RestPos)
-                local.Position = RestPos
-                completed = ReceiveData(local, "RETR")
-            End Using
+            local = New FileStream(target, IO.FileMode.OpenOrCreate, FileAccess.Write)
+            local.SetLength(RestPos)
+            local.Position = RestPos
+            GetDownloadedData = ReceiveData(local, "RETR")
+            local.Close()
         Catch
+            Err.Clear()
+            If Not local Is Nothing Then local.Close()
             CloseDataConnection()
-            Return False
+            GetDownloadedData = False
         End Try
         RestPos = 0
-        Return completed
     End Function
 
     ''' <summary>The file is written and closed by GetDownloadedData; this drops what is left.</summary>
@@ -165,46 +147,40 @@ Public Class ClsFtp
     Public Sub UploadData(ByVal LocalPath As String)
         Dim reply As String
         Dim connection As TcpClient = DataClient
-        Busy += 1
+        Dim local As FileStream
+        Dim chunk(32767) As Byte
+        Dim total As Long
+        Dim count As Integer
         Try
-            Using local As New FileStream(LocalPath, IO.FileMode.Open, FileAccess.Read)
-                Dim chunk(32767) As Byte
-                Dim total As Long
-                Dim count As Integer = local.Read(chunk, 0, chunk.Length)
-                While count > 0 AndAlso DataClient Is connection AndAlso Not connection Is Nothing
-                    connection.GetStream().Write(chunk, 0, count)
-                    total += count
-                    RaiseEvent DataTransfer(total, "STOR")
-                    count = local.Read(chunk, 0, chunk.Length)
-                End While
-            End Using
+            local = New FileStream(LocalPath, IO.FileMode.Open, FileAccess.Read)
+            count = local.Read(chunk, 0, chunk.Length)
+            While count > 0 AndAlso DataClient Is connection AndAlso Not connection Is Nothing
+                connection.GetStream().Write(chunk, 0, count)
+                total += count
+                RaiseEvent DataTransfer(total, "STOR")
+                count = local.Read(chunk, 0, chunk.Length)
+            End While
         Catch
-        Finally
-            Busy -= 1
+            Err.Clear()
         End Try
-        If Not DataClient Is connection Or connection Is Nothing Then Return
+        If Not local Is Nothing Then local.Close()
+        If Not DataClient Is connection Or connection Is Nothing Then Exit Sub
         CloseDataConnection()
         Try
             reply = ReadReply()
         Catch
+            Err.Clear()
             CloseControlConnection()
-            Return
+            Exit Sub
         End Try
         RaiseReply(reply, "STOR")
     End Sub
 
-    ''' <summary>Returns and clears reply text that nobody has read; "" when there is none.</summary>
+    ''' <summary>
+    ''' Returns and clears reply text that nobody has read; "" when there is none. A 421 that the
+    ''' server sent on its own (an idle timeout) ends the session and is raised as every reply is.
+    ''' </summary>
     Public Function clearbufferdata(ByVal code As Integer) As String
-        If IsForeign() Then
-            Dim result As String = ""
-            Try
-                Marshaller.Invoke(New MethodInvoker(Sub()
-                                                        If Busy = 0 Then result = clearbufferdata(code)
-                                                    End Sub))
-            Catch
-            End Try
-            Return result
-        End If
         Try
             While Not CtrlClient Is Nothing AndAlso CtrlClient.Available > 0
                 Dim chunk(CtrlClient.Available - 1) As Byte
@@ -212,17 +188,24 @@ Public Class ClsFtp
                 ReplyBuffer &= Encoding.UTF8.GetString(chunk, 0, count)
             End While
         Catch
+            Err.Clear()
         End Try
         clearbufferdata = ReplyBuffer
         ReplyBuffer = ""
+        If clearbufferdata.StartsWith("421") Then
+            CloseControlConnection()
+            RaiseReply(clearbufferdata, "")
+            clearbufferdata = ""
+        End If
     End Function
 
     ''' <summary>Closes the data connection; a transfer running on it stops.</summary>
     Public Sub CloseDataConnection()
-        If DataClient Is Nothing Then Return
+        If DataClient Is Nothing Then Exit Sub
         Try
             DataClient.Close()
         Catch
+            Err.Clear()
         End Try
         DataClient = Nothing
     End Sub
@@ -232,23 +215,15 @@ Public Class ClsFtp
         Try
             If Not CtrlClient Is Nothing Then CtrlClient.Close()
         Catch
+            Err.Clear()
         End Try
         CtrlClient = Nothing
         CtrlStream = Nothing
         ConnectFlag = False
     End Sub
 
-    Private Function IsForeign() As Boolean
-        Return Thread.CurrentThread.ManagedThreadId <> UiThread
-    End Function
-
     Private Sub RaiseReply(ByVal Reply As String, ByVal Tag As String)
-        Busy += 1
-        Try
-            RaiseEvent DataArrival(Reply, Tag, State)
-        Finally
-            Busy -= 1
-        End Try
+        RaiseEvent DataArrival(Reply, Tag, State)
     End Sub
 
     ''' <summary>
@@ -258,7 +233,6 @@ Public Class ClsFtp
     Private Function ReceiveData(ByVal Target As Stream, ByVal Tag As String) As Boolean
         Dim connection As TcpClient = DataClient
         If connection Is Nothing Then Return False
-        Busy += 1
         Try
             Dim chunk(32767) As Byte
             Dim total As Long = Target.Position
@@ -271,9 +245,8 @@ Public Class ClsFtp
                 count = connection.GetStream().Read(chunk, 0, chunk.Length)
             End While
         Catch
+            Err.Clear()
             Return False
-        Finally
-            Busy -= 1
         End Try
         CloseDataConnection()
         Return True

@@ -35,6 +35,7 @@ Partial Public Class EazyMain
         lvserverfiles.Items.Clear()
         For Each line As String In Listing.Split(ControlChars.Lf)
             line = line.TrimEnd(ControlChars.Cr)
+            name = ""
             found = unixLine.Match(line)
             If found.Success Then
                 perms = found.Groups(1).Value
@@ -47,26 +48,32 @@ Partial Public Class EazyMain
                 If perms.StartsWith("l") AndAlso name.Contains(" -> ") Then name = name.Substring(0, name.IndexOf(" -> "))
             Else
                 found = dosLine.Match(line)
-                If Not found.Success Then Continue For
-                perms = ""
-                owner = ""
-                group = ""
-                stamp = CStr(Date.ParseExact(found.Groups(1).Value & " " & found.Groups(2).Value.Replace(" ", ""), New String() {"MM-dd-yy hh:mmtt", "MM-dd-yyyy hh:mmtt"}, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None))
-                folder = found.Groups(3).Value = "<DIR>"
-                size = If(folder, "0", found.Groups(3).Value)
-                name = found.Groups(4).Value
+                If found.Success Then
+                    perms = ""
+                    owner = ""
+                    group = ""
+                    stamp = CStr(Date.ParseExact(found.Groups(1).Value & " " & found.Groups(2).Value.Replace(" ", ""), New String() {"MM-dd-yy hh:mmtt", "MM-dd-yyyy hh:mmtt"}, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None))
+                    folder = found.Groups(3).Value = "<DIR>"
+                    size = found.Groups(3).Value
+                    name = found.Groups(4).Value
+                End If
             End If
-            If name = "." Or name = ".." Then Continue For
-            If folder Then size = "0"
-            item = lvserverfiles.Items.Add(name, If(folder, 9, 8))
-            item.SubItems.Add(size)
-            item.SubItems.Add(stamp)
-            item.SubItems.Add(perms)
-            item.SubItems.Add(owner)
-            item.SubItems.Add(group)
-            If transferarylist.Contains(name) Then
-                item.Font = New Font(fntname, fntsize, fntstyle)
-                item.ForeColor = Color.FromArgb(clrA, clrR, clrG, clrB)
+            If name <> "" And name <> "." And name <> ".." Then
+                If folder Then
+                    size = "0"
+                    item = lvserverfiles.Items.Add(name, 9)
+                Else
+                    item = lvserverfiles.Items.Add(name, 8)
+                End If
+                item.SubItems.Add(size)
+                item.SubItems.Add(stamp)
+                item.SubItems.Add(perms)
+                item.SubItems.Add(owner)
+                item.SubItems.Add(group)
+                If transferarylist.Contains(name) Then
+                    item.Font = New Font(fntname, fntsize, fntstyle)
+                    item.ForeColor = Color.FromArgb(clrA, clrR, clrG, clrB)
+                End If
             End If
         Next
         FillServerTree()
@@ -196,11 +203,6 @@ Partial Public Class EazyMain
     ''' <summary>The close buttons of the two tree panels hide their panel.</summary>
     Private Sub TreePanClose(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnClose.Click, Button1.Click
         CType(sender, Control).Parent.Visible = False
-    End Sub
-
-    Private Sub rtbMessages_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbMessages.TextChanged
-        rtbMessages.SelectionStart = rtbMessages.TextLength
-        rtbMessages.ScrollToCaret()
     End Sub
 
     ''' <summary>Opens the client tree down to the folder in ClientPath.</summary>

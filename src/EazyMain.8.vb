@@ -104,10 +104,10 @@ Partial Public Class EazyMain
             ClientPath = GlobalMod.GetSpecialFolder(0)
         End If
 
+        xmldoc.Load(Application.StartupPath + "\Sessions.xml")
         ' Character 0 of the value is the transfer mode and character 2 is the double-click flag;
         ' character 1 is not read. A value shorter than three characters, or no value, throws and
         ' gives "U" and "T".
-        xmldoc.Load(Application.StartupPath + "\Sessions.xml")
         Try
             strtype = BrowserIntegration("TransferMode")
             GlobalMod.typemode = strtype.Substring(0, 1)
@@ -132,6 +132,7 @@ Partial Public Class EazyMain
         ' KeepaliveTimer is declared without New, so AddHandler needs it already assigned. Keep
         ' this after KeepALiveinfo.
         AddHandler KeepaliveTimer.Elapsed, New System.Timers.ElapsedEventHandler(AddressOf KeepAliveTimerFired)
+        KeepaliveTimer.SynchronizingObject = Me
         ConnectionRules(BrowserIntegration("ConnectionRules"))
         ProxyRules(BrowserIntegration("Proxy"))
         GlobalMod.EnableSchedule = BrowserIntegration("Scheduler")

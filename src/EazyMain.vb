@@ -152,7 +152,7 @@ Partial Public Class EazyMain
     Friend WithEvents mnuSaveLog As System.Windows.Forms.MenuItem
     Friend WithEvents mnuClearLog As System.Windows.Forms.MenuItem
     ''' <summary>
-    ''' COM progress bar from MSComctlLib; like WinPlayer it needs the control registered. Its Value
+    ''' The progress bar, now the stand-in in stubs/ on a Windows Forms ProgressBar. Its Value
     ''' must stay between Min and Max, so clamp a computed value before assigning it.
     ''' </summary>
     Friend WithEvents PBar As AxMSComctlLib.AxProgressBar

@@ -44,6 +44,7 @@ Public Class FileIcons
         Try
             IconOf = Icon.ExtractAssociatedIcon(Path)
         Catch
+            Err.Clear()
         End Try
         If IconOf Is Nothing Then IconOf = SystemIcons.WinLogo
     End Function

@@ -369,9 +369,6 @@ Partial Public Class Sessionfrm
     Private Sub btnLogcolorDefault_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLogcolorDefault.Click
         'If Default button is clicled then application default transferfont area information will be set
         DefaultLogColor()
-        ' Six A,R,G,B groups are saved in this fixed order: To, From, Error, Session, Status,
-        ' Back. DefaultLogColor must run first, because the string is built from the fields it
-        ' resets.
         SaveLogColor()
         ' The buttons are repainted last, so they show the reset values rather than the old ones.
         GetLogColor()

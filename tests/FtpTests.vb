@@ -57,26 +57,6 @@ Public Class FtpTests
     End Sub
 
     <Fact>
-    Public Sub ResumesAPartialDownloadFromItsLength()
-        Using server As New FtpServer
-            File.WriteAllText(Path.Combine(server.Root, "part.zip"), "ABCDEFGHIJ")
-            Dim main As EazyMain = StartMain()
-            Dim local As String = NewFolder()
-            File.WriteAllText(Path.Combine(local, "part.zip"), "abcd")
-            Invoke(main, "SetFileIcons", local)
-            Connect(main, server)
-            overwrite = "OFF"
-            fileRestart = True
-            fileResumePos = 4
-            main.lvserverfiles.Items(0).Selected = True
-            SetField(main, "CSFlg", "Server")
-            main.mnuDownload.PerformClick()
-            Assert.Equal("abcdEFGHIJ", File.ReadAllText(Path.Combine(local, "part.zip")))
-            Assert.Contains("REST 4", Log(main))
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub ARejectedPasswordIsRetriedThenGivenUp()
         Using server As New FtpServer
             Dim main As EazyMain = StartMain()

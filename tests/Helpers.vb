@@ -46,39 +46,40 @@ Public Module Program
     ''' </summary>
     Public ReadOnly Opened As New List(Of Form)
 
-    ''' <summary>
-    ''' Creates and shows the main window as Sub Main does, without the licence gate of its Load,
-    ''' and runs what Load runs behind the gate: the local pane, then the settings of Sessions.xml
-    ''' through the window's own parsers.
-    ''' </summary>
+    ''' <summary>The dialogs that the last start showed, in order.</summary>
+    Public ReadOnly StartDialogs As New List(Of String)
+
+    ''' <summary>Starts the program from the shipped Sessions.xml and no other file.</summary>
     Public Function StartMain() As EazyMain
         ResetStartupFolder()
-        ConnectFlag = False
-        Frmflag = False
-        fileRestart = False
-        SavePath = ""
-        StrFind = ""
-        Dim main As New EazyMain
-        Opened.Add(main)
-        Dim key As Object = GetType(Form).GetField("LoadEvent", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Dim events As ComponentModel.EventHandlerList = CType(GetType(ComponentModel.Component).GetProperty("Events", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(main), ComponentModel.EventHandlerList)
-        events.RemoveHandler(key, events(key))
-        main.Show()
-        BehindGate(main)
-        Return main
+        Return Start()
     End Function
 
-    ''' <summary>What Load runs behind the licence gate.</summary>
-    Public Sub BehindGate(ByVal main As EazyMain)
-        Directory.CreateDirectory(Application.StartupPath & "/SiteExplorer/FTPSites")
-        main.QuickPan.Visible = False
-        main.ClientPan.Visible = False
-        main.ServerPan.Visible = False
-        Invoke(main, "FindAllDrives")
-        Invoke(main, "SetFileIcons", GetSpecialFolder(0))
-        ClientPath = GetSpecialFolder(0)
-        ApplySettings(main)
-    End Sub
+    ''' <summary>
+    ''' Shows a new main window as Sub Main does, so its own Load runs. The licence dialog that
+    ''' Load shows first, and the site manager that it opens last, are closed as their window's
+    ''' close does; no key is made.
+    ''' </summary>
+    Public Function Start() As EazyMain
+        ConnectFlag = False
+        Frmflag = False
+        SavePath = ""
+        StrFind = ""
+        keepAliveCmdsarylist.Clear()
+        StartDialogs.Clear()
+        Dim main As New EazyMain
+        Opened.Add(main)
+        WhenShown(Of Form)(Sub(gate)
+                               StartDialogs.Add(gate.GetType().Name)
+                               WhenShown(Of Form)(Sub(sites)
+                                                      StartDialogs.Add(sites.GetType().Name)
+                                                      sites.Close()
+                                                  End Sub)
+                               gate.Close()
+                           End Sub)
+        main.Show()
+        Return main
+    End Function
 
     ''' <summary>
     ''' The program keeps its files in Application.StartupPath, which under the test runner is the
@@ -90,30 +91,6 @@ Public Module Program
         For Each name As String In New String() {"Up1.xml", "Schedule.xml", "SchTimer.xml"}
             File.Delete(Path.Combine(Application.StartupPath, name))
         Next
-    End Sub
-
-    ''' <summary>Reads Sessions.xml into the window as Load does.</summary>
-    Public Sub ApplySettings(ByVal main As EazyMain)
-        Dim xml As New Xml.XmlDocument
-        xml.Load(Application.StartupPath & "\Sessions.xml")
-        SetField(main, "xmldoc", xml)
-        Dim mode As String = main.BrowserIntegration("TransferMode")
-        typemode = mode.Substring(0, 1)
-        DblClick = mode.Substring(2, 1)
-        Invoke(main, "mnu" & Choose(InStr("AIU", typemode), "Ascii", "Binary", "Auto") & "_Click", main, EventArgs.Empty)
-        Invoke(main, "FileOptionsinfo", main.BrowserIntegration("FileTransferRules"))
-        Invoke(main, "TransferFontcolor", main.BrowserIntegration("TransferFontColor"))
-        Invoke(main, "ReconnectDetails", main.BrowserIntegration("Reconnect"))
-        keepAliveCmdsarylist.Clear()
-        main.KeepALiveinfo(main.BrowserIntegration("KeepAlive"))
-        AddHandler CType(GetField(main, "KeepaliveTimer"), Timers.Timer).Elapsed, AddressOf main.KeepAliveTimerFired
-        main.ConnectionRules(main.BrowserIntegration("ConnectionRules"))
-        main.ProxyRules(main.BrowserIntegration("Proxy"))
-        EnableSchedule = main.BrowserIntegration("Scheduler")
-        main.Titlecolor(main.BrowserIntegration("TitleColor"))
-        Invoke(main, "ListViewDetails", main.BrowserIntegration("List"))
-        Invoke(main, "SoundFiles", main.BrowserIntegration("Sounds"))
-        Invoke(main, "LogTextColor", main.BrowserIntegration("LogColor"))
     End Sub
 
     ''' <summary>Connects the window to the test server through ftpconnect, as a site would.</summary>

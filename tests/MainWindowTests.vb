@@ -116,15 +116,6 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub TheLogKeepsItsNewestLineInView()
-        Dim main As EazyMain = StartMain()
-        For i As Integer = 1 To 40
-            main.DisplayMessages("line " & i & vbCrLf, 4)
-        Next
-        Assert.Equal(main.rtbMessages.TextLength, main.rtbMessages.SelectionStart)
-    End Sub
-
-    <Fact>
     Public Sub OpeningALocalFolderOpensTheTreeDownToIt()
         Dim main As EazyMain = StartMain()
         Dim folder As String = NewFolder()

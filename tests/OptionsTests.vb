@@ -45,10 +45,10 @@ Public Class OptionsTests
         Assert.Equal("I|V", Saved("TransferMode"))
         Assert.True(main.mnuBinary.Checked)
         typemode = "U"
-        ApplySettings(main)
+        Dim again As EazyMain = Start()
         Assert.Equal("I", typemode)
         Assert.Equal("V", DblClick)
-        Assert.True(main.mnuBinary.Checked)
+        Assert.True(again.mnuBinary.Checked)
     End Sub
 
     <Fact>
@@ -211,6 +211,9 @@ Public Class OptionsTests
                                        End Sub)
             Assert.Equal("1|ON|NOOP", Saved("KeepAlive"))
             Connect(main, server)
+            Dim engine As ClsFtp = CType(GetField(main, "_objftp"), ClsFtp)
+            Dim thread As Integer
+            AddHandler engine.DataArrival, Sub(reply, command, state) thread = Threading.Thread.CurrentThread.ManagedThreadId
             Dim until As Date = Now.AddSeconds(4)
             While Now < until And Not main.rtbMessages.Text.Contains("200 I successfully")
                 Application.DoEvents()
@@ -218,6 +221,7 @@ Public Class OptionsTests
             End While
             Assert.Contains("<To Server :>NOOP", main.rtbMessages.Text)
             Assert.Contains("200 I successfully", main.rtbMessages.Text)
+            Assert.Equal(Threading.Thread.CurrentThread.ManagedThreadId, thread)
             main.Disconnect()
         End Using
     End Sub

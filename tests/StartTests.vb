@@ -1,13 +1,17 @@
 Public Class StartTests
 
     <Fact>
-    Public Sub MainWindowStartsBehindTheGateWithLocalPaneAndSettings()
-        Dim main As EazyMain = StartMain()
+    Public Sub LoadShowsTheLicenceGateThenAppliesSessionsXmlAndOpensTheSiteManager()
+        ResetStartupFolder()
+        Dim sessions As String = Application.StartupPath & "/Sessions.xml"
+        File.WriteAllText(sessions, File.ReadAllText(sessions).Replace("<TransferMode>U|T<", "<TransferMode>I|T<").Replace("<KeepAlive>30|", "<KeepAlive>45|"))
+        Dim main As EazyMain = Start()
+        Assert.Equal(New String() {"Keyfrm", "Connectfrm"}, StartDialogs.ToArray())
         Assert.Equal(GetSpecialFolder(0), main.TxtClientPath.Text)
-        Assert.True(Directory.Exists(ClientPath))
         Assert.Equal("Desktop", main.ClientTV.Nodes(0).Text)
-        Assert.True(main.mnuAuto.Checked)
-        Assert.Equal(30, KeepAliveTime)
+        Assert.True(main.mnuBinary.Checked)
+        Assert.Equal("I", typemode)
+        Assert.Equal(45, KeepAliveTime)
     End Sub
 
 End Class
