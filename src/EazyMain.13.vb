@@ -39,8 +39,8 @@ Partial Public Class EazyMain
             xmlnde = listDoc.DocumentElement
             xmlelmnt = listDoc.CreateElement(Path)
             xmlelmnt.InnerText = Listing
-            ' Each call appends a new element. An existing element for the same path is kept, and
-            ' ReadFromXML then finds two matches and returns an empty string.
+            ' One element a path: an element written before for the same path is dropped.
+            If listDoc.GetElementsByTagName(Path).Count > 0 Then xmlnde.RemoveChild(listDoc.GetElementsByTagName(Path).Item(0))
             xmlnde.AppendChild(xmlelmnt)
             listDoc.Save(Application.StartupPath + "\Up1.xml")
         Catch

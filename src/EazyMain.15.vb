@@ -176,6 +176,8 @@ Partial Public Class EazyMain
                 End If
                 RenameFileDlg.ShowDialog()
                 If strMakedir.Length = 0 Then
+                    LblConGif.Visible = False
+                    LblTab.Text = ""
                     Exit Sub
                 End If
                 strNewFileName = strMakedir
@@ -324,6 +326,8 @@ Partial Public Class EazyMain
             KeepaliveTimer.Enabled = False
             objftp.clearbufferdata(226)
             Dim ItemIndex As Integer
+            ' The list is shared with Delete and may still hold a move that failed.
+            MoveFileArylist.Clear()
             For ItemIndex = 0 To lvserverfiles.SelectedItems.Count - 1
                 MoveFileArylist.Add(lvserverfiles.SelectedItems(ItemIndex).Text)
             Next

@@ -430,6 +430,7 @@ Partial Public Class EazyMain
                     mnuSRename.Enabled = False
                     mnuSDelete.Enabled = False
                     mnuSMove.Enabled = False
+                    mnuSCHMOD.Enabled = False
 
                 End If
 

@@ -57,6 +57,50 @@ Public Class FtpTests
     End Sub
 
     <Fact>
+    Public Sub RenameOnTheOverwritePromptDownloadsUnderTheNewNameAndKeepsTheLocalFile()
+        Using server As New FtpServer
+            File.WriteAllText(Path.Combine(server.Root, "r1.txt"), "server")
+            Dim main As EazyMain = StartMain()
+            Dim local As String = NewFolder()
+            File.WriteAllText(Path.Combine(local, "r1.txt"), "local")
+            Invoke(main, "SetFileIcons", local)
+            Connect(main, server)
+            FileOptions = "Rename"
+            rename = "ON"
+            WhenShown(Of Statusfrm)(Sub(prompt)
+                                        WhenShown(Of MakeDirfrm)(Sub(name)
+                                                                     name.TxtFolder.Text = "r1-copy.txt"
+                                                                     Click(name.BtnOk)
+                                                                 End Sub)
+                                        Click(prompt.btnRename)
+                                    End Sub)
+            main.lvserverfiles.Items(0).Selected = True
+            SetField(main, "CSFlg", "Server")
+            main.mnuDownload.PerformClick()
+            Assert.Equal("local", File.ReadAllText(Path.Combine(local, "r1.txt")))
+            Assert.Equal("server", File.ReadAllText(Path.Combine(local, "r1-copy.txt")))
+            main.Disconnect()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnIdleTimeoutsOwn421IsFollowedByAReconnect()
+        Using server As New FtpServer(1)
+            Dim main As EazyMain = StartMain()
+            KeepAliveTime = 3
+            ReconnectTime = 1
+            Connect(main, server)
+            Dim until As Date = Now.AddSeconds(10)
+            While Now < until And Split(Log(main), "230 Login successful").Length < 3
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+            Assert.Contains("421 Control connection timed out", Log(main))
+            Assert.Equal(3, Split(Log(main), "230 Login successful").Length)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ARejectedPasswordIsRetriedThenGivenUp()
         Using server As New FtpServer
             Dim main As EazyMain = StartMain()

@@ -1,7 +1,10 @@
 Imports System.Net.Sockets
 Imports System.Reflection
 
-''' <summary>A pyftpdlib server on 127.0.0.1 over a temporary folder, user "tester"/"secret".</summary>
+''' <summary>
+''' A pyftpdlib server on 127.0.0.1 over a temporary folder, user "tester"/"secret"; it ends a
+''' session that stays quiet for idleTimeout seconds with a 421.
+''' </summary>
 Public Class FtpServer
     Implements IDisposable
 
@@ -9,13 +12,14 @@ Public Class FtpServer
     Public ReadOnly Port As Integer
     Private ReadOnly Server As Process
 
-    Public Sub New()
+    Public Sub New(Optional ByVal idleTimeout As Integer = 300)
         Directory.CreateDirectory(Root)
         Dim probe As New TcpListener(Net.IPAddress.Loopback, 0)
         probe.Start()
         Port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
         probe.Stop()
-        Dim start As New ProcessStartInfo("/usr/bin/python3", "-m pyftpdlib -i 127.0.0.1 -p " & Port & " -w -d " & Root & " -u tester -P secret")
+        Dim options As String = "-i 127.0.0.1 -p " & Port & " -w -d " & Root & " -u tester -P secret"
+        Dim start As New ProcessStartInfo("/usr/bin/python3", "-c ""import sys; from pyftpdlib import handlers, __main__; handlers.FTPHandler.timeout = " & idleTimeout & "; sys.argv[1:] = '" & options & "'.split(); __main__.main()""")
         start.UseShellExecute = False
         start.RedirectStandardError = True
         Server = Process.Start(start)

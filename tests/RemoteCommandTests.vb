@@ -47,6 +47,46 @@ Public Class RemoteCommandTests
     End Sub
 
     <Fact>
+    Public Sub ARenameLeftWithoutANameAndCHMODWithoutASelectionLeaveTheServerToolbarWorking()
+        Using server As New FtpServer
+            File.WriteAllText(Path.Combine(server.Root, "file.txt"), "x")
+            Dim main As EazyMain = StartMain()
+            Connect(main, server)
+            SelectRemote(main, "file.txt")
+            WhenShown(Of MakeDirfrm)(Sub(dialog) Click(dialog.BtnClose))
+            main.mnuSRename.PerformClick()
+            Assert.False(main.LblConGif.Visible)
+            main.lvserverfiles.SelectedItems.Clear()
+            Invoke(main, "ServerMenu_Popup", main.ServerMenu, EventArgs.Empty)
+            Assert.False(main.mnuSCHMOD.Enabled)
+            main.Disconnect()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AFailedMoveIsNotRepeatedWithTheNextMove()
+        Using server As New FtpServer
+            File.WriteAllText(Path.Combine(server.Root, "run.sh"), "x")
+            File.WriteAllText(Path.Combine(server.Root, "a.txt"), "x")
+            Directory.CreateDirectory(Path.Combine(server.Root, "sub"))
+            Dim main As EazyMain = StartMain()
+            Connect(main, server)
+            For Each move As String() In New String()() {New String() {"run.sh", "/nosuch"}, New String() {"a.txt", "/sub"}}
+                Dim target As String = move(1)
+                SelectRemote(main, move(0))
+                WhenShown(Of ChangeDirfrm)(Sub(dialog)
+                                               dialog.TxtChangeDir.Text = target
+                                               Click(dialog.BtnOk)
+                                           End Sub)
+                main.mnuSMove.PerformClick()
+            Next
+            Assert.True(File.Exists(Path.Combine(server.Root, "sub", "a.txt")))
+            Assert.True(File.Exists(Path.Combine(server.Root, "run.sh")))
+            main.Disconnect()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StopAbortsARunningDownload()
         Using server As New FtpServer
             Dim data(20000000) As Byte

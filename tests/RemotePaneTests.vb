@@ -55,8 +55,13 @@ Public Class RemotePaneTests
     End Sub
 
     <Fact>
-    Public Sub ClosingASessionEmptiesTheListingCache()
+    Public Sub TheListingCacheHoldsTheNewestListingOfAFolderUntilDroppedOrClosed()
         Dim main As EazyMain = StartMain()
+        main.WritetoXML("", "/pub")
+        main.WritetoXML("-rw-r--r-- 1 a b 5 Jan 15  2020 child", "/pub")
+        Assert.Equal("-rw-r--r-- 1 a b 5 Jan 15  2020 child", CStr(Invoke(main, "ReadFromXML", "/pub")))
+        main.deleteNode("/pub")
+        Assert.Equal("", CStr(Invoke(main, "ReadFromXML", "/pub")))
         main.WritetoXML("-rw-r--r-- 1 a b 5 Jan 15  2020 old.txt", "/")
         main.Closechanges()
         Assert.Equal("", CStr(Invoke(main, "ReadFromXML", "/")))
