@@ -251,7 +251,7 @@ Partial Public Class EazyMain
 
 
                     Dim p As Process
-                    p = System.Diagnostics.Process.Start("NotePad.exe", viewpath)
+                    p = System.Diagnostics.Process.Start("NotePad.exe", """" & viewpath & """")
                     ' This blocks the form until Notepad closes, so the save question only appears
                     ' after editing ends.
                     p.WaitForExit()

@@ -84,7 +84,8 @@ Partial Public Class EazyMain
 
             If Not StrFind.Length = 0 Then
                 ' FindNextCnt carries over between calls, so Find Next resumes just after the last
-                ' match.
+                ' match. A search that tests no item ends as one that finds nothing.
+                LView.Tag = "F"
                 For iCnt = FindNextCnt To LView.Items.Count - 1
                     LView.HideSelection = False
                     ' When Frmflag is set, only the all-upper and all-lower forms of the search
@@ -676,6 +677,7 @@ Partial Public Class EazyMain
     ''' </summary>
     Private Sub LVClient_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LVClient.DoubleClick
         Const cTrue As Boolean = True
+        Dim folder As String = ClientPath
         Try
             ' A root path such as "C:\" already ends in a backslash, so none is added.
             If ClientPath.EndsWith("\") = cTrue Then
@@ -690,6 +692,8 @@ Partial Public Class EazyMain
                 ExpandClientNodes(ClientTV.Nodes)
                 Exit Sub
             End If
+            ' A file leaves ClientPath on its folder.
+            ClientPath = folder
 
             Select Case DblClick
                 Case "T"

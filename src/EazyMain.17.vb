@@ -575,7 +575,7 @@ Partial Public Class EazyMain
             If str = "E" Then
                 Dim pr As System.Diagnostics.Process = System.Diagnostics.Process.Start(istr)
             Else
-                Dim pr As System.Diagnostics.Process = System.Diagnostics.Process.Start("Notepad.exe", istr)
+                Dim pr As System.Diagnostics.Process = System.Diagnostics.Process.Start("Notepad.exe", """" & istr & """")
             End If
         Catch
             Err.Clear()

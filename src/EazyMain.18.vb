@@ -202,8 +202,14 @@ Partial Public Class EazyMain
 
             End If
 
+            ' Folders and files are listed in name order, as Windows lists them.
+            Dim Folders() As System.IO.DirectoryInfo = ClientDir.GetDirectories
+            Dim Files() As System.IO.FileInfo = ClientDir.GetFiles
+            Array.Sort(Folders, AddressOf CompareNames)
+            Array.Sort(Files, AddressOf CompareNames)
+
             'Load Directories
-            For Each ClientFoldr As System.IO.DirectoryInfo In ClientDir.GetDirectories
+            For Each ClientFoldr As System.IO.DirectoryInfo In Folders
                 If GlobalMod.AssIcons = False Then
 
                     ClientItem = LVClient.Items.Add(ClientFoldr.Name, 9)
@@ -222,7 +228,7 @@ Partial Public Class EazyMain
             Next
 
             'Load Files
-            For Each ClientFl As System.IO.FileInfo In ClientDir.GetFiles
+            For Each ClientFl As System.IO.FileInfo In Files
                 If GlobalMod.AssIcons = False Then
                     ClientItem = LVClient.Items.Add(ClientFl.Name, 8)
                 Else
@@ -252,6 +258,10 @@ Partial Public Class EazyMain
             End If
         End Try
     End Sub
+
+    Private Function CompareNames(ByVal First As System.IO.FileSystemInfo, ByVal Second As System.IO.FileSystemInfo) As Integer
+        Return String.Compare(First.Name, Second.Name, True)
+    End Function
 
 #End Region
 

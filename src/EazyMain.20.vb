@@ -207,7 +207,7 @@ Partial Public Class EazyMain
 
     ''' <summary>Opens the client tree down to the folder in ClientPath.</summary>
     Private Sub ExpandClientNodes(ByVal Nodes As TreeNodeCollection)
-        Dim target As String = ClientPath.Replace("\", "/").TrimEnd("/"c)
+        Dim target As String = ClientPath.Replace("\", "/").Replace("//", "/").TrimEnd("/"c)
         For Each node As TreeNode In Nodes
             Dim path As String = ""
             If Not node.Parent Is Nothing Then path = node.FullPath.Substring(8).Replace("\", "/").Replace("//", "/").TrimEnd("/"c)

@@ -38,6 +38,33 @@ Public Class DialogTests
     End Sub
 
     <Fact>
+    Public Sub AFindAfterAHitOnTheLastRowSaysNoResultAndStartsAgain()
+        Dim main As EazyMain = StartMain()
+        Dim folder As String = NewFolder()
+        For Each name As String In New String() {"alpha.txt", "zeta.txt"}
+            File.WriteAllText(Path.Combine(folder, name), "x")
+        Next
+        Invoke(main, "SetFileIcons", folder)
+        SetField(main, "CSFlg", "Client")
+        Dim noResult As Boolean
+        For Each search As Integer In New Integer() {1, 2, 3}
+            Dim last As Integer = search
+            main.LVClient.SelectedItems.Clear()
+            WhenShown(Of Findfrm)(Sub(dialog)
+                                      dialog.TxtFind.Text = "zeta"
+                                      If last = 2 Then WhenShown(Of Form)(Sub(message)
+                                                                               noResult = True
+                                                                               message.DialogResult = DialogResult.OK
+                                                                           End Sub)
+                                      Click(dialog.BtnOk)
+                                  End Sub)
+            main.mnuFind.PerformClick()
+        Next
+        Assert.True(noResult)
+        Assert.Equal("zeta.txt", Selected(main.LVClient))
+    End Sub
+
+    <Fact>
     Public Sub TheServerPaneFindButtonSelectsAMatchingRemoteFile()
         Dim main As EazyMain = StartMain()
         Invoke(main, "GetFileList", "-rw-r--r-- 1 a b 5 Jan 15  2020 index.htm" & vbLf & "-rw-r--r-- 1 a b 5 Jan 15  2020 logo.gif" & vbLf)

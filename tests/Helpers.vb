@@ -71,6 +71,10 @@ Public Module Program
         StrFind = ""
         keepAliveCmdsarylist.Clear()
         StartDialogs.Clear()
+        ' The windows of earlier tests are closed, so that their timers stay out of this one.
+        For Each earlier As EazyMain In Opened.OfType(Of EazyMain)().ToArray()
+            If Not earlier.IsDisposed Then earlier.Close()
+        Next
         Dim main As New EazyMain
         Opened.Add(main)
         WhenShown(Of Form)(Sub(gate)

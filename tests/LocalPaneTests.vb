@@ -88,7 +88,7 @@ Public Class LocalPaneTests
     Public Sub ViewOpensALocalTextFileInTheNotepadStandIn()
         Dim main As EazyMain = StartMain()
         Dim folder As String = NewFolder()
-        File.WriteAllText(Path.Combine(folder, "view.txt"), "text")
+        File.WriteAllText(Path.Combine(folder, "my notes.txt"), "text")
         Invoke(main, "SetFileIcons", folder)
         main.LVClient.Items(0).Selected = True
         main.mnuCView.PerformClick()
@@ -99,16 +99,33 @@ Public Class LocalPaneTests
             Threading.Thread.Sleep(100)
         Next
         Assert.NotEmpty(viewers)
+        Assert.Contains("\my notes.txt" & ControlChars.NullChar, File.ReadAllText("/proc/" & viewers(0) & "/cmdline"))
         Process.GetProcessById(viewers(0)).Kill()
+    End Sub
+
+    <Fact>
+    Public Sub TheNameColumnSortsFoldersAndFilesByName()
+        Dim main As EazyMain = StartMain()
+        Dim folder As String = NewFolder()
+        For Each name As String In New String() {"m", "B", "x", "c", "a", "k", "Q", "e"}
+            File.WriteAllText(Path.Combine(folder, name & ".txt"), "x")
+            Directory.CreateDirectory(Path.Combine(folder, name & "-dir"))
+        Next
+        Invoke(main, "SetFileIcons", folder)
+        Invoke(main, "LVClient_ColumnClick", main.LVClient, New ColumnClickEventArgs(0))
+        For Each image As Integer In New Integer() {8, 9}
+            Dim listed As String() = main.LVClient.Items.Cast(Of ListViewItem)().Where(Function(i) i.ImageIndex = image).Select(Function(i) i.Text).ToArray()
+            Assert.Equal(listed.OrderBy(Function(n) n, StringComparer.OrdinalIgnoreCase).ToArray(), listed)
+        Next
     End Sub
 
     <Fact>
     Public Sub ViewingARemoteFileShowsItThenDropsTheCopy()
         Using server As New FtpServer
-            File.WriteAllText(Path.Combine(server.Root, "remote.txt"), "remote text")
+            File.WriteAllText(Path.Combine(server.Root, "remote notes.txt"), "remote text")
             Dim main As EazyMain = StartMain()
             Connect(main, server)
-            Dim copy As String = Path.Combine(Path.GetTempPath(), "remote.txt")
+            Dim copy As String = Path.Combine(Path.GetTempPath(), "remote notes.txt")
             Dim viewed As String = Nothing
             Dim closer As New Threading.Thread(Sub()
                                                    For tries As Integer = 1 To 100

@@ -116,13 +116,18 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub OpeningALocalFolderOpensTheTreeDownToIt()
+    Public Sub OpeningALocalFolderAfterAFileOpensTheTreeDownToIt()
         Dim main As EazyMain = StartMain()
         Dim folder As String = NewFolder()
         Directory.CreateDirectory(Path.Combine(folder, "inner"))
-        Invoke(main, "SetFileIcons", folder)
-        main.LVClient.Items(0).Selected = True
-        Invoke(main, "LVClient_DoubleClick", main, EventArgs.Empty)
+        File.WriteAllText(Path.Combine(folder, "notes.txt"), "x")
+        Invoke(main, "SetFileIcons", folder & "/")
+        For Each name As String In New String() {"notes.txt", "inner"}
+            main.LVClient.SelectedItems.Clear()
+            main.LVClient.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = name).Selected = True
+            Invoke(main, "LVClient_DoubleClick", main, EventArgs.Empty)
+        Next
+        Assert.Equal(folder & "/\inner", ClientPath)
         Assert.Equal("inner", main.ClientTV.SelectedNode.Text)
         Assert.Equal(folder & "/inner", main.ClientTV.SelectedNode.FullPath.Substring(8).Replace("\", "/").Replace("//", "/"))
     End Sub
