@@ -476,6 +476,9 @@ Public Class Connectfrm
     Private Sub mnuEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit.Click
         BtnEdit_Click(sender, e)
     End Sub
+    Private Sub mnuConnect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuConnect.Click
+        BtnConnect_Click(sender, e)
+    End Sub
     Private Sub BtnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnExit.Click
         GlobalMod.Frmflag = False
         Me.Close()
@@ -569,7 +572,7 @@ Public Class Connectfrm
             Wf.TV.Tag = TV.SelectedNode.FullPath
             Wf.ChkConnect.Checked = False
             Wf.ShowDialog()
-            If GlobalMod.Frmflag = Exists Then
+            If GlobalMod.Frmflag = Exists And Wf.ChkSave.Checked = Exists Then
                 TV.SelectedNode.Nodes.Add(StrSiteName).ImageIndex = 2
                 TV.SelectedNode.LastNode.SelectedImageIndex = 2
                 TV.SelectedNode.Expand()

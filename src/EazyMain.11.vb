@@ -193,6 +193,7 @@ Partial Public Class EazyMain
                                         Call ftpconnect()
                                     Else
                                         intConRetry = 0
+                                        mnuConnectURL.Checked = False
                                         Disconnect()
                                     End If
                             End Select

@@ -807,6 +807,8 @@ Partial Public Class EazyMain
 
         Dim objSessionForm As New Sessionfrm
         objSessionForm.ShowDialog()
+        ' The dialog writes Sessions.xml through its own document; this window reads it anew.
+        xmldoc.Load(Application.StartupPath + "\Sessions.xml")
 
         ' The string format is "A,R,G,B|A,R,G,B". The first group comes from the TBCclr values and
         ' the second from the TFCclr values, for example "255,0,0,128|255,255,255,255".

@@ -384,8 +384,7 @@ Partial Public Class EazyMain
     End Function
 
     Private Sub mniIRegister_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuIRegister.Click
-        Dim wiz As New Wizardfrm
-        wiz.ShowDialog()
+        mnuRegister_Click(sender, e)
     End Sub
 
     Private Sub mnuIExecute_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuIExecute.Click
@@ -403,7 +402,7 @@ Partial Public Class EazyMain
     Private Sub mnuIStatus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuIStatus.Click
         Dim StatusifForm As New Statusfrm
         StatusifForm.StartPosition = FormStartPosition.CenterScreen
-        StatusPan.BringToFront() 'IF THE STATUS BAR IS INVISIBLE, IT WILL BE DISPLAYED BY bringing it to the front
+        StatusifForm.StatusPan.BringToFront() 'THE DIALOG'S STATUS PANEL IS BROUGHT TO THE FRONT, OVER ITS OTHER PANELS
         StatusifForm.Show() ' HERE STATUS INFORMATION FOR THE CURRENT TRANSFERRING FILE IS DISPLAYED BY USING A SEPERATE FORM THAT IS LOADED
 
     End Sub

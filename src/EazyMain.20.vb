@@ -143,11 +143,15 @@ Partial Public Class EazyMain
         If GlobalMod.Frmflag = True Then ConnectChosenSite()
     End Sub
 
-    ''' <summary>Closes a live session and connects to the site that a dialog chose.</summary>
+    ''' <summary>
+    ''' Closes a live session and connects to the site that a dialog chose; the local pane opens
+    ''' the site's Local Path when it has one.
+    ''' </summary>
     Private Sub ConnectChosenSite()
         Disconnect()
         GlobalMod.Frmflag = False
         ConnectMode = "Normal"
+        If strLocalPath <> "" Then SetFileIcons(strLocalPath)
         ftpconnect()
     End Sub
 

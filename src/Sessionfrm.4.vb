@@ -335,13 +335,14 @@ Partial Public Class Sessionfrm
 
     Private Sub GetReconnectDetails()
         Try
-            ' The reconnect time is shown whether the checkbox is on or off.
+            ' The reconnect time is shown whether the checkbox is on or off. It is filled first,
+            ' because ticking the checkbox saves the time shown.
             If RecTimeCheckstatus = "ON" Then
+                UDTime.Text = ReconnectTime
                 chkTime.Checked = True
-                UDTime.Text = ReconnectTime
             Else
-                chkTime.Checked = False
                 UDTime.Text = ReconnectTime
+                chkTime.Checked = False
             End If
         Catch
             Err.Clear()

@@ -88,6 +88,8 @@ Public Class Wizardfrm
                 intPort = Me.TxtPort.Value
                 strUser = TxtUser.Text
                 strPwd = TxtPass.Text
+                strServerPath = TxtServer.Text
+                strLocalPath = TxtLocal.Text
                 If Me.RdNormal.Checked = True Then
                     StrLoginType = "Normal"
                 Else
@@ -150,7 +152,6 @@ Public Class Wizardfrm
                     strPwd = TxtPass.Text
                     intPort = CInt(Me.TxtPort.Value)
                     strServerPath = TxtServer.Text
-                    ClientPath = TxtLocal.Text
                 End If
                 Application.DoEvents()
                 If txtFolder.Visible = Not True Then

@@ -113,6 +113,29 @@ Public Class FtpTests
     End Sub
 
     <Fact>
+    Public Sub ARejectedURLLoginEndsURLModeForTheNextConnect()
+        Using server As New FtpServer
+            Dim main As EazyMain = StartMain()
+            ConRetry = 0
+            main.mnuConnectURL.Checked = True
+            WhenShown(Of MakeDirfrm)(Sub(user)
+                                         WhenShown(Of MakeDirfrm)(Sub(password)
+                                                                      password.TxtFolder.Text = "wrong"
+                                                                      Click(password.BtnOk)
+                                                                  End Sub)
+                                         user.TxtFolder.Text = "tester"
+                                         Click(user.BtnOk)
+                                     End Sub)
+            Connect(main, server)
+            Assert.Contains("USER tester@127.0.0.1", Log(main))
+            Assert.False(main.mnuConnectURL.Checked)
+            Connect(main, server)
+            Assert.True(ConnectFlag)
+            main.Disconnect()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnUnreachableServerIsRetriedThenReported()
         Dim main As EazyMain = StartMain()
         Dim closed As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)

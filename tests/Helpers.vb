@@ -69,6 +69,11 @@ Public Module Program
         Frmflag = False
         SavePath = ""
         StrFind = ""
+        strLocalPath = ""
+        For Each watch As Timer In Watches
+            watch.Stop()
+        Next
+        Watches.Clear()
         keepAliveCmdsarylist.Clear()
         StartDialogs.Clear()
         ' The windows of earlier tests are closed, so that their timers stay out of this one.
@@ -114,12 +119,16 @@ Public Module Program
         main.ftpconnect()
     End Sub
 
+    ''' <summary>The watches of WhenShown; a start ends those that saw no dialog.</summary>
+    Private ReadOnly Watches As New List(Of Timer)
+
     ''' <summary>
     ''' Runs action on the next form of type T that is shown (a modal dialog opened by the code
     ''' under test), from a timer on the test's own thread, which the dialog's loop keeps running.
     ''' </summary>
     Public Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
         Dim poll As New Timer
+        Watches.Add(poll)
         poll.Interval = 50
         AddHandler poll.Tick, Sub()
                                   For Each open As Form In Application.OpenForms

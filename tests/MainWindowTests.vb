@@ -7,27 +7,56 @@ Public Class MainWindowTests
         GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main.TB, New Object() {New ToolBarButtonClickEventArgs(button)})
     End Sub
 
-    Private Shared Sub ChooseSite(ByVal sites As Connectfrm, ByVal server As FtpServer)
-        sites.LblSiteName.Text = "local"
-        sites.LblHostAddress.Text = "127.0.0.1"
-        sites.LblUserName.Text = "tester"
-        sites.LblPwdDup.Text = "secret"
-        sites.LblPort.Text = CStr(server.Port)
-        sites.LblServerPath.Text = ""
-        Click(sites.BtnConnect)
-    End Sub
-
     <Fact>
-    Public Sub FileConnectOpensTheSiteManagerAndConnectsToTheChosenSite()
+    Public Sub FileConnectOpensTheSiteManagerWhoseConnectMenuConnectsToTheChosenSiteAndItsLocalPath()
         Using server As New FtpServer
             File.WriteAllText(Path.Combine(server.Root, "site.txt"), "x")
+            Dim local As String = NewFolder()
+            File.WriteAllText(Path.Combine(local, "here.txt"), "x")
             Dim main As EazyMain = StartMain()
-            WhenShown(Of Connectfrm)(Sub(sites) ChooseSite(sites, server))
+            WhenShown(Of Connectfrm)(Sub(sites)
+                                         sites.LblSiteName.Text = "local"
+                                         sites.LblHostAddress.Text = "127.0.0.1"
+                                         sites.LblUserName.Text = "tester"
+                                         sites.LblPwdDup.Text = "secret"
+                                         sites.LblPort.Text = CStr(server.Port)
+                                         sites.LblLocalPath.Text = local
+                                         sites.LblServerPath.Text = ""
+                                         sites.mnuConnect.PerformClick()
+                                         sites.Close()
+                                     End Sub)
             main.mnuConnect.PerformClick()
             Assert.True(ConnectFlag)
             Assert.Equal(New String() {"site.txt"}, Names(main.lvserverfiles))
+            Assert.Equal(local, main.TxtClientPath.Text)
+            Assert.Equal(New String() {"here.txt"}, Names(main.LVClient))
             main.Disconnect()
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheTrayMenusStatusAndRegisterOpenWhatTheMainMenusOpen()
+        Dim main As EazyMain = StartMain()
+        main.mnuIStatus.PerformClick()
+        Dim status As Statusfrm = Application.OpenForms.OfType(Of Statusfrm)().Last()
+        Opened.Add(status)
+        Assert.Equal(0, status.Controls.GetChildIndex(status.StatusPan))
+        status.Close()
+        Dim outcomes As New List(Of String)
+        For Each register As MenuItem In New MenuItem() {main.mnuIRegister, main.mnuRegister}
+            Dim shown As String = ""
+            WhenShown(Of Form)(Sub(dialog)
+                                   shown = dialog.GetType().Name
+                                   dialog.Close()
+                               End Sub)
+            Try
+                register.PerformClick()
+            Catch ex As Exception
+                shown &= ex.GetType().Name
+            End Try
+            outcomes.Add(shown)
+        Next
+        Assert.Equal(outcomes(1), outcomes(0))
     End Sub
 
     <Fact>
@@ -85,6 +114,49 @@ Public Class MainWindowTests
             Assert.True(ConnectFlag)
             main.Disconnect()
             File.Delete(Application.StartupPath & "/SiteExplorer/FTPSites/wizsite")
+        End Using
+    End Sub
+
+    Private Shared Sub RunWizardUnsaved(ByVal wizard As Wizardfrm, ByVal server As FtpServer, ByVal local As String)
+        wizard.TxtSiteName.Text = "unsaved"
+        Click(wizard.BtnNext)
+        wizard.TxtSvrAddress.Text = "127.0.0.1"
+        wizard.TxtPort.Value = server.Port
+        Click(wizard.BtnNext)
+        wizard.TxtUser.Text = "tester"
+        wizard.TxtPass.Text = "secret"
+        wizard.TxtServer.Text = "/pub"
+        wizard.TxtLocal.Text = local
+        Click(wizard.BtnNext)
+        wizard.ChkConnect.Checked = True
+        wizard.ChkSave.Checked = False
+        Click(wizard.BtnNext)
+    End Sub
+
+    <Fact>
+    Public Sub AnUnsavedWizardSiteConnectsToItsOwnFoldersAndTheSiteManagerListsNoSiteForIt()
+        Using server As New FtpServer
+            Directory.CreateDirectory(Path.Combine(server.Root, "pub"))
+            Directory.CreateDirectory(Path.Combine(server.Root, "docs"))
+            Dim local As String = NewFolder()
+            Dim main As EazyMain = StartMain()
+            strServerPath = "/docs"
+            WhenShown(Of Wizardfrm)(Sub(wizard) RunWizardUnsaved(wizard, server, local))
+            main.mnuCWizard.PerformClick()
+            Assert.Equal("/pub", main.TxtServerpath.Text)
+            Assert.Equal(local, main.TxtClientPath.Text)
+            Dim added As Integer = -1
+            WhenShown(Of Connectfrm)(Sub(sites)
+                                         sites.TV.SelectedNode = sites.TV.Nodes(0).Nodes(0)
+                                         Dim before As Integer = sites.TV.SelectedNode.Nodes.Count
+                                         WhenShown(Of Wizardfrm)(Sub(wizard) RunWizardUnsaved(wizard, server, local))
+                                         Click(sites.btnWizard)
+                                         added = sites.TV.SelectedNode.Nodes.Count - before
+                                         sites.Close()
+                                     End Sub)
+            main.mnuConnect.PerformClick()
+            Assert.Equal(0, added)
+            main.Disconnect()
         End Using
     End Sub
 

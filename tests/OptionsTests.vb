@@ -60,6 +60,13 @@ Public Class OptionsTests
                                  Click(dialog.btnLogOK)
                              End Sub)
         Assert.Equal("/tmp/logs|ON", Saved("Log"))
+        Dim logs As String = NewFolder()
+        Options(main, "Log", Sub(dialog)
+                                 dialog.txtLogSave.Text = logs
+                                 Click(dialog.btnLogOK)
+                             End Sub)
+        main.mnuSaveLog.PerformClick()
+        Assert.Single(Directory.GetFiles(logs, "*.log"))
     End Sub
 
     <Fact>
@@ -159,6 +166,8 @@ Public Class OptionsTests
     <Fact>
     Public Sub ReconnectOffStopsTheReconnectAfterA421()
         Dim main As EazyMain = StartMain()
+        Options(main, "ReConnect", Sub(dialog) Assert.Equal("30", dialog.UDTime.Text))
+        Assert.Equal("30|ON", Saved("Reconnect"))
         Options(main, "ReConnect", Sub(dialog)
                                        dialog.UDTime.Text = "45"
                                        dialog.chkTime.Checked = False
