@@ -321,6 +321,9 @@ Public Class Connectfrm
                 MessageBox.Show("Sitename " + LblSiteName.Text + " is already exist give some other name", "Site Information", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
+            ' A folder not yet opened lists its sites when it opens, so it opens before the new one is
+            ' written and is added below.
+            TV.SelectedNode.Expand()
             'File is new create now
             FileOpen(1, Application.StartupPath & "\" & TV.SelectedNode.FullPath & "\" & LblSiteName.Text, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
             ' First Frame the String

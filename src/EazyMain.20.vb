@@ -145,13 +145,13 @@ Partial Public Class EazyMain
 
     ''' <summary>
     ''' Closes a live session and connects to the site that a dialog chose; the local pane opens
-    ''' the site's Local Path when it has one.
+    ''' the site's Local Path when it has one (a site file stores "Null" for none).
     ''' </summary>
     Private Sub ConnectChosenSite()
         Disconnect()
         GlobalMod.Frmflag = False
         ConnectMode = "Normal"
-        If strLocalPath <> "" Then SetFileIcons(strLocalPath)
+        If strLocalPath <> "" And strLocalPath <> "Null" Then SetFileIcons(strLocalPath)
         ftpconnect()
     End Sub
 

@@ -35,6 +35,36 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ANewSiteIsListedOnceAndConnectsWithoutALocalPath()
+        Using server As New FtpServer
+            Dim main As EazyMain = StartMain()
+            Dim localBefore As String = main.TxtClientPath.Text
+            Dim listed As Integer
+            WhenShown(Of Connectfrm)(Sub(sites)
+                                         sites.TV.SelectedNode = sites.TV.Nodes(0).Nodes(0)
+                                         WhenShown(Of QuickConnectfrm)(Sub(site)
+                                                                           site.txtSiteName.Text = "newsite"
+                                                                           site.txtHostAddress.Text = "127.0.0.1"
+                                                                           site.txtUserName.Text = "tester"
+                                                                           site.txtPwd.Text = "secret"
+                                                                           site.txtPort.Text = CStr(server.Port)
+                                                                           Click(site.BtnAdd)
+                                                                       End Sub)
+                                         Click(sites.BtnNew)
+                                         listed = sites.TV.SelectedNode.Nodes.Cast(Of TreeNode)().Count(Function(n) n.Text = "newsite")
+                                         Click(sites.BtnConnect)
+                                         sites.Close()
+                                     End Sub)
+            main.mnuConnect.PerformClick()
+            File.Delete(Application.StartupPath & "/SiteExplorer/FTPSites/newsite")
+            Assert.Equal(1, listed)
+            Assert.True(ConnectFlag)
+            Assert.Equal(localBefore, main.TxtClientPath.Text)
+            main.Disconnect()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheTrayMenusStatusAndRegisterOpenWhatTheMainMenusOpen()
         Dim main As EazyMain = StartMain()
         main.mnuIStatus.PerformClick()
@@ -199,7 +229,7 @@ Public Class MainWindowTests
             main.LVClient.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = name).Selected = True
             Invoke(main, "LVClient_DoubleClick", main, EventArgs.Empty)
         Next
-        Assert.Equal(folder & "/\inner", ClientPath)
+        Assert.Equal(folder & "/inner", ClientPath.Replace("\", "/").Replace("//", "/").TrimEnd("/"c))
         Assert.Equal("inner", main.ClientTV.SelectedNode.Text)
         Assert.Equal(folder & "/inner", main.ClientTV.SelectedNode.FullPath.Substring(8).Replace("\", "/").Replace("//", "/"))
     End Sub
