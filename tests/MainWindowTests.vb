@@ -122,33 +122,8 @@ Public Class MainWindowTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub TheWizardMakesASiteAndConnects()
-        Using server As New FtpServer
-            Dim main As EazyMain = StartMain()
-            WhenShown(Of Wizardfrm)(Sub(wizard)
-                                        wizard.TxtSiteName.Text = "wizsite"
-                                        Click(wizard.BtnNext)
-                                        wizard.TxtSvrAddress.Text = "127.0.0.1"
-                                        wizard.TxtPort.Value = server.Port
-                                        Click(wizard.BtnNext)
-                                        wizard.TxtUser.Text = "tester"
-                                        wizard.TxtPass.Text = "secret"
-                                        Click(wizard.BtnNext)
-                                        wizard.ChkConnect.Checked = True
-                                        wizard.ChkSave.Checked = True
-                                        Click(wizard.BtnNext)
-                                    End Sub)
-            main.mnuCWizard.PerformClick()
-            Assert.True(File.Exists(Application.StartupPath & "/SiteExplorer/FTPSites/wizsite"))
-            Assert.True(ConnectFlag)
-            main.Disconnect()
-            File.Delete(Application.StartupPath & "/SiteExplorer/FTPSites/wizsite")
-        End Using
-    End Sub
-
-    Private Shared Sub RunWizardUnsaved(ByVal wizard As Wizardfrm, ByVal server As FtpServer, ByVal local As String)
-        wizard.TxtSiteName.Text = "unsaved"
+    Private Shared Sub RunWizard(ByVal wizard As Wizardfrm, ByVal server As FtpServer, ByVal local As String, ByVal save As Boolean)
+        wizard.TxtSiteName.Text = "wizsite"
         Click(wizard.BtnNext)
         wizard.TxtSvrAddress.Text = "127.0.0.1"
         wizard.TxtPort.Value = server.Port
@@ -159,8 +134,22 @@ Public Class MainWindowTests
         wizard.TxtLocal.Text = local
         Click(wizard.BtnNext)
         wizard.ChkConnect.Checked = True
-        wizard.ChkSave.Checked = False
+        wizard.ChkSave.Checked = save
         Click(wizard.BtnNext)
+    End Sub
+
+    <Fact>
+    Public Sub TheWizardMakesASiteAndConnects()
+        Using server As New FtpServer
+            Directory.CreateDirectory(Path.Combine(server.Root, "pub"))
+            Dim main As EazyMain = StartMain()
+            WhenShown(Of Wizardfrm)(Sub(wizard) RunWizard(wizard, server, "", True))
+            main.mnuCWizard.PerformClick()
+            Assert.True(File.Exists(Application.StartupPath & "/SiteExplorer/FTPSites/wizsite"))
+            Assert.True(ConnectFlag)
+            main.Disconnect()
+            File.Delete(Application.StartupPath & "/SiteExplorer/FTPSites/wizsite")
+        End Using
     End Sub
 
     <Fact>
@@ -171,7 +160,7 @@ Public Class MainWindowTests
             Dim local As String = NewFolder()
             Dim main As EazyMain = StartMain()
             strServerPath = "/docs"
-            WhenShown(Of Wizardfrm)(Sub(wizard) RunWizardUnsaved(wizard, server, local))
+            WhenShown(Of Wizardfrm)(Sub(wizard) RunWizard(wizard, server, local, False))
             main.mnuCWizard.PerformClick()
             Assert.Equal("/pub", main.TxtServerpath.Text)
             Assert.Equal(local, main.TxtClientPath.Text)
@@ -179,7 +168,7 @@ Public Class MainWindowTests
             WhenShown(Of Connectfrm)(Sub(sites)
                                          sites.TV.SelectedNode = sites.TV.Nodes(0).Nodes(0)
                                          Dim before As Integer = sites.TV.SelectedNode.Nodes.Count
-                                         WhenShown(Of Wizardfrm)(Sub(wizard) RunWizardUnsaved(wizard, server, local))
+                                         WhenShown(Of Wizardfrm)(Sub(wizard) RunWizard(wizard, server, local, False))
                                          Click(sites.btnWizard)
                                          added = sites.TV.SelectedNode.Nodes.Count - before
                                          sites.Close()
