@@ -96,15 +96,7 @@ Public Class ClsFtp
             If Not ReceiveData(buffer, Tag) Then Exit Sub
             Listing = Encoding.UTF8.GetString(buffer.ToArray())
         End If
-        Dim reply As String
-        Try
-            reply = ReadReply()
-        Catch
-            Err.Clear()
-            CloseControlConnection()
-            Exit Sub
-        End Try
-        RaiseReply(reply, Tag)
+        RaiseNextReply(Tag)
     End Sub
 
     ''' <summary>
@@ -145,7 +137,6 @@ Public Class ClsFtp
 
     ''' <summary>Sends a local file over the data connection, then raises the STOR reply.</summary>
     Public Sub UploadData(ByVal LocalPath As String)
-        Dim reply As String
         Dim connection As TcpClient = DataClient
         Dim local As FileStream
         Dim chunk(32767) As Byte
@@ -166,14 +157,7 @@ Public Class ClsFtp
         If Not local Is Nothing Then local.Close()
         If Not DataClient Is connection Or connection Is Nothing Then Exit Sub
         CloseDataConnection()
-        Try
-            reply = ReadReply()
-        Catch
-            Err.Clear()
-            CloseControlConnection()
-            Exit Sub
-        End Try
-        RaiseReply(reply, "STOR")
+        RaiseNextReply("STOR")
     End Sub
 
     ''' <summary>
@@ -224,6 +208,19 @@ Public Class ClsFtp
 
     Private Sub RaiseReply(ByVal Reply As String, ByVal Tag As String)
         RaiseEvent DataArrival(Reply, Tag, State)
+    End Sub
+
+    ''' <summary>Reads the next reply and raises it; a lost connection is closed instead.</summary>
+    Private Sub RaiseNextReply(ByVal Tag As String)
+        Dim reply As String
+        Try
+            reply = ReadReply()
+        Catch
+            Err.Clear()
+            CloseControlConnection()
+            Exit Sub
+        End Try
+        RaiseReply(reply, Tag)
     End Sub
 
     ''' <summary>
