@@ -451,6 +451,8 @@ Partial Public Class EazyMain
 
         Try
 
+            ' Each line goes in at the end of the log, whatever the user has selected there.
+            rtbMessages.Select(rtbMessages.TextLength, 0)
             Dim LogTxt As String
             If colorCode = 1 Then
                 ' Setting SelectionColor before SelectedText colours only the inserted text.

@@ -614,6 +614,7 @@ Partial Public Class EazyMain
             Case 6
                 FindDlg = New Findfrm
                 FindDlg.ShowDialog()
+                FindNextCnt = 0
                 ClientFindText(lvserverfiles)
             Case 7
                 ClientFilterFiles(lvserverfiles)
@@ -635,6 +636,7 @@ Partial Public Class EazyMain
             Case 6
                 FindDlg = New Findfrm
                 FindDlg.ShowDialog()
+                FindNextCnt = 0
                 ClientFindText(LVClient)
             Case 7
                 ClientFilterFiles(LVClient)

@@ -88,11 +88,9 @@ Partial Public Class EazyMain
                 LView.Tag = "F"
                 For iCnt = FindNextCnt To LView.Items.Count - 1
                     LView.HideSelection = False
-                    ' When Frmflag is set, only the all-upper and all-lower forms of the search
-                    ' text are tried, so a mixed-case name such as "ReadMe" matches neither
-                    ' "readme" nor "README".
+                    ' When Frmflag is set, case is ignored, so "re" finds "ReadMe.TXT".
                     If Frmflag = True Then
-                        If LView.Items(iCnt).Text.StartsWith(StrFind.ToUpper) = True Or LView.Items(iCnt).Text.StartsWith(StrFind.ToLower) = True Then
+                        If LView.Items(iCnt).Text.ToUpper.StartsWith(StrFind.ToUpper) = True Then
                             LView.Items(iCnt).Selected = True
                             LView.Tag = "T"
                             FindNextCnt = iCnt + 1
@@ -171,6 +169,8 @@ Partial Public Class EazyMain
     Private Sub mnuFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFind.Click
         Dim objFindFrm As New Findfrm
         objFindFrm.ShowDialog()
+        ' A new Find searches from the top; Find Next goes on after the last hit.
+        FindNextCnt = 0
         If CSFlg = "Client" Then
             '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             '''' This function is searching for the items in the listview according to the

@@ -209,6 +209,11 @@ Partial Public Class EazyMain
         CType(sender, Control).Parent.Visible = False
     End Sub
 
+    Private Sub rtbMessages_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbMessages.TextChanged
+        rtbMessages.SelectionStart = rtbMessages.TextLength
+        rtbMessages.ScrollToCaret()
+    End Sub
+
     ''' <summary>Opens the client tree down to the folder in ClientPath.</summary>
     Private Sub ExpandClientNodes(ByVal Nodes As TreeNodeCollection)
         Dim target As String = ClientPath.Replace("\", "/").Replace("//", "/").TrimEnd("/"c)

@@ -97,12 +97,6 @@ Partial Public Class EazyMain
         QuickPan.Visible = False
         ClientPan.Visible = False
         ServerPan.Visible = False
-        FindAllDrives()
-        ' The special folder is shown only when FindAllDrives leaves the client list empty.
-        If LVClient.Items.Count <= 0 Then
-            SetFileIcons(GlobalMod.GetSpecialFolder(0))
-            ClientPath = GlobalMod.GetSpecialFolder(0)
-        End If
 
         xmldoc.Load(Application.StartupPath + "\Sessions.xml")
         ' Character 0 of the value is the transfer mode and character 2 is the double-click flag;
@@ -134,6 +128,13 @@ Partial Public Class EazyMain
         AddHandler KeepaliveTimer.Elapsed, New System.Timers.ElapsedEventHandler(AddressOf KeepAliveTimerFired)
         KeepaliveTimer.SynchronizingObject = Me
         ConnectionRules(BrowserIntegration("ConnectionRules"))
+        ' The start folder is listed once ConnectionRules has read the associated icons setting.
+        FindAllDrives()
+        ' The special folder is shown only when FindAllDrives leaves the client list empty.
+        If LVClient.Items.Count <= 0 Then
+            SetFileIcons(GlobalMod.GetSpecialFolder(0))
+            ClientPath = GlobalMod.GetSpecialFolder(0)
+        End If
         ProxyRules(BrowserIntegration("Proxy"))
         GlobalMod.EnableSchedule = BrowserIntegration("Scheduler")
         Titlecolor(BrowserIntegration("TitleColor"))

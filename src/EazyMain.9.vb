@@ -125,13 +125,10 @@ Partial Public Class EazyMain
         Application.DoEvents()
         Try
             objftp.clearbufferdata(226)
-            If ConnectFlag = close Then
+            ' A command is sent only while connected and with KeepAlive "ON".
+            If ConnectFlag = close And KeepAlive = "ON" Then
                 Dim keepalivecmd As String = keepAliveCmdsarylist(c) + vbCrLf
-                ' Only the echo to the message log depends on KeepAlive being "ON"; the command is
-                ' sent whenever ConnectFlag is True.
-                If KeepAlive = "ON" Then
-                    DisplayMessages(keepalivecmd, 2)
-                End If
+                DisplayMessages(keepalivecmd, 2)
                 objftp.ChangeMode("isOptionCommands")
                 objftp.SendFTPCommands(keepalivecmd, CType(keepAliveCmdsarylist(c), String))
                 ' Commands are sent in turn and wrap around. With 3 commands, ticks send items 0,

@@ -140,9 +140,8 @@ Partial Public Class Sessionfrm
         ' A bare backslash starts the dialog at the root of the current drive.
         OpnSessionDlg.InitialDirectory = "\"
         OpnSessionDlg.Filter = "Sound files (*.wav)|*.wav"
-        OpnSessionDlg.ShowDialog()
-        ' The dialog result is not checked. On Cancel the box gets the dialog's previous FileName,
-        ' which is empty the first time, and SaveSound still runs.
+        ' Cancel leaves the box and the record as they were.
+        If OpnSessionDlg.ShowDialog() <> DialogResult.OK Then Exit Sub
         TxtSndConnect.Text = OpnSessionDlg.FileName
         SaveSound()
     End Sub
@@ -151,7 +150,7 @@ Partial Public Class Sessionfrm
         Try
             OpnSessionDlg.InitialDirectory = "\"
             OpnSessionDlg.Filter = "Sound files (*.wav)|*.wav"
-            OpnSessionDlg.ShowDialog()
+            If OpnSessionDlg.ShowDialog() <> DialogResult.OK Then Exit Sub
             TxtSndDisCon.Text = OpnSessionDlg.FileName
             SaveSound()
         Catch
@@ -163,7 +162,7 @@ Partial Public Class Sessionfrm
         Try
             OpnSessionDlg.InitialDirectory = "\"
             OpnSessionDlg.Filter = "Sound files (*.wav)|*.wav"
-            OpnSessionDlg.ShowDialog()
+            If OpnSessionDlg.ShowDialog() <> DialogResult.OK Then Exit Sub
             TxtSndTrans.Text = OpnSessionDlg.FileName
             SaveSound()
         Catch

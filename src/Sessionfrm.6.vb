@@ -144,8 +144,7 @@ Partial Public Class Sessionfrm
     End Sub
     Private Sub ChkConnect_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkConnect.CheckedChanged
         Dim val As Boolean : val = True
-        ' This only sets the flag. The flag is written to the session table by SaveSound, together
-        ' with the sound paths.
+        ' The flag is written to the session table by SaveSound, together with the sound paths.
         If ChkConnect.Checked = val Then
             'If "Connect" sound checkbox is checked then Connect sound will be played when connected
             ConnectSoundFlag = "ON"
@@ -153,6 +152,7 @@ Partial Public Class Sessionfrm
             'If "Connect" sound checkbox is unchecked then Connect sound will not be played when connected
             ConnectSoundFlag = "OFF"
         End If
+        SaveSound()
     End Sub
     Private Sub ChkDisConnect_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkDisconnect.CheckedChanged
         Dim val As Boolean : val = True
@@ -163,6 +163,7 @@ Partial Public Class Sessionfrm
             'If "DisConnect" sound checkbox is unchecked then DisConnect sound will not be played when DisConnected
             DisconnectSoundFlag = "OFF"
         End If
+        SaveSound()
     End Sub
     Private Sub ChkTransfer_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkTransfer.CheckedChanged
         Dim val As Boolean : val = True
@@ -173,9 +174,14 @@ Partial Public Class Sessionfrm
             'If "Task Completed" sound checkbox is unchecked then Task Completed sound will not be played when files are transferred
             TransferSoundFlag = "OFF"
         End If
+        SaveSound()
     End Sub
     Private Sub GetsoundFiles()
         'Getting sounds values when Options window opens
+        ' The paths are filled first, so the checkbox handlers save the record as it was.
+        TxtSndConnect.Text = ConnectSound
+        TxtSndDisCon.Text = DisconnectSound
+        TxtSndTrans.Text = TransferSound
         If ConnectSoundFlag = "ON" Then
             ChkConnect.Checked = True
         Else
@@ -192,9 +198,6 @@ Partial Public Class Sessionfrm
             ChkTransfer.Checked = False
         End If
 
-        TxtSndConnect.Text = ConnectSound
-        TxtSndDisCon.Text = DisconnectSound
-        TxtSndTrans.Text = TransferSound
     End Sub
     Private Sub UDTime_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles UDTime.Leave
         ' Leaving the time box reruns the checkbox handler, so an edited time is saved even when

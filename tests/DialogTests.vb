@@ -3,42 +3,56 @@ Imports System.Xml
 ''' <summary>Find, groups and schedules.</summary>
 Public Class DialogTests
 
-    Private Shared Sub Find(ByVal text As String, ByVal ignoreCase As Boolean)
+    ''' <summary>
+    ''' Runs a Find started by find. A "no result" message is closed, so a miss shows as no
+    ''' selection instead of a wait.
+    ''' </summary>
+    Private Shared Sub Find(ByVal text As String, ByVal ignoreCase As Boolean, ByVal find As Action)
         WhenShown(Of Findfrm)(Sub(dialog)
                                   dialog.TxtFind.Text = text
                                   dialog.ChkCase.Checked = ignoreCase
+                                  WhenShown(Of Form)(Sub(message) message.DialogResult = DialogResult.OK)
                                   Click(dialog.BtnOk)
                               End Sub)
+        find()
+        StopWatches()
     End Sub
 
     Private Shared Function Selected(ByVal list As ListView) As String
         Return list.SelectedItems(0).Text
     End Function
 
+    ''' <summary>Presses a toolbar's Find button.</summary>
+    Private Shared Sub FindButton(ByVal bar As ToolBar)
+        Dim button As ToolBarButton = bar.Buttons.Cast(Of ToolBarButton)().First(Function(b) b.ImageIndex = 6)
+        GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(bar, New Object() {New ToolBarButtonClickEventArgs(button)})
+    End Sub
+
+    ''' <summary>A new Find searches from the top, Find Next goes on after the last hit.</summary>
     <Fact>
     Public Sub FindAndFindNextSelectMatchingLocalFiles()
         Dim main As EazyMain = StartMain()
         Dim folder As String = NewFolder()
-        For Each name As String In New String() {"alpha.txt", "README", "report.doc", "zeta.txt"}
+        For Each name As String In New String() {"alpha.txt", "ReadMe.TXT", "report.doc", "zeta.txt"}
             File.WriteAllText(Path.Combine(folder, name), "x")
         Next
         Invoke(main, "SetFileIcons", folder)
         SetField(main, "CSFlg", "Client")
-        Find("re", False)
-        main.mnuFind.PerformClick()
+        Find("re", False, AddressOf main.mnuFind.PerformClick)
         Assert.Equal("report.doc", Selected(main.LVClient))
-        Find("re", True)
-        SetField(main, "FindNextCnt", 0)
         main.LVClient.SelectedItems.Clear()
-        main.mnuFind.PerformClick()
-        Dim first As String = Selected(main.LVClient)
+        Find("re", True, Sub() FindButton(main.ClientTlbr))
+        Assert.Equal("ReadMe.TXT", Selected(main.LVClient))
         main.LVClient.SelectedItems.Clear()
         main.mnuFindNext.PerformClick()
-        Assert.Equal(New String() {"README", "report.doc"}, New String() {first, Selected(main.LVClient)}.OrderBy(Function(n) n, StringComparer.Ordinal).ToArray())
+        Assert.Equal("report.doc", Selected(main.LVClient))
+        main.LVClient.SelectedItems.Clear()
+        Find("alpha", False, AddressOf main.mnuFind.PerformClick)
+        Assert.Equal("alpha.txt", Selected(main.LVClient))
     End Sub
 
     <Fact>
-    Public Sub AFindAfterAHitOnTheLastRowSaysNoResultAndStartsAgain()
+    Public Sub FindNextAfterAHitOnTheLastRowSaysNoResultAndStartsAgain()
         Dim main As EazyMain = StartMain()
         Dim folder As String = NewFolder()
         For Each name As String In New String() {"alpha.txt", "zeta.txt"}
@@ -47,20 +61,15 @@ Public Class DialogTests
         Invoke(main, "SetFileIcons", folder)
         SetField(main, "CSFlg", "Client")
         Dim noResult As Boolean
-        For Each search As Integer In New Integer() {1, 2, 3}
-            Dim last As Integer = search
-            main.LVClient.SelectedItems.Clear()
-            WhenShown(Of Findfrm)(Sub(dialog)
-                                      dialog.TxtFind.Text = "zeta"
-                                      If last = 2 Then WhenShown(Of Form)(Sub(message)
-                                                                               noResult = True
-                                                                               message.DialogResult = DialogResult.OK
-                                                                           End Sub)
-                                      Click(dialog.BtnOk)
-                                  End Sub)
-            main.mnuFind.PerformClick()
-        Next
+        Find("zeta", False, AddressOf main.mnuFind.PerformClick)
+        WhenShown(Of Form)(Sub(message)
+                               noResult = True
+                               message.DialogResult = DialogResult.OK
+                           End Sub)
+        main.mnuFindNext.PerformClick()
         Assert.True(noResult)
+        main.LVClient.SelectedItems.Clear()
+        main.mnuFindNext.PerformClick()
         Assert.Equal("zeta.txt", Selected(main.LVClient))
     End Sub
 
@@ -68,10 +77,11 @@ Public Class DialogTests
     Public Sub TheServerPaneFindButtonSelectsAMatchingRemoteFile()
         Dim main As EazyMain = StartMain()
         Invoke(main, "GetFileList", "-rw-r--r-- 1 a b 5 Jan 15  2020 index.htm" & vbLf & "-rw-r--r-- 1 a b 5 Jan 15  2020 logo.gif" & vbLf)
-        Find("logo", False)
-        Dim findButton As ToolBarButton = main.ServerTlbr.Buttons.Cast(Of ToolBarButton)().First(Function(b) b.ImageIndex = 6)
-        GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main.ServerTlbr, New Object() {New ToolBarButtonClickEventArgs(findButton)})
+        Find("logo", False, Sub() FindButton(main.ServerTlbr))
         Assert.Equal("logo.gif", Selected(main.lvserverfiles))
+        main.lvserverfiles.SelectedItems.Clear()
+        Find("index", False, Sub() FindButton(main.ServerTlbr))
+        Assert.Equal("index.htm", Selected(main.lvserverfiles))
     End Sub
 
     Private Shared Sub Queue(ByVal main As EazyMain, ByVal local As String)

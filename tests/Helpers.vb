@@ -70,10 +70,7 @@ Public Module Program
         SavePath = ""
         StrFind = ""
         strLocalPath = ""
-        For Each watch As Timer In Watches
-            watch.Stop()
-        Next
-        Watches.Clear()
+        StopWatches()
         keepAliveCmdsarylist.Clear()
         StartDialogs.Clear()
         ' The windows of earlier tests are closed, so that their timers stay out of this one.
@@ -121,6 +118,14 @@ Public Module Program
 
     ''' <summary>The watches of WhenShown; a start ends those that saw no dialog.</summary>
     Private ReadOnly Watches As New List(Of Timer)
+
+    ''' <summary>Ends the watches that saw no dialog.</summary>
+    Public Sub StopWatches()
+        For Each watch As Timer In Watches
+            watch.Stop()
+        Next
+        Watches.Clear()
+    End Sub
 
     ''' <summary>
     ''' Runs action on the next form of type T that is shown (a modal dialog opened by the code

@@ -234,4 +234,15 @@ Public Class MainWindowTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheLogAddsEachLineAtItsEndWhateverTheUserSelected()
+        Dim main As EazyMain = StartMain()
+        main.DisplayMessages("first line" & vbLf, 4)
+        Dim before As String = main.rtbMessages.Text
+        main.rtbMessages.Select(0, 15)
+        main.DisplayMessages("PWD" & vbLf, 2)
+        main.DisplayMessages("257 is the current directory." & vbLf, 1)
+        Assert.Equal(before & "<To Server :>PWD" & vbLf & "<From Server :>257 is the current directory." & vbLf, main.rtbMessages.Text)
+    End Sub
+
 End Class

@@ -124,10 +124,11 @@ Public Class OptionsTests
         Using server As New FtpServer
             Dim main As EazyMain = StartMain()
             Dim sound As String = Path.Combine(server.Root, "ding.wav")
+            File.WriteAllText(sound, "")
             Options(main, "Sounds", Sub(dialog)
                                         dialog.ChkConnect.Checked = True
                                         dialog.OpnSessionDlg.FileName = sound
-                                        WhenShown(Of Form)(Sub(picker) picker.Close())
+                                        WhenShown(Of Form)(Sub(picker) CType(picker.Controls.Cast(Of Control)().First(Function(c) c.Text = "Open"), Button).PerformClick())
                                         Click(dialog.btnConDialog)
                                     End Sub)
             Assert.Equal("ON," & sound & ",OFF,,OFF,", Saved("Sounds"))
@@ -135,6 +136,26 @@ Public Class OptionsTests
             Assert.Equal(sound, main.WinPlayer.FileName)
             main.Disconnect()
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub OpeningTheSoundsPageKeepsTheRecordAndAnUntickedSoundOrACancelledPickerIsKept()
+        ResetStartupFolder()
+        Dim sessions As String = Application.StartupPath & "/Sessions.xml"
+        File.WriteAllText(sessions, File.ReadAllText(sessions).Replace("<Sounds>OFF,,", "<Sounds>ON,/tmp/ding.wav,"))
+        Dim main As EazyMain = Start()
+        Dim opened As String = "", box As String = ""
+        Options(main, "Sounds", Sub(dialog)
+                                    opened = Saved("Sounds")
+                                    dialog.ChkConnect.Checked = False
+                                    dialog.OpnSessionDlg.FileName = "/tmp/other.wav"
+                                    WhenShown(Of Form)(Sub(picker) picker.Close())
+                                    Click(dialog.btnDisConDialog)
+                                    box = dialog.TxtSndDisCon.Text
+                                End Sub)
+        Assert.Equal("ON,/tmp/ding.wav,OFF,,OFF,", opened)
+        Assert.Equal("", box)
+        Assert.Equal("OFF,/tmp/ding.wav,OFF,,OFF,", Saved("Sounds"))
     End Sub
 
     <Fact>
@@ -221,8 +242,11 @@ Public Class OptionsTests
             Assert.Equal("1|ON|NOOP", Saved("KeepAlive"))
             Connect(main, server)
             Dim engine As ClsFtp = CType(GetField(main, "_objftp"), ClsFtp)
-            Dim thread As Integer
-            AddHandler engine.DataArrival, Sub(reply, command, state) thread = Threading.Thread.CurrentThread.ManagedThreadId
+            Dim thread, replies As Integer
+            AddHandler engine.DataArrival, Sub(reply, command, state)
+                                               thread = Threading.Thread.CurrentThread.ManagedThreadId
+                                               replies += 1
+                                           End Sub
             Dim until As Date = Now.AddSeconds(4)
             While Now < until And Not main.rtbMessages.Text.Contains("200 I successfully")
                 Application.DoEvents()
@@ -231,6 +255,19 @@ Public Class OptionsTests
             Assert.Contains("<To Server :>NOOP", main.rtbMessages.Text)
             Assert.Contains("200 I successfully", main.rtbMessages.Text)
             Assert.Equal(Threading.Thread.CurrentThread.ManagedThreadId, thread)
+            Options(main, "KeepAlive", Sub(dialog)
+                                           dialog.chkKeepAlive.Checked = False
+                                           Click(dialog.btnKeepAlive)
+                                       End Sub)
+            Assert.Equal("1|OFF|NOOP", Saved("KeepAlive"))
+            replies = 0
+            until = Now.AddSeconds(2.5)
+            While Now < until
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+            Assert.True(CType(GetField(main, "KeepaliveTimer"), Timers.Timer).Enabled)
+            Assert.Equal(0, replies)
             main.Disconnect()
         End Using
     End Sub
