@@ -84,24 +84,29 @@ Public Class DialogTests
         Assert.Equal("index.htm", Selected(main.lvserverfiles))
     End Sub
 
-    Private Shared Sub Queue(ByVal main As EazyMain, ByVal local As String)
+    Private Shared Sub Queue(ByVal main As EazyMain, ByVal local As String, ByVal size As String)
         Dim row As ListViewItem = main.LVQueue.Items.Add(local, 7)
-        For Each cell As String In New String() {"5", "Upload", "/", "127.0.0.1", "tester", "secret"}
+        For Each cell As String In New String() {size, "Upload", "/", "127.0.0.1", "tester", "secret"}
             row.SubItems.Add(cell)
         Next
+    End Sub
+
+    ''' <summary>Makes a group of the queue under name through Make Group, then empties the queue.</summary>
+    Private Shared Sub MakeGroup(ByVal main As EazyMain, ByVal name As String)
+        WhenShown(Of MakeDirfrm)(Sub(dialog)
+                                     dialog.TxtFolder.Text = name
+                                     Click(dialog.BtnOk)
+                                 End Sub)
+        main.mnuMakeGrp.PerformClick()
+        main.LVQueue.Items.Clear()
     End Sub
 
     <Fact>
     Public Sub AGroupMadeFromTheQueueOpensBackAndCanBeDeleted()
         Dim main As EazyMain = StartMain()
-        Queue(main, "/tmp/one.txt")
-        Queue(main, "/tmp/two.txt")
-        WhenShown(Of MakeDirfrm)(Sub(dialog)
-                                     dialog.TxtFolder.Text = "nightly"
-                                     Click(dialog.BtnOk)
-                                 End Sub)
-        main.mnuMakeGrp.PerformClick()
-        main.LVQueue.Items.Clear()
+        Queue(main, "/tmp/one.txt", "5")
+        Queue(main, "/tmp/two.txt", "5")
+        MakeGroup(main, "nightly")
         WhenShown(Of Groupfrm)(Sub(dialog)
                                    Assert.Equal(New Object() {"nightly"}, dialog.LstGroups.Items.Cast(Of Object)().ToArray())
                                    Click(dialog.BtnOk)
@@ -122,16 +127,8 @@ Public Class DialogTests
             Dim main As EazyMain = StartMain()
             Dim local As String = Path.Combine(NewFolder(), "scheduled.txt")
             File.WriteAllText(local, "scheduled")
-            Dim row As ListViewItem = main.LVQueue.Items.Add(local, 7)
-            For Each cell As String In New String() {"9", "Upload", "/", "127.0.0.1", "tester", "secret"}
-                row.SubItems.Add(cell)
-            Next
-            WhenShown(Of MakeDirfrm)(Sub(dialog)
-                                         dialog.TxtFolder.Text = "soon"
-                                         Click(dialog.BtnOk)
-                                     End Sub)
-            main.mnuMakeGrp.PerformClick()
-            main.LVQueue.Items.Clear()
+            Queue(main, local, "9")
+            MakeGroup(main, "soon")
             WhenShown(Of Schedule)(Sub(dialog)
                                        dialog.DtpWhen.Value = Now
                                        Click(dialog.BtnOk)
