@@ -200,6 +200,7 @@ Public Class Connectfrm
                 LblServerPath.Text = ""
             End If
         Catch
+            FileClose(1)
             MessageBox.Show(Err.Description)
             Err.Clear()
         End Try
@@ -208,7 +209,7 @@ Public Class Connectfrm
         Dim Exists As Boolean = True
         Dim tnNewNode As TreeNode
         Try
-            If TV.SelectedImageIndex = 2 Then
+            If TV.SelectedNode.ImageIndex = 2 Then
                 Exit Sub
             End If
             Dim MakeDirfrm As New MakeDirfrm
@@ -237,6 +238,7 @@ Public Class Connectfrm
                 End If
             End If
         Catch
+            MessageBox.Show(Err.Description)
             Err.Clear()
         End Try
     End Sub
@@ -350,6 +352,9 @@ Public Class Connectfrm
             End If
             GlobalMod.Frmflag = False
         Catch
+            FileClose(1)
+            GlobalMod.Frmflag = False
+            MessageBox.Show(Err.Description)
             Err.Clear()
         End Try
     End Sub
@@ -379,6 +384,7 @@ Public Class Connectfrm
 
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub BtnEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnEdit.Click
@@ -436,8 +442,6 @@ Public Class Connectfrm
                         Me.LblPwd.Text = Me.LblPwd.Text + "*"
                     End If
                 Next
-                'Delete the existing File
-                System.IO.File.Delete(Application.StartupPath & "\" & CStr(LblSiteName.Tag))
                 'Update the Treeview
                 TV.SelectedNode.Text = LblSiteName.Text
                 Str = {LblSiteName.Text, "~", LblHostAddress.Text, "~", LblUserName.Text, "~", LblPwdDup.Text, "~", Lblport.Text, "~", LblLoginType.Text, "~", LblLocalPath.Text, "~", LblServerPath.Text}
@@ -455,6 +459,8 @@ Public Class Connectfrm
                 'Closing the file
                 FileClose(1)
                 FileClose(1)
+                'Delete the old file once the new one is written, unless both are one file
+                If CStr(LblSiteName.Tag) <> TV.SelectedNode.FullPath Then System.IO.File.Delete(Application.StartupPath & "\" & CStr(LblSiteName.Tag))
             Else
                 'Checking for root components
                 If TV.SelectedNode.FullPath.ToUpper = "SITEEXPLORER" Or TV.SelectedNode.FullPath.ToUpper = "SITEEXPLORER\FTPSITES" Then
@@ -473,6 +479,8 @@ Public Class Connectfrm
             End If
             TV.Focus()
         Catch
+            FileClose(1)
+            MessageBox.Show(Err.Description)
             Err.Clear()
         End Try
     End Sub
@@ -526,6 +534,7 @@ Public Class Connectfrm
                 Me.Close()
             End If
         Catch
+            MessageBox.Show(Err.Description)
             Err.Clear()
         End Try
 

@@ -212,7 +212,7 @@ Partial Public Class EazyMain
         Try
             'HostAddress ,PortNumber First Time It Will Work
             'Second Time User Should Provide All User Details
-            If (CmbHostAddress.Text = "") And (TxtPort.Text = "") And (TxtUser.Text = "") And (TxtPwd.Text = "") Then
+            If (CmbHostAddress.Text = "") Or Not IsNumeric(TxtPort.Text) Then
                 MessageBox.Show("Provide all the information", "EaZyFTP Messages", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
@@ -227,8 +227,6 @@ Partial Public Class EazyMain
             End If
             StrSiteName = CmbHostAddress.Text
             strServerAddress = CmbHostAddress.Text
-            ' A non-numeric port makes CInt throw. The Catch below then abandons the connect
-            ' without a message.
             intPort = CInt(TxtPort.Text)
             strUser = TxtUser.Text
             strPwd = TxtPwd.Text

@@ -603,13 +603,18 @@ Partial Public Class EazyMain
                         Case "RNFR"
                             Select Case chkint
                                 Case 550
+                                    ' Only the 550 for MoveFiles' first RNFR, which names the
+                                    ' destination, is followed by the source's RNFR; a 550 for the
+                                    ' source ends the move.
+                                    If MoveProbe Then
+                                        MoveProbe = False
+                                        Dim ComStr As String
+                                        ComStr = "RNFR " & GlobalMod.movefile & vbCrLf
+                                        DisplayMessages(ComStr, 2)
 
-                                    Dim ComStr As String
-                                    ComStr = "RNFR " & GlobalMod.movefile & vbCrLf
-                                    DisplayMessages(ComStr, 2)
-
-                                    .ChangeMode("isMoveFolder")
-                                    .SendFTPCommands(ComStr, "RNFR")
+                                        .ChangeMode("isMoveFolder")
+                                        .SendFTPCommands(ComStr, "RNFR")
+                                    End If
                                 Case 350
                                     Dim ComStr As String
                                     ' The file keeps its name inside the target folder:

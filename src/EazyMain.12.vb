@@ -94,7 +94,11 @@ Partial Public Class EazyMain
                 Else
                     objftp.clearbufferdata(226)
                     Closechanges()
+                    ' Disconnect empties the queue, so the jobs are put back after it.
+                    Dim jobs(LVQueue.Items.Count - 1) As ListViewItem
+                    LVQueue.Items.CopyTo(jobs, 0)
                     Disconnect()
+                    LVQueue.Items.AddRange(jobs)
                     GlobalMod.ConnectMode = "Reconnect"
                     GlobalMod.strServerAddress = LVQueue.Items.Item(0).SubItems(4).Text
                     GlobalMod.strUser = LVQueue.Items.Item(0).SubItems(5).Text
@@ -156,9 +160,8 @@ Partial Public Class EazyMain
                 For Each x In Schdgrouparray
                     Dim qlst As Xml.XmlNodeList = doc.GetElementsByTagName(x)
                     For ct = 0 To qlst.Count - 1
-                        ' Both dates are compared as formatted strings, not as dates. Only the
-                        ' first expired element of each tag is removed.
-                        If Format(CDate(qlst.Item(ct).InnerText), "MM/dd/yyyy HH:mm tt") <= Format(Now(), "MM/dd/yyyy HH:mm tt") Then
+                        ' Only the first expired element of each tag is removed.
+                        If CDate(qlst.Item(ct).InnerText) <= Now() Then
                             dleNode.RemoveChild(qlst.Item(ct))
                             Exit For
                         End If
@@ -202,7 +205,7 @@ Partial Public Class EazyMain
                     Qry.SubItems.Add(QueueListSplit(3))
                     Qry.SubItems.Add(QueueListSplit(4))
                     Qry.SubItems.Add(QueueListSplit(5))
-                    Qry.SubItems.Add(QueueListSplit(6))
+                    Qry.SubItems.Add(UnprotectPwd(QueueListSplit(6)))
                 Next
             Next
             Queuearylist.Clear()
@@ -239,6 +242,8 @@ Partial Public Class EazyMain
             upFolderLst.Clear()
             DownFolderLst.Clear()
         Catch
+            ' The failure that stopped the queued jobs is shown in the log.
+            DisplayMessages(Err.Description & vbCrLf, 3)
             Err.Clear()
         End Try
 
@@ -389,7 +394,6 @@ Partial Public Class EazyMain
             GlobalMod.StrFilePathName = GlobalMod.editorPath
             Dim ly As ListViewItem = Me.LVQueue.Items.Add(GlobalMod.editorPath)
             ly.SubItems.Add("0")
-            ly.SubItems.Add("0")
             ly.SubItems.Add("Upload")
             ly.SubItems.Add(GlobalMod.strRemoteFile & "/" & GlobalMod.StrFileName)
             ly.SubItems.Add(GlobalMod.strServerAddress)
@@ -455,8 +459,9 @@ Partial Public Class EazyMain
             Renme.LblFile.Text = GlobalMod.StrFileName & "Already Exists do you want to Rename"
             Renme.btnRename.Focus()
             Renme.ShowDialog()
+            Renme.Dispose()
             If GlobalMod.optFlag = True Then
-                CheckForFile(GlobalMod.StrFileName, lv)
+                chk = CheckForFile(GlobalMod.StrFileName, lv)
             Else
                 Exit Function
             End If

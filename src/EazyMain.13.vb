@@ -222,7 +222,7 @@ Partial Public Class EazyMain
                             'will insert an schedule grouop
 
                             nodevalue1 = nodevalue1 & LVQueue.Items(i).Text & "," & LVQueue.Items(i).SubItems(1).Text & "," & LVQueue.Items(i).SubItems(2).Text & "," & _
-                            LVQueue.Items(i).SubItems(3).Text & "," & LVQueue.Items(i).SubItems(4).Text & "," & LVQueue.Items(i).SubItems(5).Text & "," & LVQueue.Items(i).SubItems(6).Text
+                            LVQueue.Items(i).SubItems(3).Text & "," & LVQueue.Items(i).SubItems(4).Text & "," & LVQueue.Items(i).SubItems(5).Text & "," & ProtectPwd(LVQueue.Items(i).SubItems(6).Text)
 
                             If i <> LVQueue.Items.Count - 1 Then
                                 nodevalue1 = nodevalue1 & "~"
@@ -236,7 +236,7 @@ Partial Public Class EazyMain
                         xmlSchdoc.DocumentElement.AppendChild(docfralt)
                         xmlSchdoc.Save(Application.StartupPath + "\Schedule.xml")
                     Else
-                        If MessageBox.Show("Group Already Present,Overwrite", "EazzeFTP Messages") = DialogResult.OK Then
+                        If MessageBox.Show("Group Already Present,Overwrite", "EazzeFTP Messages", MessageBoxButtons.OKCancel) = DialogResult.OK Then
                             Dim rootNode As XmlNode
                             rootNode = xmlSchdoc.DocumentElement
                             ' The old group node is removed before appending, so the name stays
@@ -248,7 +248,7 @@ Partial Public Class EazyMain
                                 'will insert an schedule grouop
 
                                 nodevalue1 = nodevalue1 & LVQueue.Items(i).Text & "," & LVQueue.Items(i).SubItems(1).Text & "," & LVQueue.Items(i).SubItems(2).Text & "," & _
-                                LVQueue.Items(i).SubItems(3).Text & "," & LVQueue.Items(i).SubItems(4).Text & "," & LVQueue.Items(i).SubItems(5).Text & "," & LVQueue.Items(i).SubItems(6).Text
+                                LVQueue.Items(i).SubItems(3).Text & "," & LVQueue.Items(i).SubItems(4).Text & "," & LVQueue.Items(i).SubItems(5).Text & "," & ProtectPwd(LVQueue.Items(i).SubItems(6).Text)
 
                                 If i <> LVQueue.Items.Count - 1 Then
                                     nodevalue1 = nodevalue1 & "~"
@@ -310,7 +310,7 @@ Partial Public Class EazyMain
                     SGrplst.SubItems.Add(schResp(3))
                     SGrplst.SubItems.Add(schResp(4))
                     SGrplst.SubItems.Add(schResp(5))
-                    SGrplst.SubItems.Add(schResp(6))
+                    SGrplst.SubItems.Add(UnprotectPwd(schResp(6)))
                 Next
             End If
             ' Reset after every open so the next dialog does not replace the queue unless Groupfrm

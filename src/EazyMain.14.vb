@@ -34,9 +34,16 @@ Partial Public Class EazyMain
             ' Each pass lists one folder's subfolders and appends them, giving a breadth-first
             ' list of the whole tree.
             Do While ItemCount <> FolderList.Count
-                strpath = Directory.GetDirectories(CStr(FolderList.Item(ItemCount)))
-                FolderList.AddRange(strpath)
-                ItemCount = ItemCount + 1
+                Try
+                    strpath = Directory.GetDirectories(CStr(FolderList.Item(ItemCount)))
+                    FolderList.AddRange(strpath)
+                    ItemCount = ItemCount + 1
+                Catch ex As Exception
+                    ' A folder that cannot be listed is left out, with what is below it, and the
+                    ' log says so; the rest of the tree is still uploaded.
+                    DisplayMessages(ex.Message & vbCrLf, 3)
+                    FolderList.RemoveAt(ItemCount)
+                End Try
             Loop
 
             ' The cut keeps the top folder's own name. For example, "C:\data\pics" gives 8, so
@@ -76,6 +83,10 @@ Partial Public Class EazyMain
                             End If
                         ElseIf FileOptions = "Skip" Then
                             optFlag = False
+                        Else
+                            ' With Rename the files go into the existing folder, where the file
+                            ' rules rename them.
+                            optFlag = True
                         End If
                     Else
                         optFlag = True
@@ -235,6 +246,7 @@ Partial Public Class EazyMain
                                         newfrms.btnOverwrite.Focus()
                                         newfrms.ShowDialog()
                                         Me.AllFlag = newfrms.ChkAll.Checked.ToString
+                                        newfrms.Dispose()
                                     End If
                                     If optFlag = True Then
                                         DisplayMessages("File Overwritten Upon User Confirmation" & vbCrLf, 5)
@@ -547,9 +559,11 @@ Partial Public Class EazyMain
                 If Not IsWithinFolder(SavingPath, SavingPath & SaveFolderPath) Then
                     optFlag = False
                 ElseIf Directory.Exists(SavingPath & SaveFolderPath) = True Then
-                    ' With overwrite "ON", an existing local folder is deleted with all its
-                    ' contents only after confirmation.
-                    If overwrite = "ON" Then
+                    ' With the rule Skip an existing local folder is left as it is. With overwrite
+                    ' "ON", it is deleted with all its contents only after confirmation.
+                    If FileOptions = "Skip" Then
+                        optFlag = False
+                    ElseIf overwrite = "ON" Then
                         If AllFlag = False Then
 
                             newfrm = New Statusfrm()
@@ -718,6 +732,7 @@ Partial Public Class EazyMain
         Dim strViewstring, strExt, strSendCom As String
         Dim fileindex As Integer
         Dim dotindx As Integer
+        If lvserverfiles.SelectedItems.Count = 0 Then Exit Sub
         LblConGif.Visible = True
         LblTab.Text = "Please Wait..Server Responding"
         If ConnectFlag = True Then
@@ -725,7 +740,7 @@ Partial Public Class EazyMain
             ' in progress.
             KeepaliveTimer.Enabled = False
             objftp.clearbufferdata(226)
-            ' A server entry must be selected. Only the first selected entry is viewed.
+            ' Only the first selected entry is viewed.
             StrFileName = lvserverfiles.SelectedItems(0).Text
             lngtotalBytes = lvserverfiles.SelectedItems(0).SubItems.Item(1).Text
             dotindx = StrFileName.LastIndexOf(".")

@@ -19,6 +19,7 @@ Partial Public Class EazyMain
 
 #Region "Delete Event's"
     Private Sub mnuSExecute_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSExecute.Click
+        If lvserverfiles.SelectedItems.Count = 0 Then Exit Sub
         LblConGif.Visible = True
         LblTab.Text = "Please Wait..Server Responding"
         If ConnectFlag = True Then
@@ -358,6 +359,9 @@ Partial Public Class EazyMain
             RefreshServer()
         End If
     End Sub
+    ''' <summary>True while the RNFR that MoveFiles sends for the destination is unanswered.</summary>
+    Private MoveProbe As Boolean
+
     Public Sub MoveFiles()
         LblConGif.Visible = True
         LblTab.Text = "Please Wait..Server Responding"
@@ -365,6 +369,7 @@ Partial Public Class EazyMain
         movefile = CStr(MoveFileArylist.Item(0))
         Dim cmd As String
         cmd = "RNFR " & moveFolderto & "/" & movefile & vbCrLf
+        MoveProbe = True
         DisplayMessages(cmd, 2)
         objftp.ChangeMode("isMoveFolder")
         objftp.SendFTPCommands(cmd, "RNFR")

@@ -750,6 +750,7 @@ Partial Public Class EazyMain
                     StrTmp = StrTmp & "|" & QuickCntAryLst.Item(iCnt) 'stores the userinfo
                 End If
             Next
+            If Groupnode.Name <> Node Then Exit Sub
             Groupnode.InnerText = StrTmp
             ObjXmlDoc.Save(Application.StartupPath & "\Sessions.xml")
 
@@ -770,7 +771,8 @@ Partial Public Class EazyMain
             ' with field 1 as the port, field 2 as the user and field 3 as the password.
             iIndex = CmbHostAddress.SelectedIndex
             strTmp = QuickCntAryLst.Item(iIndex)
-            strItems = strTmp.Split(",")
+            ' The password is the rest of the entry, commas and all.
+            strItems = strTmp.Split(New Char() {","c}, 4)
             TxtUser.Text = strItems(2)
             TxtPwd.Text = strItems(3)
             TxtPort.Text = strItems(1)

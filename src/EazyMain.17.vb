@@ -142,14 +142,13 @@ Partial Public Class EazyMain
                 For k = j + 1 To lview.Items.Count - 1
                     If idx = 1 Then
                         ' txt1 and txt2 are untyped, so the comparison follows the converted type.
-                        ' With CInt, "20" sorts before "100"; as plain text "100" would come
-                        ' first.
-                        txt1 = CInt(lview.Items.Item(j).SubItems(1).Text)
-                        txt2 = CInt(lview.Items.Item(k).SubItems(1).Text)
+                        ' With Val, "20" sorts before "100"; as plain text "100" would come
+                        ' first. A blank size counts as 0.
+                        txt1 = Val(lview.Items.Item(j).SubItems(1).Text)
+                        txt2 = Val(lview.Items.Item(k).SubItems(1).Text)
                     ElseIf idx = 2 Then
-                        ' If a cell cannot be converted, for example an empty size, CInt or CDate
-                        ' throws. The error is swallowed and the list stays as far as the sort had
-                        ' got.
+                        ' If a date cell cannot be converted, CDate throws. The error is swallowed
+                        ' and the list stays as far as the sort had got.
                         txt1 = CDate(lview.Items.Item(j).SubItems(2).Text)
                         txt2 = CDate(lview.Items.Item(k).SubItems(2).Text)
                     End If
@@ -196,8 +195,8 @@ Partial Public Class EazyMain
             For j = 0 To lview.Items.Count - 1
                 For k = j + 1 To lview.Items.Count - 1
                     If idx = 1 Then
-                        txt1 = CInt(lview.Items.Item(j).SubItems(1).Text)
-                        txt2 = CInt(lview.Items.Item(k).SubItems(1).Text)
+                        txt1 = Val(lview.Items.Item(j).SubItems(1).Text)
+                        txt2 = Val(lview.Items.Item(k).SubItems(1).Text)
                     ElseIf idx = 0 Then
                         txt1 = lview.Items.Item(j).Text
                         txt2 = lview.Items.Item(k).Text
@@ -246,8 +245,8 @@ Partial Public Class EazyMain
             For j = 0 To lview.Items.Count - 1
                 For k = j + 1 To lview.Items.Count - 1
                     If idx = 1 Then
-                        txt1 = CInt(lview.Items.Item(j).SubItems(1).Text)
-                        txt2 = CInt(lview.Items.Item(k).SubItems(1).Text)
+                        txt1 = Val(lview.Items.Item(j).SubItems(1).Text)
+                        txt2 = Val(lview.Items.Item(k).SubItems(1).Text)
                     ElseIf idx = 2 Then
                         txt1 = CDate(lview.Items.Item(j).SubItems(2).Text)
                         txt2 = CDate(lview.Items.Item(k).SubItems(2).Text)
@@ -295,8 +294,8 @@ Partial Public Class EazyMain
             For j = 0 To lview.Items.Count - 1
                 For k = j + 1 To lview.Items.Count - 1
                     If idx = 1 Then
-                        txt1 = CInt(lview.Items.Item(j).SubItems(1).Text)
-                        txt2 = CInt(lview.Items.Item(k).SubItems(1).Text)
+                        txt1 = Val(lview.Items.Item(j).SubItems(1).Text)
+                        txt2 = Val(lview.Items.Item(k).SubItems(1).Text)
                     ElseIf idx = 0 Then
                         txt1 = lview.Items.Item(j).Text
                         txt2 = lview.Items.Item(k).Text
@@ -349,7 +348,7 @@ Partial Public Class EazyMain
         Dim i As Integer
         Dim ifontname As String
         Dim ifonstyle As FontStyle
-        Dim ifontsize As Integer
+        Dim ifontsize As Single
         Dim idata As String
         Dim idata1 As String
         Dim isindex As String
@@ -383,9 +382,7 @@ Partial Public Class EazyMain
                     iblue = Lview.Items.Item(j).ForeColor.B
 
                     ifontname = Lview.Items.Item(j).Font.Name
-                    ' CInt rounds the font size to a whole number, so a size of 8.25 is re-created
-                    ' as 8 on the moved item.
-                    ifontsize = CInt(Lview.Items.Item(j).Font.Size)
+                    ifontsize = Lview.Items.Item(j).Font.Size
                     ifonstyle = Lview.Items.Item(j).Font.Style
 
 
@@ -439,7 +436,7 @@ Partial Public Class EazyMain
         Dim j1, j2, j3 As Integer
         Dim ifontname As String
         Dim ifonstyle As FontStyle
-        Dim ifontsize As Integer
+        Dim ifontsize As Single
         Dim isel As String
         Dim ifilename As String
         Dim imagio As Integer
@@ -469,7 +466,7 @@ Partial Public Class EazyMain
                     j3 = lview.Items(j).ForeColor.B
 
                     ifontname = lview.Items(j).Font.Name
-                    ifontsize = CInt(lview.Items(j).Font.Size)
+                    ifontsize = lview.Items(j).Font.Size
                     ifonstyle = lview.Items(j).Font.Style
 
                     ' Same index bookkeeping as SortByFileName: step back, shrink the limit, and

@@ -409,9 +409,9 @@ Partial Public Class EazyMain
 
             End If
         Catch e1 As Exception
-            ' After the error message the rename dialog opens again.
+            ' After the error message the rename is asked for again.
             MessageBox.Show(e1.Message, "EaZy FTP Messages", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
-            Msgfrm.ShowDialog()
+            mnuCRename_Click(sender, e)
         End Try
 
     End Sub

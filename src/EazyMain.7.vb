@@ -431,7 +431,7 @@ Partial Public Class EazyMain
         '
         Me.mnuFilter.Index = 5
         Me.mnuFilter.OwnerDraw = True
-        Me.mnuFilter.Shortcut = System.Windows.Forms.Shortcut.CtrlR
+        Me.mnuFilter.Shortcut = System.Windows.Forms.Shortcut.CtrlT
         Me.mnuFilter.Text = "Fil&ter"
         '
         'mnuESepTwo

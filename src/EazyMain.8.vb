@@ -261,8 +261,7 @@ Partial Public Class EazyMain
 
     ''' <summary>
     ''' Entries are separated by "|", and the host name is the text before the first comma. For
-    ''' example, "ftp.host,21,user,pass" adds "ftp.host". Combo item i matches QuickCntAryLst(i)
-    ''' only while every entry parses.
+    ''' example, "ftp.host,21,user,pass" adds "ftp.host". Combo item i matches QuickCntAryLst(i).
     ''' </summary>
     Private Sub DomainNames(ByVal dn As String)
         Try
@@ -275,9 +274,9 @@ Partial Public Class EazyMain
                 CmbHostAddress.Items.Add(name)
             Next
         Catch
-            ' The list is cleared but the combo is not, so names added before the failure stay,
-            ' followed by a blank entry.
+            ' The list and the combo are both reset, to one default entry and a blank name.
             QuickCntAryLst.Clear()
+            CmbHostAddress.Items.Clear()
             QuickCntAryLst.Add(",21,Anonymous,some@somewhere.com")
             CmbHostAddress.Items.Add("")
         End Try

@@ -417,6 +417,18 @@ Module GlobalMod
         End If
     End Function
 
+    ''' <summary>
+    ''' A queue row's account password as Schedule.xml keeps it: protected for the current user, in
+    ''' Base64, which holds no "," or "~" to break the row.
+    ''' </summary>
+    Function ProtectPwd(ByVal plain As String) As String
+        Return Convert.ToBase64String(Security.Cryptography.ProtectedData.Protect(Text.Encoding.UTF8.GetBytes(plain), Nothing, Security.Cryptography.DataProtectionScope.CurrentUser))
+    End Function
+
+    Function UnprotectPwd(ByVal stored As String) As String
+        Return Text.Encoding.UTF8.GetString(Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(stored), Nothing, Security.Cryptography.DataProtectionScope.CurrentUser))
+    End Function
+
     'Load Auto Rename 
     Sub LoadAutoRename(ByVal sesstr As String)
         If sesstr <> "" Then

@@ -128,7 +128,7 @@ Partial Public Class QuickConnectfrm
 
 	Private Sub RdAnonymous_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RdAnonymous.Click
 		' Tag keeps the typed user name so RdNormal can restore it.
-		txtUserName.Tag = txtUserName.Text
+		If txtUserName.Text <> "Anonymous" Then txtUserName.Tag = txtUserName.Text
 		txtUserName.Text = "Anonymous"
 	End Sub
 

@@ -161,6 +161,8 @@ Public Class Wizardfrm
             End If
             EnumerateDesc()
         Catch
+            FileClose(1)
+            MessageBox.Show(Err.Description)
             Err.Clear()
         End Try
     End Sub

@@ -114,11 +114,35 @@ Public Class DialogTests
         main.mnuOpenGrp.PerformClick()
         Assert.Equal(New String() {"/tmp/one.txt", "/tmp/two.txt"}, Names(main.LVQueue))
         Assert.Equal("Upload", main.LVQueue.Items(0).SubItems(2).Text)
+        Assert.Equal("secret", main.LVQueue.Items(0).SubItems(6).Text)
+        Assert.DoesNotContain("secret", File.ReadAllText(Application.StartupPath & "/Schedule.xml"))
+        ' Cancel on the question "Group Already Present,Overwrite" keeps the group.
+        Queue(main, "/tmp/three.txt", "5")
+        WhenShown(Of MakeDirfrm)(Sub(dialog)
+                                     dialog.TxtFolder.Text = "nightly"
+                                     WhenShown(Of Form)(Sub(question) Click(question.Controls.OfType(Of Button)().First(Function(b) b.Text.Contains("Cancel"))))
+                                     Click(dialog.BtnOk)
+                                 End Sub)
+        main.mnuMakeGrp.PerformClick()
+        Assert.Equal(2, GlobalMod.opengrp("nightly").Length)
         WhenShown(Of Groupfrm)(Sub(dialog) Click(dialog.BtnOk))
         main.mnuDelGrp.PerformClick()
         Dim groups As New XmlDocument
         groups.Load(Application.StartupPath & "/Schedule.xml")
         Assert.Equal(0, groups.DocumentElement.ChildNodes.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AScheduleFromLastYearIsDroppedAndABrokenGroupIsReportedInTheLog()
+        Dim main As EazyMain = StartMain()
+        File.WriteAllText(Application.StartupPath & "/SchTimer.xml", "<SchTimer><old>12/31/" & (Now.Year - 1) & " 10:00 PM</old></SchTimer>")
+        CType(GetField(main, "QueueGrps"), ArrayList).Add("old")
+        main.DeleteSchGroups()
+        Assert.DoesNotContain("<old>", File.ReadAllText(Application.StartupPath & "/SchTimer.xml"))
+        File.WriteAllText(Application.StartupPath & "/Schedule.xml", "<Schedule><broken>/tmp/a.txt,5</broken></Schedule>")
+        CType(GetField(main, "Queuearylist"), ArrayList).Add("broken")
+        main.DisplayQueuedFiles()
+        Assert.Contains("<Error Messages:>Index", main.rtbMessages.Text)
     End Sub
 
     <Fact>

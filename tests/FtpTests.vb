@@ -84,6 +84,45 @@ Public Class FtpTests
     End Sub
 
     <Fact>
+    Public Sub TheRuleSkipKeepsALocalFolderThatADownloadedFolderWouldReplace()
+        Using server As New FtpServer
+            Directory.CreateDirectory(Path.Combine(server.Root, "docs"))
+            File.WriteAllText(Path.Combine(server.Root, "docs", "a.txt"), "a")
+            Dim main As EazyMain = StartMain()
+            Dim local As String = NewFolder()
+            Directory.CreateDirectory(Path.Combine(local, "docs"))
+            File.WriteAllText(Path.Combine(local, "docs", "keep.txt"), "keep")
+            Invoke(main, "SetFileIcons", local)
+            Connect(main, server)
+            FileOptions = "Skip"
+            overwrite = "OFF"
+            main.lvserverfiles.Items(0).Selected = True
+            SetField(main, "CSFlg", "Server")
+            main.mnuDownload.PerformClick()
+            Assert.True(File.Exists(Path.Combine(local, "docs", "keep.txt")))
+            main.Disconnect()
+        End Using
+    End Sub
+
+    ''' <summary>A queued job names its server, which a scheduled run reaches on port 21.</summary>
+    <Fact>
+    Public Sub AQueuedJobForAnotherServerIsRunThereAfterADisconnect()
+        Using server As New FtpServer, other As New FtpServer(onPort:=21)
+            Dim main As EazyMain = StartMain()
+            Dim local As String = Path.Combine(NewFolder(), "job.txt")
+            File.WriteAllText(local, "job")
+            Connect(main, server)
+            Dim row As ListViewItem = main.LVQueue.Items.Add(local, 7)
+            For Each cell As String In New String() {"3", "Upload", "/", "localhost", "tester", "secret"}
+                row.SubItems.Add(cell)
+            Next
+            Invoke(main, "schedulingprocess")
+            Assert.Equal("job", File.ReadAllText(Path.Combine(other.Root, "job.txt")))
+            main.Disconnect()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnIdleTimeoutsOwn421IsFollowedByAReconnect()
         Using server As New FtpServer(1)
             Dim main As EazyMain = StartMain()

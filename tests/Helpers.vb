@@ -12,9 +12,9 @@ Public Class FtpServer
     Public ReadOnly Port As Integer
     Private ReadOnly Server As Process
 
-    Public Sub New(Optional ByVal idleTimeout As Integer = 300)
+    Public Sub New(Optional ByVal idleTimeout As Integer = 300, Optional ByVal onPort As Integer = 0)
         Directory.CreateDirectory(Root)
-        Dim probe As New TcpListener(Net.IPAddress.Loopback, 0)
+        Dim probe As New TcpListener(Net.IPAddress.Loopback, onPort)
         probe.Start()
         Port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
         probe.Stop()
@@ -170,6 +170,14 @@ Public Module Program
         NewFolder = Path.Combine(Path.GetTempPath(), "eazy" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(NewFolder)
     End Function
+
+    ''' <summary>Closes the next message box with OK and counts it in seen.</summary>
+    Public Sub NoteMessage(ByVal seen As List(Of String))
+        WhenShown(Of Form)(Sub(message)
+                               seen.Add(message.Text)
+                               message.DialogResult = DialogResult.OK
+                           End Sub)
+    End Sub
 
     Public Function Names(ByVal list As ListView) As String()
         Return list.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()

@@ -53,13 +53,28 @@ Public Class LocalPaneTests
                                  End Sub)
         Invoke(main, "ClientCreateDirectory")
         Assert.True(Directory.Exists(Path.Combine(folder, "made")))
-        main.LVClient.Items(0).Selected = True
+        Directory.CreateDirectory(Path.Combine(folder, "taken"))
+        Invoke(main, "SetFileIcons", folder)
+        main.LVClient.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "made").Selected = True
+        ' A name already taken is reported and the rename is asked for again.
+        Dim seen As New List(Of String)
         WhenShown(Of MakeDirfrm)(Sub(dialog)
-                                     dialog.TxtFolder.Text = "renamed"
+                                     dialog.TxtFolder.Text = "taken"
+                                     WhenShown(Of Form)(Sub(message)
+                                                            seen.Add(message.Text)
+                                                            WhenShown(Of MakeDirfrm)(Sub(again)
+                                                                                         again.TxtFolder.Text = "renamed"
+                                                                                         Click(again.BtnOk)
+                                                                                     End Sub)
+                                                            message.DialogResult = DialogResult.OK
+                                                        End Sub)
                                      Click(dialog.BtnOk)
                                  End Sub)
         main.mnuCRename.PerformClick()
+        Assert.Equal(1, seen.Count)
         Assert.True(Directory.Exists(Path.Combine(folder, "renamed")))
+        Directory.Delete(Path.Combine(folder, "taken"))
+        Invoke(main, "SetFileIcons", folder)
         main.LVClient.Items(0).Selected = True
         WhenShown(Of Form)(Sub(question) question.DialogResult = DialogResult.Yes)
         Invoke(main, "ClientDelete")
@@ -81,6 +96,17 @@ Public Class LocalPaneTests
             main.mnuUpload.PerformClick()
             Assert.Equal("a", File.ReadAllText(Path.Combine(server.Root, "up", "a.txt")))
             Assert.Equal("b", File.ReadAllText(Path.Combine(server.Root, "up", "sub", "b.txt")))
+            ' With the rule Rename, a folder already on the server takes the new files, whatever an
+            ' earlier prompt answered.
+            File.WriteAllText(Path.Combine(folder, "up", "c.txt"), "c")
+            FileOptions = "Rename"
+            GlobalMod.rename = "OFF"
+            optFlag = False
+            Invoke(main, "SetFileIcons", folder)
+            main.LVClient.Items(0).Selected = True
+            SetField(main, "CSFlg", "Client")
+            main.mnuUpload.PerformClick()
+            Assert.Equal("c", File.ReadAllText(Path.Combine(server.Root, "up", "c.txt")))
         End Using
     End Sub
 
@@ -127,24 +153,32 @@ Public Class LocalPaneTests
             Connect(main, server)
             Dim copy As String = Path.Combine(Path.GetTempPath(), "remote notes.txt")
             Dim viewed As String = Nothing
-            Dim closer As New Threading.Thread(Sub()
-                                                   For tries As Integer = 1 To 100
-                                                       Dim viewers As List(Of Integer) = ProcessesNaming(copy)
-                                                       If viewers.Count > 0 Then
-                                                           viewed = File.ReadAllText(copy)
-                                                           Process.GetProcessById(viewers(0)).Kill()
-                                                           Return
-                                                       End If
-                                                       Threading.Thread.Sleep(100)
-                                                   Next
-                                               End Sub)
-            closer.Start()
-            WhenShown(Of Form)(Sub(question) question.DialogResult = DialogResult.No)
-            main.lvserverfiles.Items(0).Selected = True
-            main.mnuSView.PerformClick()
-            closer.Join()
+            ' Closes the viewer once it shows the copy, after writing edit into it, if any.
+            Dim viewOnce = Sub(edit As String, answer As DialogResult)
+                               Dim closer As New Threading.Thread(Sub()
+                                                                      For tries As Integer = 1 To 100
+                                                                          Dim viewers As List(Of Integer) = ProcessesNaming(copy)
+                                                                          If viewers.Count > 0 Then
+                                                                              viewed = File.ReadAllText(copy)
+                                                                              If edit IsNot Nothing Then File.WriteAllText(copy, edit)
+                                                                              Process.GetProcessById(viewers(0)).Kill()
+                                                                              Return
+                                                                          End If
+                                                                          Threading.Thread.Sleep(100)
+                                                                      Next
+                                                                  End Sub)
+                               closer.Start()
+                               WhenShown(Of Form)(Sub(question) question.DialogResult = answer)
+                               main.lvserverfiles.Items(0).Selected = True
+                               main.mnuSView.PerformClick()
+                               closer.Join()
+                           End Sub
+            viewOnce(Nothing, DialogResult.No)
             Assert.Equal("remote text", viewed)
             Assert.False(File.Exists(copy))
+            ' Yes saves the edited copy back over the remote file.
+            viewOnce("edited", DialogResult.Yes)
+            Assert.Equal("edited", File.ReadAllText(Path.Combine(server.Root, "remote notes.txt")))
             main.Disconnect()
         End Using
     End Sub

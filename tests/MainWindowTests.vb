@@ -112,18 +112,82 @@ Public Class MainWindowTests
             main.mnuEaZy.PerformClick()
             Assert.True(main.QuickPan.Visible)
             main.CmbHostAddress.Text = "127.0.0.1"
-            main.TxtPort.Text = CStr(server.Port)
             main.TxtUser.Text = "tester"
             main.TxtPwd.Text = "secret"
+            Dim seen As New List(Of String)
+            NoteMessage(seen)
+            Click(main.BtnQuickConnect)
+            Assert.Equal(1, seen.Count)
+            main.TxtPort.Text = CStr(server.Port)
             Click(main.BtnQuickConnect)
             Assert.True(ConnectFlag)
             Assert.Equal("/", main.TxtServerpath.Text)
             main.Disconnect()
+            ' A remembered password keeps its commas.
+            CType(GetField(main, "QuickCntAryLst"), ArrayList).Add("h,21,u,p,w")
+            main.CmbHostAddress.Items.Add("h")
+            main.CmbHostAddress.SelectedIndex = main.CmbHostAddress.Items.Count - 1
+            Assert.Equal("p,w", main.TxtPwd.Text)
         End Using
     End Sub
 
-    Private Shared Sub RunWizard(ByVal wizard As Wizardfrm, ByVal server As FtpServer, ByVal local As String, ByVal save As Boolean)
-        wizard.TxtSiteName.Text = "wizsite"
+    ''' <summary>Fills the site dialog and presses Add (or Update); seen, if given, notes the message it leads to.</summary>
+    Private Shared Sub FillSite(ByVal name As String, ByVal seen As List(Of String))
+        WhenShown(Of QuickConnectfrm)(Sub(site)
+                                          site.txtSiteName.Text = name
+                                          site.txtHostAddress.Text = "127.0.0.1"
+                                          site.txtUserName.Text = "tester"
+                                          site.txtPwd.Text = "secret"
+                                          site.txtPort.Text = "21"
+                                          If seen IsNot Nothing Then NoteMessage(seen)
+                                          Click(site.BtnAdd)
+                                      End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ASiteThatCannotBeReadOrWrittenIsReportedAndTheOtherSitesStay()
+        Dim main As EazyMain = StartMain()
+        Dim folder As String = Application.StartupPath & "/SiteExplorer/FTPSites/"
+        File.WriteAllText(folder & "bad", "x")
+        Dim seen As New List(Of String)
+        Dim host As String = Nothing
+        Dim flagAfterFailedNew As Boolean = True
+        Dim afterRead, afterNew As Integer
+        WhenShown(Of Connectfrm)(Sub(sites)
+                                     Dim sitesNode As TreeNode = sites.TV.Nodes(0).Nodes(0)
+                                     sites.TV.SelectedNode = sitesNode
+                                     FillSite("good", Nothing)
+                                     Click(sites.BtnNew)
+                                     sites.TV.SelectedNode = sitesNode
+                                     FillSite("a/b", seen)
+                                     Click(sites.BtnNew)
+                                     flagAfterFailedNew = Frmflag
+                                     afterNew = seen.Count
+                                     NoteMessage(seen)
+                                     sites.TV.SelectedNode = sitesNode.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "bad")
+                                     NoteMessage(seen)
+                                     sites.TV.SelectedNode = sitesNode.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "good")
+                                     StopWatches()
+                                     afterRead = seen.Count
+                                     host = sites.LblHostAddress.Text
+                                     FillSite("x/y", seen)
+                                     Click(sites.BtnEdit)
+                                     sites.Close()
+                                 End Sub)
+        main.mnuConnect.PerformClick()
+        Dim kept As Boolean = File.Exists(folder & "good")
+        File.Delete(folder & "bad")
+        File.Delete(folder & "good")
+        Assert.Equal(1, afterNew)
+        Assert.False(flagAfterFailedNew)
+        Assert.Equal(2, afterRead)
+        Assert.Equal("127.0.0.1", host)
+        Assert.Equal(3, seen.Count)
+        Assert.True(kept)
+    End Sub
+
+    Private Shared Sub RunWizard(ByVal wizard As Wizardfrm, ByVal server As FtpServer, ByVal local As String, ByVal save As Boolean, Optional ByVal name As String = "wizsite")
+        wizard.TxtSiteName.Text = name
         Click(wizard.BtnNext)
         wizard.TxtSvrAddress.Text = "127.0.0.1"
         wizard.TxtPort.Value = server.Port
@@ -149,6 +213,16 @@ Public Class MainWindowTests
             Assert.True(ConnectFlag)
             main.Disconnect()
             File.Delete(Application.StartupPath & "/SiteExplorer/FTPSites/wizsite")
+            ' A site file that cannot be written is reported.
+            Dim seen As New List(Of String)
+            WhenShown(Of Wizardfrm)(Sub(wizard)
+                                        NoteMessage(seen)
+                                        RunWizard(wizard, server, "", True, "a/b")
+                                        wizard.Close()
+                                    End Sub)
+            main.mnuCWizard.PerformClick()
+            Assert.Equal(1, seen.Count)
+            main.Disconnect()
         End Using
     End Sub
 

@@ -59,6 +59,9 @@ Public Class RemoteCommandTests
             main.lvserverfiles.SelectedItems.Clear()
             Invoke(main, "ServerMenu_Popup", main.ServerMenu, EventArgs.Empty)
             Assert.False(main.mnuSCHMOD.Enabled)
+            main.mnuSView.PerformClick()
+            main.mnuSExecute.PerformClick()
+            Assert.False(main.LblConGif.Visible)
             main.Disconnect()
         End Using
     End Sub
@@ -68,10 +71,13 @@ Public Class RemoteCommandTests
         Using server As New FtpServer
             File.WriteAllText(Path.Combine(server.Root, "run.sh"), "x")
             File.WriteAllText(Path.Combine(server.Root, "a.txt"), "x")
+            File.WriteAllText(Path.Combine(server.Root, "gone.txt"), "x")
             Directory.CreateDirectory(Path.Combine(server.Root, "sub"))
             Dim main As EazyMain = StartMain()
             Connect(main, server)
-            For Each move As String() In New String()() {New String() {"run.sh", "/nosuch"}, New String() {"a.txt", "/sub"}}
+            ' A listed file that is no longer on the server ends its move at the server's 550.
+            File.Delete(Path.Combine(server.Root, "gone.txt"))
+            For Each move As String() In New String()() {New String() {"gone.txt", "/sub"}, New String() {"run.sh", "/nosuch"}, New String() {"a.txt", "/sub"}}
                 Dim target As String = move(1)
                 SelectRemote(main, move(0))
                 WhenShown(Of ChangeDirfrm)(Sub(dialog)

@@ -68,6 +68,24 @@ Public Class RemotePaneTests
     End Sub
 
     <Fact>
+    Public Sub TheSizeColumnSortsFilesOfOver2GB()
+        Using server As New FtpServer
+            For Each name As String In New String() {"a.txt", "big.bin", "m.txt"}
+                Using data As New FileStream(Path.Combine(server.Root, name), IO.FileMode.Create)
+                    data.SetLength(If(name = "big.bin", 3000000000L, If(name = "a.txt", 1, 10)))
+                End Using
+            Next
+            Dim main As EazyMain = StartMain()
+            Connect(main, server)
+            Invoke(main, "lvserverfiles_ColumnClick", main.lvserverfiles, New ColumnClickEventArgs(1))
+            Dim sizes As Double() = main.lvserverfiles.Items.Cast(Of ListViewItem)().Select(Function(i) Val(i.SubItems(1).Text)).ToArray()
+            ' Each click turns the direction round, so either order is a sort.
+            Assert.True(sizes.SequenceEqual(sizes.OrderBy(Function(size) size)) OrElse sizes.SequenceEqual(sizes.OrderByDescending(Function(size) size)))
+            main.Disconnect()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DoubleClickOpensAFolderAndUpComesBack()
         Using server As New FtpServer
             Directory.CreateDirectory(Path.Combine(server.Root, "pub"))

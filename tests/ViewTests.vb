@@ -69,6 +69,16 @@ Public Class ViewTests
                 Assert.True(e.ItemWidth > 0 And e.ItemHeight > 0, item.Text)
             Next
         End Using
+        ' Each shortcut of the main menu reaches one command.
+        Dim shortcuts As New List(Of Shortcut)
+        Dim walk As Action(Of Menu) = Sub(menu)
+                                          For Each item As MenuItem In menu.MenuItems
+                                              If item.Shortcut <> Shortcut.None Then shortcuts.Add(item.Shortcut)
+                                              walk(item)
+                                          Next
+                                      End Sub
+        walk(main.Menu)
+        Assert.Equal(shortcuts.Distinct().Count(), shortcuts.Count)
     End Sub
 
     <Fact>
