@@ -112,7 +112,8 @@ Partial Public Class EazyMain
                     GlobalMod.intPort = 21
 
                     ftpconnect()
-                    schedulingprocess()
+                    ' A server that cannot be reached ends the run; the log tells why.
+                    If GlobalMod.ConnectFlag = flag Then schedulingprocess()
                 End If
             Else
                 GlobalMod.ConnectMode = "Reconnect"
@@ -128,7 +129,7 @@ Partial Public Class EazyMain
                 GlobalMod.intPort = 21
 
                 ftpconnect()
-                schedulingprocess()
+                If GlobalMod.ConnectFlag = flag Then schedulingprocess()
             End If
 
 

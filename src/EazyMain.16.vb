@@ -223,7 +223,8 @@ Partial Public Class EazyMain
             LblTab.Text = ""
 
         Catch
-
+            LblConGif.Visible = False
+            LblTab.Text = ""
             Err.Clear()
         End Try
 
@@ -640,7 +641,8 @@ Partial Public Class EazyMain
             LblConGif.Visible = False
             LblTab.Text = ""
         Catch
-
+            LblConGif.Visible = False
+            LblTab.Text = ""
             Err.Clear()
         End Try
     End Sub

@@ -240,7 +240,9 @@ Partial Public Class EazyMain
                 LblTab.Text = ""
             End If
         Catch ex As Exception
-            ' Any exception here is dropped without a message to the user.
+            ' Any exception here is dropped without a message to the user; the busy label goes.
+            LblConGif.Visible = False
+            LblTab.Text = ""
             Err.Clear()
         End Try
 

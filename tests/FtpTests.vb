@@ -120,6 +120,16 @@ Public Class FtpTests
             Assert.Equal("job", File.ReadAllText(Path.Combine(other.Root, "job.txt")))
             main.Disconnect()
         End Using
+        ' A job whose server cannot be reached ends the run after the retries.
+        Dim main2 As EazyMain = StartMain()
+        ConRetry = 0
+        Dim lost As ListViewItem = main2.LVQueue.Items.Add("/tmp/lost.txt", 7)
+        For Each cell As String In New String() {"3", "Upload", "/", "localhost", "tester", "secret"}
+            lost.SubItems.Add(cell)
+        Next
+        Invoke(main2, "schedulingprocess")
+        Assert.False(ConnectFlag)
+        Assert.Contains("Connection failed", main2.rtbMessages.Text)
     End Sub
 
     <Fact>
