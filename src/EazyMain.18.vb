@@ -513,9 +513,8 @@ Partial Public Class EazyMain
             If Me.WindowState = FormWindowState.Minimized Then
                 Me.Hide()
                 ntfSystemInfo.Visible = True
-                ' NotifyIcon.Text allows at most 63 characters, so a longer server address makes
-                ' this setter throw.
-                ntfSystemInfo.Text = "EaZy FTP ...." & GlobalMod.strServerAddress
+                ' NotifyIcon.Text allows at most 63 characters, so the text is cut there.
+                ntfSystemInfo.Text = Strings.Left("EaZy FTP ...." & GlobalMod.strServerAddress, 63)
             End If
         Else
             ntfSystemInfo.Visible = False
