@@ -84,13 +84,6 @@ Public Class DialogTests
         Assert.Equal("index.htm", Selected(main.lvserverfiles))
     End Sub
 
-    Private Shared Sub Queue(ByVal main As EazyMain, ByVal local As String, ByVal size As String)
-        Dim row As ListViewItem = main.LVQueue.Items.Add(local, 7)
-        For Each cell As String In New String() {size, "Upload", "/", "127.0.0.1", "tester", "secret"}
-            row.SubItems.Add(cell)
-        Next
-    End Sub
-
     ''' <summary>Makes a group of the queue under name through Make Group, then empties the queue.</summary>
     Private Shared Sub MakeGroup(ByVal main As EazyMain, ByVal name As String)
         WhenShown(Of MakeDirfrm)(Sub(dialog)

@@ -112,10 +112,7 @@ Public Class FtpTests
             Dim local As String = Path.Combine(NewFolder(), "job.txt")
             File.WriteAllText(local, "job")
             Connect(main, server)
-            Dim row As ListViewItem = main.LVQueue.Items.Add(local, 7)
-            For Each cell As String In New String() {"3", "Upload", "/", "localhost", "tester", "secret"}
-                row.SubItems.Add(cell)
-            Next
+            Queue(main, local, "3", "localhost")
             Invoke(main, "schedulingprocess")
             Assert.Equal("job", File.ReadAllText(Path.Combine(other.Root, "job.txt")))
             main.Disconnect()
@@ -123,10 +120,7 @@ Public Class FtpTests
         ' A job whose server cannot be reached ends the run after the retries.
         Dim main2 As EazyMain = StartMain()
         ConRetry = 0
-        Dim lost As ListViewItem = main2.LVQueue.Items.Add("/tmp/lost.txt", 7)
-        For Each cell As String In New String() {"3", "Upload", "/", "localhost", "tester", "secret"}
-            lost.SubItems.Add(cell)
-        Next
+        Queue(main2, "/tmp/lost.txt", "3", "localhost")
         Invoke(main2, "schedulingprocess")
         Assert.False(ConnectFlag)
         Assert.Contains("Connection failed", main2.rtbMessages.Text)

@@ -171,6 +171,14 @@ Public Module Program
         Directory.CreateDirectory(NewFolder)
     End Function
 
+    ''' <summary>Queues an upload of local to the folder "/" of server, as tester/secret.</summary>
+    Public Sub Queue(ByVal main As EazyMain, ByVal local As String, ByVal size As String, Optional ByVal server As String = "127.0.0.1")
+        Dim row As ListViewItem = main.LVQueue.Items.Add(local, 7)
+        For Each cell As String In New String() {size, "Upload", "/", server, "tester", "secret"}
+            row.SubItems.Add(cell)
+        Next
+    End Sub
+
     ''' <summary>Closes the next message box with OK and counts it in seen.</summary>
     Public Sub NoteMessage(ByVal seen As List(Of String))
         WhenShown(Of Form)(Sub(message)
