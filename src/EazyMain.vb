@@ -1,5 +1,6 @@
 Option Strict Off
 Option Explicit On
+Imports Microsoft.VisualBasic
 Imports BrowseForFolder
 Imports System.Data.SqlClient
 Imports Microsoft.Win32
