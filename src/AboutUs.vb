@@ -26,7 +26,7 @@ Partial Public Class AboutUs
 
     Private Sub OpacityTmr_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpacityTmr.Tick
 
-        Dim i As Integer, flg1 As Boolean = True
+        Dim i As Integer
 
         If Flg = False Then
             Me.Opacity = Me.Opacity + 0.05
@@ -41,35 +41,35 @@ Partial Public Class AboutUs
             ' The checks run from the last label back to the first, so each tick shows only one
             ' new label. After LblTrial appears, the next tick hides all of them and the cycle
             ' restarts.
-            If Me.LblTrial.Visible = flg1 Then
+            If Me.LblTrial.Visible = True Then
                 Display()
             End If
 
-            If Me.LblFtp.Visible = flg1 Then
+            If Me.LblFtp.Visible = True Then
                 Me.LblTrial.Visible = True
                 For i = 0 To 1000
                 Next i
             End If
 
-            If Me.LblSmart.Visible = flg1 Then
+            If Me.LblSmart.Visible = True Then
                 Me.LblFtp.Visible = True
                 For i = 0 To 1000
                 Next i
             End If
 
-            If Me.LblSecured.Visible = flg1 Then
+            If Me.LblSecured.Visible = True Then
                 Me.LblSmart.Visible = True
                 For i = 0 To 1000
                 Next i
             End If
 
-            If Me.LblSimple.Visible = flg1 Then
+            If Me.LblSimple.Visible = True Then
                 Me.LblSecured.Visible = True
                 For i = 0 To 1000
                 Next i
             End If
 
-            If Me.LblS.Visible = flg1 Then
+            If Me.LblS.Visible = True Then
                 Me.LblSimple.Visible = True
                 For i = 0 To 10000
                 Next i

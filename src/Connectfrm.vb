@@ -45,11 +45,10 @@ Public Class Connectfrm
             Me.LblUserName.Text = strUser
         End If
         If strPwd <> "" Then
-            Dim StartingPositions As Integer = 0
             Dim j As Integer
             Me.LblPwd.Text = strPwd
             Me.LblPwdDup.Text = strPwd
-            For j = StartingPositions To Me.LblPwd.Text.Length - 1
+            For j = 0 To Me.LblPwd.Text.Length - 1
                 If j = 0 Then
                     Me.LblPwd.Text = "*"
                 Else
@@ -179,9 +178,8 @@ Public Class Connectfrm
                 If LblPwd.Text.Length = 0 Then
                     Exit Sub
                 End If
-                Dim StartingPositions As Integer = 0
                 Dim j As Integer
-                For j = StartingPositions To Me.LblPwd.Text.Length - 1
+                For j = 0 To Me.LblPwd.Text.Length - 1
                     If j = 0 Then
                         Me.LblPwd.Text = "*"
                     Else
@@ -206,7 +204,6 @@ Public Class Connectfrm
         End Try
     End Sub
     Private Sub btnNewFolder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNewFolder.Click
-        Dim Exists As Boolean = True
         Dim tnNewNode As TreeNode
         Try
             If TV.SelectedNode.ImageIndex = 2 Then
@@ -220,7 +217,7 @@ Public Class Connectfrm
             If strMakedir.Length = 0 Then
                 Exit Sub
             End If
-            If System.IO.Directory.Exists(Application.StartupPath & "\" & TV.SelectedNode.FullPath & "\" & strMakedir) = Exists Then
+            If System.IO.Directory.Exists(Application.StartupPath & "\" & TV.SelectedNode.FullPath & "\" & strMakedir) = True Then
                 MessageBox.Show("Folder Name already exist give some other name", "Folder creation", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 GoTo 312
             Else
@@ -243,7 +240,6 @@ Public Class Connectfrm
         End Try
     End Sub
     Private Sub BtnNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnNew.Click
-        Dim Exists As Boolean = True
         Dim i As Integer
         Dim data As String
         Dim NewQC As QuickConnectfrm
@@ -318,7 +314,7 @@ Public Class Connectfrm
             Str = {LblSiteName.Text, "~", LblHostAddress.Text, "~", LblUserName.Text, "~", LblPwdDup.Text, "~", LblPort.Text, "~", LblLoginType.Text, "~", LblLocalPath.Text, "~", LblServerPath.Text}
             FrmData = String.Concat(Str)
             'First check the file file is not exist
-            If System.IO.File.Exists(Application.StartupPath & "\" & TV.SelectedNode.FullPath & "\" & LblSiteName.Text) = Exists Then
+            If System.IO.File.Exists(Application.StartupPath & "\" & TV.SelectedNode.FullPath & "\" & LblSiteName.Text) = True Then
                 'If file already exist Show the Message
                 MessageBox.Show("Sitename " + LblSiteName.Text + " is already exist give some other name", "Site Information", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
@@ -390,7 +386,6 @@ Public Class Connectfrm
     Private Sub BtnEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnEdit.Click
 
         Dim EditQC As QuickConnectfrm
-        Dim StartingPositions As Integer
         Dim j As Integer
         Dim data As String
         Dim i As Integer
@@ -435,7 +430,7 @@ Public Class Connectfrm
                 If LblPwd.Text.Length = 0 Then
                     Exit Sub
                 End If
-                For j = StartingPositions To Me.LblPwd.Text.Length - 1
+                For j = 0 To Me.LblPwd.Text.Length - 1
                     If j = 0 Then
                         Me.LblPwd.Text = "*"
                     Else
@@ -495,12 +490,11 @@ Public Class Connectfrm
         Me.Close()
     End Sub
     Private Sub BtnConnect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnConnect.Click
-        Dim Connected As Boolean = True
         Try
             If Me.LblSiteName.Text.Length = 0 Or Me.LblHostAddress.Text.Length = 0 Then
                 Exit Sub
             Else
-                If ConnectFlag = Connected Then
+                If ConnectFlag = True Then
                     'Getting the Confirmation from user
                     If MessageBox.Show("Do you want to disconnect the current connection", "Connection Alert ...", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                         StrSiteName = Me.LblSiteName.Text
@@ -570,7 +564,6 @@ Public Class Connectfrm
         End Try
     End Sub
     Private Sub btnWizard_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnWizard.Click
-        Dim Exists As Boolean = True
         Dim Wf As Wizardfrm
         Try
             If TV.SelectedNode.ImageIndex = 2 Then
@@ -584,7 +577,7 @@ Public Class Connectfrm
             Wf.TV.Tag = TV.SelectedNode.FullPath
             Wf.ChkConnect.Checked = False
             Wf.ShowDialog()
-            If GlobalMod.Frmflag = Exists And Wf.ChkSave.Checked = Exists Then
+            If GlobalMod.Frmflag = True And Wf.ChkSave.Checked = True Then
                 TV.SelectedNode.Nodes.Add(StrSiteName).ImageIndex = 2
                 TV.SelectedNode.LastNode.SelectedImageIndex = 2
                 TV.SelectedNode.Expand()

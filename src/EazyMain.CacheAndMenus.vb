@@ -19,12 +19,11 @@ Partial Public Class EazyMain
     '////////////////////////////////////
 
     Public Sub WritetoXML(ByVal Listing As String, ByVal Path As String)
-        Dim Xflag As Boolean = True
         Dim xmlelmnt As XmlElement
         Dim xmlnde As XmlNode
         Try
             Dim listDoc As New XmlDocument
-            If System.IO.File.Exists(Application.StartupPath + "\Up1.xml") = Xflag Then
+            If System.IO.File.Exists(Application.StartupPath + "\Up1.xml") = True Then
                 listDoc.Load(Application.StartupPath + "\Up1.xml")
             Else
                 ' A new cache starts with an empty Directory root.
@@ -105,11 +104,10 @@ Partial Public Class EazyMain
     End Sub
 
     Private Sub mnuStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuStop.Click
-        Dim Flag As Boolean = True
         Dim Cmd As String
         Dim Result As DialogResult
         Try
-            If ConnectFlag = Flag Then
+            If ConnectFlag = True Then
                 ' The keepalive timer stays off after the abort. This method does not turn it back
                 ' on.
                 KeepaliveTimer.Enabled = False
@@ -118,7 +116,7 @@ Partial Public Class EazyMain
                 Cmd = "ABOR" & vbCrLf
                 ' The confirmation is only asked when a queue or a delete is in progress.
                 ' Otherwise ABOR is sent straight away.
-                If LVQueue.Items.Count > 0 Or DeleteFlag = Flag Then
+                If LVQueue.Items.Count > 0 Or DeleteFlag = True Then
                     Result = MessageBox.Show("Do you the Want to Stop the Transfering Process", "EaZyFTP Messages", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
                     If Result = DialogResult.Yes Then
                         ' FolderUpload checks this tag after each folder, so the remaining folders
@@ -276,7 +274,6 @@ Partial Public Class EazyMain
     End Sub
 
     Private Sub mnuOpenGrp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpenGrp.Click
-        Dim Flag As Boolean = True
         Try
             Dim SGrplst As ListViewItem
             Dim Grpfrm As Groupfrm
@@ -289,7 +286,7 @@ Partial Public Class EazyMain
             End If
             grpmode = "OPEN"
             Grpfrm.ShowDialog()
-            If queuereplace = Flag Then
+            If queuereplace = True Then
                 LVQueue.Items.Clear()
                 LblMode.Text = schgrpname
                 Dim schqServer As Array
@@ -334,7 +331,6 @@ Partial Public Class EazyMain
     End Sub
 
     Private Sub mnuUpload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUpload.Click
-        Dim Flag As Boolean = True
         System.Windows.Forms.Application.DoEvents()
         Dim lvColumn As ColumnHeader
         Dim I As Integer
@@ -370,9 +366,9 @@ Partial Public Class EazyMain
             End If
 
             For I = 0 To LVClient.SelectedItems.Count - 1
-                If System.IO.Directory.Exists(TxtClientPath.Text & "\" & LVClient.SelectedItems(I).Text) = Flag Then
+                If System.IO.Directory.Exists(TxtClientPath.Text & "\" & LVClient.SelectedItems(I).Text) = True Then
                     Dim CliPath As String
-                    If TxtClientPath.Text.EndsWith("\") = Flag Then
+                    If TxtClientPath.Text.EndsWith("\") = True Then
                         CliPath = TxtClientPath.Text & LVClient.SelectedItems(I).Text
                     Else
                         CliPath = TxtClientPath.Text & "\" & LVClient.SelectedItems(I).Text
@@ -382,7 +378,7 @@ Partial Public Class EazyMain
                     UploadFldAryLSt.Add(CliPath & "|" & TxtServerpath.Text)
                 Else
                     Dim CliPath As String
-                    If TxtClientPath.Text.EndsWith("\") = Flag Then
+                    If TxtClientPath.Text.EndsWith("\") = True Then
                         CliPath = TxtClientPath.Text
                     Else
                         CliPath = TxtClientPath.Text & "\"

@@ -205,7 +205,6 @@ Partial Public Class EazyMain
 
     Private Sub BtnQuickConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnQuickConnect.Click
 
-        Dim flag As Boolean = True
         'REFER 'QuickConnfrm.vb'
         'Provide The  HostAddress ,PortNumber First Time It Will Work Second Time User Should Provide All User Details
 
@@ -217,7 +216,7 @@ Partial Public Class EazyMain
                 Exit Sub
             End If
 
-            If ConnectFlag = flag Then
+            If ConnectFlag = True Then
                 If MessageBox.Show("Do you want to disconnect the current connection", "Connection Alert ...", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
                     Closechanges()
                     Disconnect()
@@ -323,14 +322,13 @@ Partial Public Class EazyMain
     'ADDING FOLDERS TO THE RESPECTIVE DRIVES IN DESKTOP
     Private Sub ClientTV_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles ClientTV.AfterSelect
 
-        Dim flag As Boolean = True
 
         'THIS IS TO HANDEL ClientTV SELECTION  IN CLIENTMODE
         'TO GET THE SELECTED DRIVE PATHS 
 
         Try
             ' Local paths are resolved only while ServerDrill is True.
-            If ServerDrill = flag Then
+            If ServerDrill = True Then
                 If e.Node.ImageIndex = 0 Then
                     ClientTV.Tag = GetSpecialFolder(0)
                 Else

@@ -70,7 +70,6 @@ Partial Public Class EazyMain
     'Finds the text on local/server text
     Private Sub ClientFindText(ByVal LView As System.Windows.Forms.ListView)
         Dim iCnt As Integer
-        Const cTrue = True
         Try
             If StrFind = "" Then
                 Exit Sub
@@ -118,7 +117,7 @@ Partial Public Class EazyMain
                 End If
             End If
             ' MultiSelect was turned off only for the search and is restored here.
-            LView.MultiSelect = cTrue
+            LView.MultiSelect = True
 
         Catch
             Err.Clear()
@@ -189,13 +188,12 @@ Partial Public Class EazyMain
     Private Sub mnuSCHMOD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSCHMOD.Click
         Dim objPermissionfrm As Permissionfrm
         Dim ChangePermission As String
-        Const cTrue = True
 
         Try
             objPermissionfrm = New Permissionfrm
             LblConGif.Visible = True
             LblTab.Text = "Please Wait..Server Responding"
-            If ConnectFlag = cTrue Then
+            If ConnectFlag = True Then
                 objftp.clearbufferdata(226)
                 ' The permission column is preloaded so the dialog opens on the current value.
                 ' With no server item selected, this raises and the Catch ends the method.
@@ -358,10 +356,9 @@ Partial Public Class EazyMain
     End Sub
 
     Private Sub ClientServerInvertSelection(ByVal LView As System.Windows.Forms.ListView)
-        Const cTrue As Boolean = True
         Dim iCnt As Integer
         For iCnt = 0 To LView.Items.Count - 1
-            If LView.Items(iCnt).Selected = cTrue Then
+            If LView.Items(iCnt).Selected = True Then
                 LView.Items(iCnt).Selected = False
             Else
                 LView.Items(iCnt).Selected = True
@@ -387,13 +384,12 @@ Partial Public Class EazyMain
 
     Private Sub btnSUP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSUP.Click
 
-        Const cTrue As Boolean = True
         Dim UpperCmnd As String
 
         LblConGif.Visible = True
         LblTab.Text = "Please Wait..Server Responding"
 
-        If ConnectFlag = cTrue Then
+        If ConnectFlag = True Then
 
             ' The keepalive timer is stopped so it sends nothing while CDUP is pending. It is not
             ' restarted in this method.
@@ -597,7 +593,6 @@ Partial Public Class EazyMain
     ''' </summary>
     Private Sub lvserverfiles_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvserverfiles.DoubleClick
 
-        Const cTrue As Boolean = True
         Dim DblClickCmnd As String
         Try
 
@@ -606,7 +601,7 @@ Partial Public Class EazyMain
             ' Items with image index 9 are entered with CWD; all others go by the DblClick
             ' setting.
             If lvserverfiles.SelectedItems.Item(0).ImageIndex = 9 Then
-                If ConnectFlag = cTrue Then
+                If ConnectFlag = True Then
 
                     ' The keepalive timer is stopped while the CWD is pending and is not restarted
                     ' here.
@@ -649,8 +644,7 @@ Partial Public Class EazyMain
 
     Private Sub mnuToolBar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToolBar.Click
 
-        Const cTrue As Boolean = True
-        If mnuToolBar.Checked = cTrue Then
+        If mnuToolBar.Checked = True Then
 
             mnuToolBar.Checked = False
             TB.Visible = False
@@ -678,11 +672,10 @@ Partial Public Class EazyMain
     ''' clicking event is raised on the clientpane
     ''' </summary>
     Private Sub LVClient_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LVClient.DoubleClick
-        Const cTrue As Boolean = True
         Dim folder As String = ClientPath
         Try
             ' A root path such as "C:\" already ends in a backslash, so none is added.
-            If ClientPath.EndsWith("\") = cTrue Then
+            If ClientPath.EndsWith("\") = True Then
                 ClientPath = ClientPath & LVClient.SelectedItems(0).Text
             Else
                 ClientPath = ClientPath & "\" & LVClient.SelectedItems(0).Text

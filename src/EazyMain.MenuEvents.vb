@@ -209,14 +209,13 @@ Partial Public Class EazyMain
     End Sub
 
     Private Sub TxtServerpath_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtServerpath.KeyDown
-        Dim flag As Boolean = True
         Try
             If e.KeyCode = 13 Then
-                LblConGif.Visible = flag
+                LblConGif.Visible = True
                 LblTab.Text = "Please Wait..Server Responding"
                 ' Nothing is sent unless a connection is open, and only the status label is
                 ' touched.
-                If ConnectFlag = flag Then
+                If ConnectFlag = True Then
                     ' ServerTV.Tag holds the folder being requested, and the text box is written
                     ' back from it before the command is sent.
                     ServerTV.Tag = ""
@@ -266,10 +265,9 @@ Partial Public Class EazyMain
 
 
     Private Sub RecentConnection(ByVal id As Integer)
-        Dim Flag As Boolean = True
         ' The user is asked for confirmation only while connected, and answering No leaves the
         ' current connection and settings untouched.
-        If ConnectFlag = Flag Then
+        If ConnectFlag = True Then
             If MessageBox.Show("Do you want to disconnect the current connection", "Connection Alert ...", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.No Then
                 Exit Sub
             End If
@@ -421,12 +419,11 @@ Partial Public Class EazyMain
     End Sub
 
     Private Sub mnuToolTitle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuToolTitle.Click
-        Dim flag As Boolean = True
         Dim ArrtxtDetails As ArrayList = New ArrayList
         Dim i, Cnt As Integer
         ' The checked state records which height is in use: 40 when unchecked, 53 when checked.
         ' Each click switches to the other.
-        If mnuToolTitle.Checked = flag Then
+        If mnuToolTitle.Checked = True Then
             For i = 0 To TB.Buttons.Count - 1
                 TB.Height = 40
             Next

@@ -20,7 +20,6 @@ Partial Public Class EazyMain
     ''' </summary>
     Private Sub schedulingprocess()
 
-        Dim flag As Boolean = True
         Dim strDate As String
         KeepaliveTimer.Enabled = False
         If LVQueue.Items.Count > 0 Then
@@ -30,7 +29,7 @@ Partial Public Class EazyMain
             ' If already connected to the job's server, only the folder may need changing.
             ' Otherwise the client connects with the job's own credentials on port 21, then calls
             ' itself again to run the job.
-            If GlobalMod.ConnectFlag = flag Then
+            If GlobalMod.ConnectFlag = True Then
                 If LVQueue.Items.Item(0).SubItems(4).Text = GlobalMod.strServerAddress Then
                     If LVQueue.Items.Item(0).SubItems(2).Text = "Upload" Then
                         If LVQueue.Items.Item(0).SubItems(3).Text = GlobalMod.strRemoteFile Then
@@ -64,7 +63,7 @@ Partial Public Class EazyMain
                         Dim remotefilepath As String = LVQueue.Items.Item(0).SubItems(3).Text.Substring(0, strDate)
                         ' With SaveFlag set, the download is saved to the local path named in the
                         ' queue row.
-                        If GlobalMod.SaveFlag = flag Then
+                        If GlobalMod.SaveFlag = True Then
 
                             GlobalMod.SavePath = LVQueue.Items.Item(0).Text
                         End If
@@ -113,7 +112,7 @@ Partial Public Class EazyMain
 
                     ftpconnect()
                     ' A server that cannot be reached ends the run; the log tells why.
-                    If GlobalMod.ConnectFlag = flag Then schedulingprocess()
+                    If GlobalMod.ConnectFlag = True Then schedulingprocess()
                 End If
             Else
                 GlobalMod.ConnectMode = "Reconnect"
@@ -129,7 +128,7 @@ Partial Public Class EazyMain
                 GlobalMod.intPort = 21
 
                 ftpconnect()
-                If GlobalMod.ConnectFlag = flag Then schedulingprocess()
+                If GlobalMod.ConnectFlag = True Then schedulingprocess()
             End If
 
 
@@ -250,9 +249,8 @@ Partial Public Class EazyMain
 
     End Sub
     Private Sub ShowInNotePad(ByVal viewpath As String)
-        Dim flag As Boolean = True
         Try
-            If GlobalMod.ConnectFlag = flag Then
+            If GlobalMod.ConnectFlag = True Then
                 If GlobalMod.fileMode = "View" Then
 
 
@@ -335,13 +333,12 @@ Partial Public Class EazyMain
     End Sub
 
     Public Sub Disconnect()
-        Dim flag As Boolean = True
         Dim y As String
         Try
             LblConGif.Visible = True
             LblTab.Text = "Please Wait..Server Responding"
             ' Nothing is sent when not connected. Only the busy indicator is reset below.
-            If GlobalMod.ConnectFlag = flag Then
+            If GlobalMod.ConnectFlag = True Then
                 Closechanges()
                 lblstatus.Text = GlobalMod.StrSiteName & " : " & GlobalMod.strServerAddress & " disconnected.."
                 Me.Text = lblstatus.Text

@@ -16,7 +16,6 @@ Partial Public Class EazyMain
     ''' command and continues here when its reply arrives.
     ''' </summary>
     Private Sub objftp_DataArrival(ByVal ServerResponse As String, ByVal FtpCommand As String, ByVal InternalState As String) Handles objftp.DataArrival
-        Dim bufferTime As Boolean = True
         ' DoEvents lets the form repaint and take input during the reply chain. Handlers run
         ' inside it can change shared state, such as the queues, before the code below reads them.
         Application.DoEvents()
@@ -276,9 +275,8 @@ Partial Public Class EazyMain
                                         If InStr(ServerResponse, "226 Quotas off") = 0 Then
                                             DisplayMessages(objftp.clearbufferdata(chkint), 1)
                                         End If
-                                        ' bufferTime is always True here, so the keep-alive timer
-                                        ' starts only while ConnectFlag is set.
-                                        If ConnectFlag = bufferTime Then
+                                        ' The keep-alive timer starts only while ConnectFlag is set.
+                                        If ConnectFlag = True Then
                                             EnableKeepAliveTimer()
                                         End If
 
@@ -297,7 +295,7 @@ Partial Public Class EazyMain
                                         objftp.clearbufferdata(chkint)
                                     End If
 
-                                    If ConnectFlag = bufferTime Then
+                                    If ConnectFlag = True Then
                                         EnableKeepAliveTimer()
                                     End If
                                     AllFlag = False

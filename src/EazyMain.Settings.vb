@@ -121,12 +121,11 @@ Partial Public Class EazyMain
     ''' item 0 throws), is swallowed so a tick never surfaces an error.
     ''' </summary>
     Sub KeepAliveTimerFired(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs)
-        Dim close As Boolean = True
         Application.DoEvents()
         Try
             objftp.clearbufferdata(226)
             ' A command is sent only while connected and with KeepAlive "ON".
-            If ConnectFlag = close And KeepAlive = "ON" Then
+            If ConnectFlag = True And KeepAlive = "ON" Then
                 Dim keepalivecmd As String = keepAliveCmdsarylist(c) + vbCrLf
                 DisplayMessages(keepalivecmd, 2)
                 objftp.ChangeMode("isOptionCommands")

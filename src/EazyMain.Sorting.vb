@@ -71,36 +71,30 @@ Partial Public Class EazyMain
     End Sub
 
     Private Sub mnuStatus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuStatus.Click
-        ' In Visual Basic, True converts to -1 and False to 0. These Short constants therefore
-        ' compare with, and assign to, Boolean properties as True and False.
-        Const True_Renamed As Short = -1
-        Const False_Renamed As Short = 0
-        If mnuStatus.Checked = True_Renamed Then
-            StatusPan.Visible = False_Renamed
-            mnuStatus.Checked = False_Renamed
+        If mnuStatus.Checked = True Then
+            StatusPan.Visible = False
+            mnuStatus.Checked = False
         Else
-            StatusPan.Visible = True_Renamed
-            mnuStatus.Checked = True_Renamed
+            StatusPan.Visible = True
+            mnuStatus.Checked = True
         End If
     End Sub
 
     Private Sub mnuFullsreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFullsreen.Click
-        Const True_Renamed As Short = -1
-        Const False_Renamed As Short = 0
         ' Leaving full screen always shows both the status panel and the toolbar, whatever their
         ' state before. The menu checks are reset to match.
-        If mnuFullsreen.Checked = True_Renamed Then
-            StatusPan.Visible = True_Renamed
-            TB.Visible = True_Renamed
-            mnuFullsreen.Checked = False_Renamed
-            mnuStatus.Checked = True_Renamed
-            mnuToolBar.Checked = True_Renamed
+        If mnuFullsreen.Checked = True Then
+            StatusPan.Visible = True
+            TB.Visible = True
+            mnuFullsreen.Checked = False
+            mnuStatus.Checked = True
+            mnuToolBar.Checked = True
         Else
-            StatusPan.Visible = False_Renamed
-            TB.Visible = False_Renamed
-            mnuFullsreen.Checked = True_Renamed
-            mnuStatus.Checked = False_Renamed
-            mnuToolBar.Checked = False_Renamed
+            StatusPan.Visible = False
+            TB.Visible = False
+            mnuFullsreen.Checked = True
+            mnuStatus.Checked = False
+            mnuToolBar.Checked = False
         End If
     End Sub
 
@@ -557,14 +551,13 @@ Partial Public Class EazyMain
     ''' Process.Start are swallowed.
     ''' </summary>
     Private Sub ExecuteClientFile(ByVal str As String)
-        Const True_Renamed As Short = -1
         Dim istr As String
         Try
             If LVClient.SelectedItems.Count = 0 Then Exit Sub
             istr = TxtClientPath.Text
             ' A backslash is added only when missing: "C:\" with "a.txt" gives "C:\a.txt", and
             ' "C:\Docs" gives "C:\Docs\a.txt".
-            If istr.EndsWith("\") = True_Renamed Then
+            If istr.EndsWith("\") = True Then
                 istr = istr & LVClient.SelectedItems(0).Text
             Else
                 istr = istr & "\" & LVClient.SelectedItems(0).Text

@@ -35,10 +35,9 @@ Public Class Permissionfrm
 #End Region
 
     Private Sub ChkReadall_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkReadall.CheckedChanged
-        Const True1 As Boolean = True
         ' Unticking an "all" box clears that column for all three classes, including boxes ticked
         ' from the listing.
-        If ChkReadall.Checked = True1 Then
+        If ChkReadall.Checked = True Then
             ChkORead.Checked = True
             ChkGRead.Checked = True
             ChkPRead.Checked = True
@@ -55,8 +54,7 @@ Public Class Permissionfrm
     End Sub
 
     Private Sub ChkWriteAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkWriteAll.CheckedChanged
-        Const True1 As Boolean = True
-        If ChkWriteAll.Checked = True1 Then
+        If ChkWriteAll.Checked = True Then
             ChkOWrite.Checked = True
             ChkGWrite.Checked = True
             ChkPWrite.Checked = True
@@ -68,8 +66,7 @@ Public Class Permissionfrm
     End Sub
 
     Private Sub ChkExecuteAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkExecuteAll.CheckedChanged
-        Const True1 As Boolean = True
-        If ChkExecuteAll.Checked = True1 Then
+        If ChkExecuteAll.Checked = True Then
             ChkOExecute.Checked = True
             ChkGExecute.Checked = True
             ChkPExecute.Checked = True
@@ -81,7 +78,6 @@ Public Class Permissionfrm
     End Sub
 
     Private Sub BtnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOk.Click
-        Const True1 As Boolean = True
         Dim PublicPermission As Integer
         Dim GroupPermission As Integer
         Dim OwnerPermission As Integer
@@ -92,25 +88,25 @@ Public Class Permissionfrm
                   ChkOExecute.Checked = False Then
             OwnerPermission = 0
         ElseIf ChkORead.Checked = False And ChkOWrite.Checked = False And _
-              ChkOExecute.Checked = True1 Then
+              ChkOExecute.Checked = True Then
             OwnerPermission = 1
-        ElseIf ChkORead.Checked = False And ChkOWrite.Checked = True1 And _
+        ElseIf ChkORead.Checked = False And ChkOWrite.Checked = True And _
                ChkOExecute.Checked = False Then
             OwnerPermission = 2
-        ElseIf ChkORead.Checked = False And ChkOWrite.Checked = True1 And _
-               ChkOExecute.Checked = True1 Then
+        ElseIf ChkORead.Checked = False And ChkOWrite.Checked = True And _
+               ChkOExecute.Checked = True Then
             OwnerPermission = 3
-        ElseIf ChkORead.Checked = True1 And ChkOWrite.Checked = False And _
+        ElseIf ChkORead.Checked = True And ChkOWrite.Checked = False And _
                ChkOExecute.Checked = False Then
             OwnerPermission = 4
-        ElseIf ChkORead.Checked = True1 And ChkOWrite.Checked = False And _
-               ChkOExecute.Checked = True1 Then
+        ElseIf ChkORead.Checked = True And ChkOWrite.Checked = False And _
+               ChkOExecute.Checked = True Then
             OwnerPermission = 5
-        ElseIf ChkORead.Checked = True1 And ChkOWrite.Checked = True1 And _
+        ElseIf ChkORead.Checked = True And ChkOWrite.Checked = True And _
                ChkOExecute.Checked = False Then
             OwnerPermission = 6
-        ElseIf ChkORead.Checked = True1 And ChkOWrite.Checked = True1 And _
-               ChkOExecute.Checked = True1 Then
+        ElseIf ChkORead.Checked = True And ChkOWrite.Checked = True And _
+               ChkOExecute.Checked = True Then
             OwnerPermission = 7
         End If
 
@@ -118,25 +114,25 @@ Public Class Permissionfrm
                ChkGExecute.Checked = False Then
             GroupPermission = 0
         ElseIf ChkGRead.Checked = False And ChkGWrite.Checked = False And _
-              ChkGExecute.Checked = True1 Then
+              ChkGExecute.Checked = True Then
             GroupPermission = 1
-        ElseIf ChkGRead.Checked = False And ChkGWrite.Checked = True1 And _
+        ElseIf ChkGRead.Checked = False And ChkGWrite.Checked = True And _
               ChkGExecute.Checked = False Then
             GroupPermission = 2
-        ElseIf ChkGRead.Checked = False And ChkGWrite.Checked = True1 And _
-              ChkGExecute.Checked = True1 Then
+        ElseIf ChkGRead.Checked = False And ChkGWrite.Checked = True And _
+              ChkGExecute.Checked = True Then
             GroupPermission = 3
-        ElseIf ChkGRead.Checked = True1 And ChkGWrite.Checked = False And _
+        ElseIf ChkGRead.Checked = True And ChkGWrite.Checked = False And _
               ChkGExecute.Checked = False Then
             GroupPermission = 4
-        ElseIf ChkGRead.Checked = True1 And ChkGWrite.Checked = False And _
-              ChkGExecute.Checked = True1 Then
+        ElseIf ChkGRead.Checked = True And ChkGWrite.Checked = False And _
+              ChkGExecute.Checked = True Then
             GroupPermission = 5
-        ElseIf ChkGRead.Checked = True1 And ChkGWrite.Checked = True1 And _
+        ElseIf ChkGRead.Checked = True And ChkGWrite.Checked = True And _
               ChkGExecute.Checked = False Then
             GroupPermission = 6
-        ElseIf ChkGRead.Checked = True1 And ChkGWrite.Checked = True1 And _
-              ChkGExecute.Checked = True1 Then
+        ElseIf ChkGRead.Checked = True And ChkGWrite.Checked = True And _
+              ChkGExecute.Checked = True Then
             GroupPermission = 7
         End If
 
@@ -145,25 +141,25 @@ Public Class Permissionfrm
             ChkPExecute.Checked = False Then
             PublicPermission = 0
         ElseIf ChkPRead.Checked = False And ChkPWrite.Checked = False And _
-             ChkPExecute.Checked = True1 Then
+             ChkPExecute.Checked = True Then
             PublicPermission = 1
-        ElseIf ChkPRead.Checked = False And ChkPWrite.Checked = True1 And _
+        ElseIf ChkPRead.Checked = False And ChkPWrite.Checked = True And _
              ChkPExecute.Checked = False Then
             PublicPermission = 2
-        ElseIf ChkPRead.Checked = False And ChkPWrite.Checked = True1 And _
-             ChkPExecute.Checked = True1 Then
+        ElseIf ChkPRead.Checked = False And ChkPWrite.Checked = True And _
+             ChkPExecute.Checked = True Then
             PublicPermission = 3
-        ElseIf ChkPRead.Checked = True1 And ChkPWrite.Checked = False And _
+        ElseIf ChkPRead.Checked = True And ChkPWrite.Checked = False And _
              ChkPExecute.Checked = False Then
             PublicPermission = 4
-        ElseIf ChkPRead.Checked = True1 And ChkPWrite.Checked = False And _
-             ChkPExecute.Checked = True1 Then
+        ElseIf ChkPRead.Checked = True And ChkPWrite.Checked = False And _
+             ChkPExecute.Checked = True Then
             PublicPermission = 5
-        ElseIf ChkPRead.Checked = True1 And ChkPWrite.Checked = True1 And _
+        ElseIf ChkPRead.Checked = True And ChkPWrite.Checked = True And _
              ChkPExecute.Checked = False Then
             PublicPermission = 6
-        ElseIf ChkPRead.Checked = True1 And ChkPWrite.Checked = True1 And _
-             ChkPExecute.Checked = True1 Then
+        ElseIf ChkPRead.Checked = True And ChkPWrite.Checked = True And _
+             ChkPExecute.Checked = True Then
             PublicPermission = 7
         End If
 

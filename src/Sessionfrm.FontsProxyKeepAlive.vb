@@ -63,7 +63,7 @@ Partial Public Class Sessionfrm
     ''' list always mirrors the box.
     ''' </summary>
     Private Sub btnKeepAlive_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnKeepAlive.Click
-        Dim i As Integer, str As String, strtosave As String, boolflag As Boolean = True
+        Dim i As Integer, str As String, strtosave As String
         Try
             keepAliveCmdsarylist.Clear()
             For i = 0 To lbKeepAlive.Items.Count - 1
@@ -76,7 +76,7 @@ Partial Public Class Sessionfrm
                 End If
             Next
 
-            If chkKeepAlive.Checked = boolflag Then
+            If chkKeepAlive.Checked = True Then
                 ' The saved layout is interval|ON or OFF|commands, for example "30|ON|NOOP,PWD".
                 ' With no commands str stays Nothing, which gives "30|ON|".
                 strtosave = UDKeepAlive.Text & "|" & "ON" & "|" & str
@@ -192,17 +192,16 @@ Partial Public Class Sessionfrm
     'FireWall Related Functions
 
     Private Sub SaveProxyDetails()
-        Dim boolflag As Boolean = True
         Try
             ' getProxyDetails maps 3 and 6 back to these same radio buttons, so keep both places
             ' in step. If neither button is checked, FirewallCon keeps its earlier value.
-            If rdUsersite.Checked = boolflag Then
+            If rdUsersite.Checked = True Then
                 FirewallCon = 3
-            ElseIf rdOpensite.Checked = boolflag Then
+            ElseIf rdOpensite.Checked = True Then
                 FirewallCon = 6
             End If
 
-            If chkFirewall.Checked = boolflag Then
+            If chkFirewall.Checked = True Then
                 Firewall = "ON"
             Else
                 Firewall = "OFF"

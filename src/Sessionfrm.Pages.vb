@@ -317,10 +317,9 @@ Partial Public Class Sessionfrm
     End Sub
    
     Private Sub btnLogOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogOK.Click
-        Dim chkstatus As Boolean = True
         Dim logstring As String
         Try
-            If ChkLog.Checked = chkstatus Then
+            If ChkLog.Checked = True Then
                 ' This writes the same "path|ON" or "path|OFF" form that GetLogDetails reads.
                 logstring = txtLogSave.Text + "|" + "ON"
             Else
@@ -441,15 +440,14 @@ Partial Public Class Sessionfrm
     End Sub
 
     Private Sub btnoptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnoptions.Click
-        Dim chkstatus As Boolean = True
         Try
-            If chkOverwrite.Checked = chkstatus Then
+            If chkOverwrite.Checked = True Then
                 overwrite = "ON"
             Else
                 overwrite = "OFF"
             End If
 
-            If chkRename.Checked = chkstatus Then
+            If chkRename.Checked = True Then
                 rename = "ON"
             Else
                 rename = "OFF"

@@ -72,7 +72,6 @@ Partial Public Class Sessionfrm
         'Autoreconnect feature is enabled or disabled here and corresponding values
         'are saved in the sessiontable for bothe rhe cases
         Dim Arrvalue As String
-        Dim val As Boolean : val = True
 
         Try
             If UDTime.Text.Length = 0 Then
@@ -87,7 +86,7 @@ Partial Public Class Sessionfrm
             End If
             ' Checked is either True or False, so one of the two branches always sets Arrvalue.
             ' The record looks like "45|OFF".
-            If chkTime.Checked = val Then
+            If chkTime.Checked = True Then
                 'If reconnect checkbox is checked then error retried time is concatenated with ON
                 'and stored in sessiontable
                 Arrvalue = UDTime.Text & "|" & "ON"
@@ -143,9 +142,8 @@ Partial Public Class Sessionfrm
         txtRetry_Leave(sender, e)
     End Sub
     Private Sub ChkConnect_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkConnect.CheckedChanged
-        Dim val As Boolean : val = True
         ' The flag is written to the session table by SaveSound, together with the sound paths.
-        If ChkConnect.Checked = val Then
+        If ChkConnect.Checked = True Then
             'If "Connect" sound checkbox is checked then Connect sound will be played when connected
             ConnectSoundFlag = "ON"
         Else
@@ -155,8 +153,7 @@ Partial Public Class Sessionfrm
         SaveSound()
     End Sub
     Private Sub ChkDisConnect_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkDisconnect.CheckedChanged
-        Dim val As Boolean : val = True
-        If ChkDisconnect.Checked = val Then
+        If ChkDisconnect.Checked = True Then
             'If "DisConnect" sound checkbox is checked then DisConnect sound will be played when DisConnected
             DisconnectSoundFlag = "ON"
         Else
@@ -166,8 +163,7 @@ Partial Public Class Sessionfrm
         SaveSound()
     End Sub
     Private Sub ChkTransfer_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkTransfer.CheckedChanged
-        Dim val As Boolean : val = True
-        If ChkTransfer.Checked = val Then
+        If ChkTransfer.Checked = True Then
             'If "Task Completed" sound checkbox is checked then Task Completed sound will be played when files are transferred
             TransferSoundFlag = "ON"
         Else

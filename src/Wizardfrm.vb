@@ -41,11 +41,10 @@ Public Class Wizardfrm
         TV.Nodes(0).Expand()
     End Sub
     Private Sub BtnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNext.Click
-        Dim WOneFlag As Boolean = True
         Dim intCryptVal, i As Int32
         Dim strCrypt As String
         Try
-            If WOne = WOneFlag Then
+            If WOne = True Then
                 Me.BtnBack.Enabled = True
                 Me.PanTwo.BringToFront()
                 Me.TxtSvrAddress.Focus()
@@ -57,7 +56,7 @@ Public Class Wizardfrm
                 WTHree = False
                 WFour = False
                 Me.BtnNext.Text = "Next"
-            ElseIf WTwo = WOneFlag Then
+            ElseIf WTwo = True Then
                 Me.TxtUser.Focus()
                 Me.BtnNext.TabIndex = 12
                 Me.BtnBack.TabIndex = 12
@@ -69,7 +68,7 @@ Public Class Wizardfrm
                 WTHree = True
                 WFour = False
                 Me.BtnNext.Text = "Next"
-            ElseIf WTHree = WOneFlag Then
+            ElseIf WTHree = True Then
                 Me.BtnBack.Enabled = True
                 Me.PanFour.BringToFront()
                 Me.ChkConnect.Focus()
@@ -116,9 +115,9 @@ Public Class Wizardfrm
                     Exit Sub
                 End If
                 Dim stValues As String = ""
-                If txtFolder.Visible = WOneFlag Then
-                    If ChkConnect.Checked = WOneFlag Then
-                        If ConnectFlag = WOneFlag Then
+                If txtFolder.Visible = True Then
+                    If ChkConnect.Checked = True Then
+                        If ConnectFlag = True Then
                             If MessageBox.Show("Do you want to disconnect the current connection", "Connection Alert ...", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
                                 Frmflag = True
                             Else
@@ -130,9 +129,9 @@ Public Class Wizardfrm
                         End If
                     End If
                 End If
-                If ChkSave.Checked = WOneFlag Then
+                If ChkSave.Checked = True Then
                     Dim strTempVal As String = Application.StartupPath & "\" & TV.Tag & "\" & TxtSiteName.Text
-                    If File.Exists(strTempVal) = WOneFlag Then
+                    If File.Exists(strTempVal) = True Then
                         MessageBox.Show("The Sitename " & TxtSiteName.Text & "is already exist give some other name.", "Site Information", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                         PanOne.BringToFront()
                         Exit Sub
@@ -154,7 +153,7 @@ Public Class Wizardfrm
                     strServerPath = TxtServer.Text
                 End If
                 Application.DoEvents()
-                If txtFolder.Visible = Not True Then
+                If txtFolder.Visible = False Then
                     Frmflag = True
                 End If
                 Me.Close()
@@ -167,8 +166,7 @@ Public Class Wizardfrm
         End Try
     End Sub
     Private Sub BtnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBack.Click
-        Dim ABoo As Boolean = True
-        If WTwo = ABoo Then
+        If WTwo = True Then
             Me.BtnBack.Enabled = False
             Me.PanTwo.SendToBack()
             WOne = True
@@ -176,14 +174,14 @@ Public Class Wizardfrm
             WTHree = False
             WFour = False
             Me.BtnNext.Text = "Next"
-        ElseIf WTHree = ABoo Then
+        ElseIf WTHree = True Then
             Me.PanThree.SendToBack()
             WOne = False
             WTwo = True
             WTHree = False
             WFour = False
             Me.BtnNext.Text = "Next"
-        ElseIf WFour = ABoo Then
+        ElseIf WFour = True Then
             Me.PanFour.SendToBack()
             WOne = False
             WTwo = False
@@ -196,26 +194,24 @@ Public Class Wizardfrm
         EnumerateDesc()
     End Sub
     Private Sub EnumerateDesc()
-        Dim ABoo As Boolean = True
         Dim AStr As String
-        If WOne = ABoo Then
+        If WOne = True Then
             AStr = "Welcome to EaZy FTP Wizard : Click Next to Continue" & vbCrLf _
                 & "Don't leave the Name field blank 1/4"
-        ElseIf WTwo = ABoo Then
+        ElseIf WTwo = True Then
             AStr = "Welcome to EaZy FTP Wizard : Click Next to Continue" & vbCrLf _
                 & "Don't leave the Name field blank 2/4"
-        ElseIf WTHree = ABoo Then
+        ElseIf WTHree = True Then
             AStr = "Welcome to EaZy FTP Wizard : Click Next to Continue" & vbCrLf _
                 & "Don't leave the Name field blank 3/4"
-        ElseIf WFour = ABoo Then
+        ElseIf WFour = True Then
             AStr = "Welcome to EaZy FTP Wizard : Click Next to Continue" & vbCrLf _
                 & "Don't leave the Name field blank 4/4"
         End If
         Me.LblTitleWizard.Text = AStr
     End Sub
     Private Sub ChkMask_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkMask.CheckedChanged
-        Dim ABoo As Boolean = True
-        If Me.ChkMask.Checked = ABoo Then
+        If Me.ChkMask.Checked = True Then
             TxtPass.PasswordChar = "*"c
         Else
             TxtPass.PasswordChar = ControlChars.NullChar
@@ -232,7 +228,7 @@ Public Class Wizardfrm
         End If
     End Sub
     Private Sub OptDefault_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Me.txtFolder.Visible = Not True
+        Me.txtFolder.Visible = False
     End Sub
     Private Sub OptCreate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.txtFolder.Visible = True
