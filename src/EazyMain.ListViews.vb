@@ -208,7 +208,7 @@ Partial Public Class EazyMain
                         ' CRLF.
                         ChangePermission = "SITE CHMOD " & FilePermission & " " & StrFileName & vbCrLf
                         deleteNode(TxtServerpath.Text)
-                        DisplayMessages(ChangePermission, 2)
+                        DisplayMessages(ChangePermission, MsgType.CRes)
                         ' The mode is set before the command goes out, the same order used for CWD
                         ' and CDUP.
                         objftp.ChangeMode("isChangeFileProperties")
@@ -397,7 +397,7 @@ Partial Public Class EazyMain
             objftp.clearbufferdata(226)
 
             UpperCmnd = "CDUP" & vbCrLf
-            DisplayMessages(UpperCmnd, 2)
+            DisplayMessages(UpperCmnd, MsgType.CRes)
 
             objftp.ChangeMode("isSetCurrentDirectory")
 
@@ -610,7 +610,7 @@ Partial Public Class EazyMain
                     objftp.clearbufferdata(226)
 
                     DblClickCmnd = "CWD " & lvserverfiles.SelectedItems.Item(0).Text & vbCrLf
-                    DisplayMessages(DblClickCmnd, 2)
+                    DisplayMessages(DblClickCmnd, MsgType.CRes)
                     objftp.ChangeMode("isSetCurrentDirectory")
 
                     objftp.SendFTPCommands(DblClickCmnd, "CWD")

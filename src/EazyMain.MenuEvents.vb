@@ -201,8 +201,8 @@ Partial Public Class EazyMain
     End Sub
 
     Private Sub TxtClientPath_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtClientPath.KeyDown
-        ' Key code 13 is Enter. The typed path is passed on exactly as entered.
-        If e.KeyCode = 13 Then
+        ' The typed path is passed on exactly as entered.
+        If e.KeyCode = Keys.Enter Then
             SetFileIcons(TxtClientPath.Text)
 
         End If
@@ -210,7 +210,7 @@ Partial Public Class EazyMain
 
     Private Sub TxtServerpath_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtServerpath.KeyDown
         Try
-            If e.KeyCode = 13 Then
+            If e.KeyCode = Keys.Enter Then
                 LblConGif.Visible = True
                 LblTab.Text = "Please Wait..Server Responding"
                 ' Nothing is sent unless a connection is open, and only the status label is
@@ -227,7 +227,7 @@ Partial Public Class EazyMain
                     ' For a path of /pub the command is "CWD /pub" followed by CR LF, which is the
                     ' line ending FTP commands require.
                     Dim Siqcommand As String = "CWD " + ServerTV.Tag + vbCrLf
-                    DisplayMessages(Siqcommand, 2)
+                    DisplayMessages(Siqcommand, MsgType.CRes)
                     ' The mode is set before the command is sent, so it is already in place when
                     ' the CWD reply is handled. Keep this order.
                     objftp.ChangeMode("isSetCurrentDirectory")

@@ -40,7 +40,7 @@ Partial Public Class EazyMain
             Else
                 MessageCommand = "TYPE A" & vbCrLf
             End If
-            DisplayMessages(MessageCommand, 2)
+            DisplayMessages(MessageCommand, MsgType.CRes)
             fileMode = "Execute"
             objftp.ChangeMode("isViewFile")
             objftp.SendFTPCommands(MessageCommand, "TYPE")
@@ -133,7 +133,7 @@ Partial Public Class EazyMain
             objftp.clearbufferdata(226)
             Dim mkDir As String
             mkDir = "MKD " & strDirName & vbCrLf
-            DisplayMessages(mkDir, 2)
+            DisplayMessages(mkDir, MsgType.CRes)
             objftp.ChangeMode("isCreateDirectory")
             objftp.SendFTPCommands(mkDir, "MKD")
         End If
@@ -150,7 +150,7 @@ Partial Public Class EazyMain
         Dim mkDir As String
         mkDir = "RMD " & strDirName & vbCrLf
         deleteNode(TxtServerpath.Text)
-        DisplayMessages(mkDir, 2)
+        DisplayMessages(mkDir, MsgType.CRes)
         objftp.ChangeMode("isRemoveDirectory")
         objftp.SendFTPCommands(mkDir, "RMD")
         LblConGif.Visible = False
@@ -207,7 +207,7 @@ Partial Public Class EazyMain
         ' has to follow once the server accepts it.
         strRen = "RNFR " & strOldFileName & vbCrLf
         deleteNode(TxtServerpath.Text)
-        DisplayMessages(strRen, 2)
+        DisplayMessages(strRen, MsgType.CRes)
         objftp.ChangeMode("isRenameFile")
         objftp.SendFTPCommands(strRen, "RNFR")
         LblConGif.Visible = False
@@ -315,7 +315,7 @@ Partial Public Class EazyMain
         ' Only this first entry gets a DELE.
         Dim RemoveFile As String = CStr(MoveFileArylist.Item(0))
         Delcmd = "DELE " & RemoveFile & vbCrLf
-        DisplayMessages(Delcmd, 2)
+        DisplayMessages(Delcmd, MsgType.CRes)
         objftp.ChangeMode("isDeleteFile")
         objftp.SendFTPCommands(Delcmd, "DELE")
         LblConGif.Visible = False
@@ -370,7 +370,7 @@ Partial Public Class EazyMain
         Dim cmd As String
         cmd = "RNFR " & moveFolderto & "/" & movefile & vbCrLf
         MoveProbe = True
-        DisplayMessages(cmd, 2)
+        DisplayMessages(cmd, MsgType.CRes)
         objftp.ChangeMode("isMoveFolder")
         objftp.SendFTPCommands(cmd, "RNFR")
         LblConGif.Visible = False
@@ -390,7 +390,7 @@ Partial Public Class EazyMain
                 Dim cmd As String
                 cmd = "PWD" & vbCrLf
                 deleteNode(TxtServerpath.Text)
-                DisplayMessages(cmd, 2)
+                DisplayMessages(cmd, MsgType.CRes)
                 objftp.ChangeMode("isConnect")
                 objftp.SendFTPCommands(cmd, "PWD")
             End If
@@ -417,7 +417,7 @@ Partial Public Class EazyMain
             changeDir = ""
             If NewDir <> "" Then
                 cmd = "CWD " & NewDir & vbCrLf
-                DisplayMessages(cmd, 2)
+                DisplayMessages(cmd, MsgType.CRes)
                 objftp.ChangeMode("isSetCurrentDirectory")
                 objftp.SendFTPCommands(cmd, "CWD")
             End If
@@ -434,7 +434,7 @@ Partial Public Class EazyMain
             objftp.clearbufferdata(226)
             Dim cmd As String
             cmd = "CWD " & strchange & vbCrLf
-            DisplayMessages(cmd, 2)
+            DisplayMessages(cmd, MsgType.CRes)
             objftp.ChangeMode("isSetCurrentDirectory")
             objftp.SendFTPCommands(cmd, "CWD")
         End If

@@ -41,7 +41,7 @@ Partial Public Class EazyMain
                             Dim cwdcomd As String
                             cwdcomd = "CWD " & LVQueue.Items.Item(0).SubItems(3).Text & ControlChars.CrLf
                             GlobalMod.transferSchedule = True
-                            DisplayMessages(cwdcomd, 2)
+                            DisplayMessages(cwdcomd, MsgType.CRes)
                             objftp.ChangeMode("isSetCurrentDirectory")
                             objftp.SendFTPCommands(cwdcomd, "CWD")
                             ' A 550 reply means the server refused the folder, so this job is
@@ -77,7 +77,7 @@ Partial Public Class EazyMain
                             Dim cwdcomd As String
                             cwdcomd = "CWD " & remotefilepath & ControlChars.CrLf
                             GlobalMod.transferSchedule = True
-                            DisplayMessages(cwdcomd, 2)
+                            DisplayMessages(cwdcomd, MsgType.CRes)
                             objftp.ChangeMode("isSetCurrentDirectory")
                             objftp.SendFTPCommands(cwdcomd, "CWD")
                             If iReplycode <> 550 Then
@@ -277,7 +277,7 @@ Partial Public Class EazyMain
                         Dim sendcmd As String
                         sendcmd = "TYPE A" & ControlChars.CrLf
                         deleteNode(TxtServerpath.Text)
-                        DisplayMessages(sendcmd, 2)
+                        DisplayMessages(sendcmd, MsgType.CRes)
                         objftp.ChangeMode("isUploadFile")
                         objftp.SendFTPCommands(sendcmd, "TYPE")
 
@@ -400,7 +400,7 @@ Partial Public Class EazyMain
             Dim scmd As String
             scmd = "TYPE A" & ControlChars.CrLf
             deleteNode(TxtServerpath.Text)
-            DisplayMessages(scmd, 2)
+            DisplayMessages(scmd, MsgType.CRes)
             objftp.ChangeMode("isUploadFile")
             objftp.SendFTPCommands(scmd, "TYPE")
         Catch
@@ -425,7 +425,7 @@ Partial Public Class EazyMain
                 End If
             End If
             deleteNode(TxtServerpath.Text)
-            DisplayMessages(strSendTypeCmd, 2)
+            DisplayMessages(strSendTypeCmd, MsgType.CRes)
             objftp.ChangeMode(status)
             objftp.SendFTPCommands(strSendTypeCmd, "TYPE")
         Catch

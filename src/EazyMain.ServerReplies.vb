@@ -82,7 +82,7 @@ Partial Public Class EazyMain
                                     If mnuConnectURL.Checked = False Then
                                         Dim ComStr As String
                                         ComStr = "USER " & .UserName & vbCrLf
-                                        DisplayMessages(ComStr, 2)
+                                        DisplayMessages(ComStr, MsgType.CRes)
                                         .SendFTPCommands(ComStr, "USER")
                                     Else
                                         Dim obj As New MakeDirfrm
@@ -99,7 +99,7 @@ Partial Public Class EazyMain
                                             ' with the server taken from
                                             ' GlobalMod.strServerAddress.
                                             ComStr = "USER " & .UserName & "@" & GlobalMod.strServerAddress & vbCrLf
-                                            DisplayMessages(ComStr, 2)
+                                            DisplayMessages(ComStr, MsgType.CRes)
                                             .SendFTPCommands(ComStr, "USER")
                                         Else
                                             mnuConnectURL.Checked = False
@@ -118,7 +118,7 @@ Partial Public Class EazyMain
                                         ComStr = "PASS " & .Password & vbCrLf
                                         ' The log shows a masked line so the password never
                                         ' reaches the message window.
-                                        DisplayMessages("PASS [Hidden]" & vbCrLf, 2)
+                                        DisplayMessages("PASS [Hidden]" & vbCrLf, MsgType.CRes)
                                         Application.DoEvents()
                                         .SendFTPCommands(ComStr, "PASS")
                                     Else
@@ -132,7 +132,7 @@ Partial Public Class EazyMain
 
                                             Dim ComStr As String
                                             ComStr = "PASS " & .Password & vbCrLf
-                                            DisplayMessages("PASS [Hidden]" & vbCrLf, 2)
+                                            DisplayMessages("PASS [Hidden]" & vbCrLf, MsgType.CRes)
                                             Application.DoEvents()
                                             .SendFTPCommands(ComStr, "PASS")
                                         Else
@@ -162,7 +162,7 @@ Partial Public Class EazyMain
                                     If GlobalMod.strServerPath = "Null" Or GlobalMod.strServerPath = "" Then
                                         Dim ComStr As String
                                         ComStr = "PWD" & vbCrLf
-                                        DisplayMessages(ComStr, 2)
+                                        DisplayMessages(ComStr, MsgType.CRes)
                                         Application.DoEvents()
                                         Threading.Thread.Sleep(5)
                                         .SendFTPCommands(ComStr, "PWD")
@@ -171,7 +171,7 @@ Partial Public Class EazyMain
                                         Dim ComStr As String
 
                                         ComStr = "CWD " & GlobalMod.strServerPath & vbCrLf
-                                        DisplayMessages(ComStr, 2)
+                                        DisplayMessages(ComStr, MsgType.CRes)
                                         Application.DoEvents()
 
                                         ' ChangeMode comes before the send so the CWD reply is
@@ -218,7 +218,7 @@ Partial Public Class EazyMain
                                         EnableKeepAliveTimer()
                                     Else
                                         Dim ComStr As String = "TYPE A" & vbCrLf
-                                        DisplayMessages(ComStr, 2)
+                                        DisplayMessages(ComStr, MsgType.CRes)
                                         Application.DoEvents()
                                         Threading.Thread.Sleep(5)
                                         ' TYPE A sets ASCII mode for the listing. Switching the
@@ -239,7 +239,7 @@ Partial Public Class EazyMain
                             Select Case chkint
                                 Case 200
                                     Dim ComStr As String = "PASV" & vbCrLf
-                                    DisplayMessages(ComStr, 2)
+                                    DisplayMessages(ComStr, MsgType.CRes)
                                     Application.DoEvents()
                                     .SendFTPCommands(ComStr, "PASV")
                             End Select
@@ -253,7 +253,7 @@ Partial Public Class EazyMain
                                     ' connection to arrive on.
                                     .SendPortCommand(ServerResponse, "PORT")
                                     Dim ComStr As String = "LIST" & vbCrLf
-                                    DisplayMessages(ComStr, 2)
+                                    DisplayMessages(ComStr, MsgType.CRes)
                                     Application.DoEvents()
                                     .SendFTPCommands(ComStr, "LIST")
                             End Select
@@ -309,7 +309,7 @@ Partial Public Class EazyMain
                                 Case 250
                                     Dim ComStr As String
                                     ComStr = "PWD" & vbCrLf
-                                    DisplayMessages(ComStr, 2)
+                                    DisplayMessages(ComStr, MsgType.CRes)
                                     .ChangeMode("isConnect")
                                     .SendFTPCommands(ComStr, "PWD")
                                 ' A failed CWD keeps its code in iReplycode and sends nothing
@@ -327,7 +327,7 @@ Partial Public Class EazyMain
                             Select Case chkint
                                 Case 200
                                     Dim ComStr As String = "PASV" & vbCrLf
-                                    DisplayMessages(ComStr, 2)
+                                    DisplayMessages(ComStr, MsgType.CRes)
 
                                     .SendFTPCommands(ComStr, "PASV")
 
@@ -341,7 +341,7 @@ Partial Public Class EazyMain
                                     '8-4-2005
                                     .SendPortCommand(ServerResponse, "PORT")
                                     Dim ComStr As String = "STOR " & GlobalMod.StrFileName & vbCrLf
-                                    DisplayMessages(ComStr, 2)
+                                    DisplayMessages(ComStr, MsgType.CRes)
 
                                     .SendFTPCommands(ComStr, "STOR")
 
@@ -390,7 +390,7 @@ Partial Public Class EazyMain
                                             If CheckCompleteStatus() = False Then
                                                 Dim ComStr As String = "PWD" & vbCrLf
                                                 deleteNode(TxtServerpath.Text)
-                                                DisplayMessages(ComStr, 2)
+                                                DisplayMessages(ComStr, MsgType.CRes)
                                                 .ChangeMode("isConnect")
                                                 .SendFTPCommands(ComStr, "PWD")
                                             End If
@@ -418,7 +418,7 @@ Partial Public Class EazyMain
                                 Case 200
                                     Dim ComStr As String
                                     ComStr = "PASV" & vbCrLf
-                                    DisplayMessages(ComStr, 2)
+                                    DisplayMessages(ComStr, MsgType.CRes)
                                     .SendFTPCommands(ComStr, "PASV")
                             End Select
                         Case "PASV"
@@ -437,12 +437,12 @@ Partial Public Class EazyMain
                                     If fileRestart = False Then
                                         Dim ComStr As String
                                         ComStr = "RETR " & dpath & vbCrLf
-                                        DisplayMessages(ComStr, 2)
+                                        DisplayMessages(ComStr, MsgType.CRes)
                                         .SendFTPCommands(ComStr, "RETR")
                                     Else
                                         Dim ComStr As String
                                         ComStr = "REST " & fileResumePos.ToString & vbCrLf
-                                        DisplayMessages(ComStr, 2)
+                                        DisplayMessages(ComStr, MsgType.CRes)
                                         .SendFTPCommands(ComStr, "REST")
                                         fileRestart = False
                                     End If
@@ -456,7 +456,7 @@ Partial Public Class EazyMain
                                     Dim ComStr As String
 
                                     ComStr = "RETR " & dpath & vbCrLf
-                                    DisplayMessages(ComStr, 2)
+                                    DisplayMessages(ComStr, MsgType.CRes)
                                     .SendFTPCommands(ComStr, "RETR")
 
                             End Select
@@ -536,7 +536,7 @@ Partial Public Class EazyMain
                                 Case 257
                                     Dim ComStr As String
                                     ComStr = "PWD" & vbCrLf
-                                    DisplayMessages(ComStr, 2)
+                                    DisplayMessages(ComStr, MsgType.CRes)
 
                                     .ChangeMode("isConnect")
                                     .SendFTPCommands(ComStr, "PWD")
@@ -551,7 +551,7 @@ Partial Public Class EazyMain
                                 Case 250
                                     Dim ComStr As String
                                     ComStr = "PWD" & vbCrLf
-                                    DisplayMessages(ComStr, 2)
+                                    DisplayMessages(ComStr, MsgType.CRes)
 
                                     .ChangeMode("isConnect")
                                     .SendFTPCommands(ComStr, "PWD")
@@ -569,7 +569,7 @@ Partial Public Class EazyMain
 
                                     Dim ComStr As String
                                     ComStr = "RNTO " & strNewFileName & vbCrLf
-                                    DisplayMessages(ComStr, 2)
+                                    DisplayMessages(ComStr, MsgType.CRes)
 
 
                                     .SendFTPCommands(ComStr, "RNTO")
@@ -585,7 +585,7 @@ Partial Public Class EazyMain
 
                                     Dim ComStr As String
                                     ComStr = "PWD" & vbCrLf
-                                    DisplayMessages(ComStr, 2)
+                                    DisplayMessages(ComStr, MsgType.CRes)
                                     .ChangeMode("isConnect")
                                     .SendFTPCommands(ComStr, "PWD")
 
@@ -608,7 +608,7 @@ Partial Public Class EazyMain
                                         MoveProbe = False
                                         Dim ComStr As String
                                         ComStr = "RNFR " & GlobalMod.movefile & vbCrLf
-                                        DisplayMessages(ComStr, 2)
+                                        DisplayMessages(ComStr, MsgType.CRes)
 
                                         .ChangeMode("isMoveFolder")
                                         .SendFTPCommands(ComStr, "RNFR")
@@ -619,7 +619,7 @@ Partial Public Class EazyMain
                                     ' moveFolderto "/pub" with movefile "a.txt" sends "RNTO
                                     ' /pub/a.txt".
                                     ComStr = "RNTO " & GlobalMod.moveFolderto & "/" & GlobalMod.movefile & vbCrLf
-                                    DisplayMessages(ComStr, 2)
+                                    DisplayMessages(ComStr, MsgType.CRes)
                                     .ChangeMode("isMoveFolder")
                                     .SendFTPCommands(ComStr, "RNTO")
 
@@ -638,7 +638,7 @@ Partial Public Class EazyMain
                                         Dim ComStr As String
                                         ComStr = "PWD" & vbCrLf
 
-                                        DisplayMessages(ComStr, 2)
+                                        DisplayMessages(ComStr, MsgType.CRes)
                                         deleteNode(TxtServerpath.Text)
                                         .ChangeMode("isConnect")
                                         GlobalMod.movefile = ""
@@ -664,7 +664,7 @@ Partial Public Class EazyMain
                                         Dim ComStr As String
                                         ComStr = "PWD" & vbCrLf
 
-                                        DisplayMessages(ComStr, 2)
+                                        DisplayMessages(ComStr, MsgType.CRes)
                                         deleteNode(TxtServerpath.Text)
                                         .ChangeMode("isConnect")
                                         .SendFTPCommands(ComStr, "PWD")
@@ -686,7 +686,7 @@ Partial Public Class EazyMain
                                 Case 200
                                     'Sending PASV command to server
                                     Dim ComStr As String = "PASV" & vbCrLf
-                                    DisplayMessages(ComStr, 2)
+                                    DisplayMessages(ComStr, MsgType.CRes)
                                     .SendFTPCommands(ComStr, "PASV")
                             End Select
 
@@ -697,7 +697,7 @@ Partial Public Class EazyMain
                                     .SendPortCommand(ServerResponse, "PORT")
                                     'Sending RETR command to server
                                     Dim ComStr As String = "RETR " & GlobalMod.StrFileName & vbCrLf
-                                    DisplayMessages(ComStr, 2)
+                                    DisplayMessages(ComStr, MsgType.CRes)
                                     .SendFTPCommands(ComStr, "RETR")
                             End Select
                         Case "RETR"
@@ -729,7 +729,7 @@ Partial Public Class EazyMain
                                     Dim ComStr As String
                                     ComStr = "PWD" & vbCrLf
 
-                                    DisplayMessages(ComStr, 2)
+                                    DisplayMessages(ComStr, MsgType.CRes)
                                     .ChangeMode("isConnect")
                                     .SendFTPCommands(ComStr, "PWD")
 

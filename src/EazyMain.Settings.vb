@@ -127,7 +127,7 @@ Partial Public Class EazyMain
             ' A command is sent only while connected and with KeepAlive "ON".
             If ConnectFlag = True And KeepAlive = "ON" Then
                 Dim keepalivecmd As String = keepAliveCmdsarylist(c) + vbCrLf
-                DisplayMessages(keepalivecmd, 2)
+                DisplayMessages(keepalivecmd, MsgType.CRes)
                 objftp.ChangeMode("isOptionCommands")
                 objftp.SendFTPCommands(keepalivecmd, CType(keepAliveCmdsarylist(c), String))
                 ' Commands are sent in turn and wrap around. With 3 commands, ticks send items 0,

@@ -100,9 +100,9 @@ Partial Public Class EazyMain
 
     Private Sub lvserverfiles_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvserverfiles.ColumnClick
         Try
-            ' 0 is SortOrder.None. This stops the ListView's built-in sort from reordering the
-            ' rows after they are swapped by hand.
-            lvserverfiles.Sorting = 0
+            ' This stops the ListView's built-in sort from reordering the rows after they are
+            ' swapped by hand.
+            lvserverfiles.Sorting = SortOrder.None
             Select Case e.Column
                 Case 0
                     SortByFileName(lvserverfiles)
@@ -496,7 +496,7 @@ Partial Public Class EazyMain
 
 
     Private Sub LVClient_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles LVClient.ColumnClick
-        LVClient.Sorting = 0
+        LVClient.Sorting = SortOrder.None
 
         Select Case e.Column
             Case 0
@@ -581,8 +581,8 @@ Partial Public Class EazyMain
     End Sub
 
     Private Sub LVClient_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles LVClient.KeyDown
-        ' 13 is the Enter key code, so Enter behaves like a double-click.
-        If e.KeyCode = 13 Then
+        ' Enter behaves like a double-click.
+        If e.KeyCode = Keys.Enter Then
             LVClient_DoubleClick(sender, e)
         ElseIf e.KeyCode = Keys.Delete Then
             ClientDelete()
@@ -601,8 +601,8 @@ Partial Public Class EazyMain
     End Sub
 
     Private Sub lvserverfiles_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lvserverfiles.KeyDown
-        ' 13 is the Enter key code. Enter opens the server entry as a double-click would.
-        If e.KeyCode = 13 Then
+        ' Enter opens the server entry as a double-click would.
+        If e.KeyCode = Keys.Enter Then
             lvserverfiles_DoubleClick(sender, e)
         ElseIf e.KeyCode = Keys.Delete Then
             mnuSDelete_Click(sender, e)

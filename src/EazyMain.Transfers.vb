@@ -755,7 +755,7 @@ Partial Public Class EazyMain
                 'Assci Mode
                 strSendCom = "TYPE A" & vbCrLf
             End If
-            DisplayMessages(strSendCom, 2)
+            DisplayMessages(strSendCom, MsgType.CRes)
             ' View mode must be set before the TYPE command is sent, so the reply is handled as a
             ' view request.
             fileMode = "View"

@@ -31,7 +31,7 @@ Public Class Filterfrm
     End Sub
 
     Private Sub TxtFolder_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtFolder.KeyDown
-        If e.KeyValue <> 13 Then Exit Sub
+        If e.KeyValue <> Keys.Enter Then Exit Sub
         BtnOk_Click(sender, e)
     End Sub
 

@@ -327,8 +327,7 @@ Module GlobalMod
 
     Sub DefaultTitleColor()
         TBCclrA = 255
-        ' CSIDL_TEMPLATES is &H15, so the red component is set to 21.
-        TBCclrR = CSIDL_TEMPLATES
+        TBCclrR = 21
         TBCclrG = 98
         TBCclrB = 175
         TFCclrA = 255

@@ -87,8 +87,8 @@ Public Class MakeDirfrm
     End Sub
 
     Private Sub TxtFolder_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtFolder.KeyDown
-        ' 13 is Enter, which acts like Ok.
-        If (e.KeyValue = 13) Then
+        ' Enter acts like Ok.
+        If (e.KeyValue = Keys.Enter) Then
             BtnOk_Click(sender, e)
         End If
     End Sub

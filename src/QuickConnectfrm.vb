@@ -133,9 +133,9 @@ Partial Public Class QuickConnectfrm
 	End Sub
 
 	Private Sub txtPort_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPort.KeyPress
-		' Only digits (48-57) and backspace (8) get through, so with MaxLength 5 the port is
+		' Only digits and backspace get through, so with MaxLength 5 the port is
 		' typed as at most five digits.
-		If (e.KeyChar >= Chr(48) And e.KeyChar <= Chr(57)) Or e.KeyChar = Chr(8) Then
+		If (e.KeyChar >= "0"c And e.KeyChar <= "9"c) Or e.KeyChar = ControlChars.Back Then
 			e.Handled = False
 		Else
 			e.Handled = True

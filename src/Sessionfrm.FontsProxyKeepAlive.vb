@@ -263,9 +263,8 @@ Partial Public Class Sessionfrm
             fntDlg.ShowEffects = False
             fntDlg.Font = New Font(CSfntname, CSfntsize, CSfntstyle)
 
-            ' ShowDialog returns DialogResult.Cancel, which is 2, when the user cancels. In that
-            ' case the stored font stays unchanged and nothing is saved.
-            If 2 = fntDlg.ShowDialog() Then
+            ' When the user cancels, the stored font stays unchanged and nothing is saved.
+            If DialogResult.Cancel = fntDlg.ShowDialog() Then
                 Exit Sub
             End If
             btnCSfont.Font = fntDlg.Font
@@ -287,7 +286,7 @@ Partial Public Class Sessionfrm
         Try
             fntDlg.ShowEffects = False
             fntDlg.Font = New Font(QTfntname, QTfntsize, QTfntstyle)
-            If 2 = fntDlg.ShowDialog() Then
+            If DialogResult.Cancel = fntDlg.ShowDialog() Then
                 Exit Sub
             End If
             btnQTfont.Font = fntDlg.Font
@@ -305,7 +304,7 @@ Partial Public Class Sessionfrm
         Try
             fntDlg.ShowEffects = False
             fntDlg.Font = New Font(Logfntname, Logfntsize, Logfntstyle)
-            If 2 = fntDlg.ShowDialog() Then
+            If DialogResult.Cancel = fntDlg.ShowDialog() Then
                 Exit Sub
             End If
             btnlogfont.Font = fntDlg.Font
@@ -355,7 +354,7 @@ Partial Public Class Sessionfrm
                 clrDlg.Color = Color.FromArgb(TBCclrA, TBCclrR, TBCclrG, TBCclrB)
                 ' Cancelling the colour dialog exits before the preview and the save run. The
                 ' foreground controls have already been enabled at this point.
-                If 2 = clrDlg.ShowDialog Then
+                If DialogResult.Cancel = clrDlg.ShowDialog Then
                     Exit Sub
                 End If
                 TBCclrA = clrDlg.Color.A
@@ -376,7 +375,7 @@ Partial Public Class Sessionfrm
     Private Sub CmdFore_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdFore.Click
         Try
             clrDlg.Color = Color.FromArgb(TFCclrA, TFCclrR, TFCclrG, TFCclrB)
-            If 2 = clrDlg.ShowDialog Then
+            If DialogResult.Cancel = clrDlg.ShowDialog Then
                 Exit Sub
             End If
             TFCclrA = clrDlg.Color.A
@@ -423,8 +422,8 @@ Partial Public Class Sessionfrm
     Private Sub txtcmdsAdd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtcmdsAdd.KeyDown
         Dim str As String
         Try
-            ' KeyValue 13 is Enter. Unlike the Add button, this path ignores empty text.
-            If e.KeyValue = 13 Then
+            ' Unlike the Add button, this path ignores empty text.
+            If e.KeyValue = Keys.Enter Then
                 str = txtcmdsAdd.Text
                 txtcmdsAdd.Text = ""
                 If Not str = "" Then

@@ -218,12 +218,12 @@ Public Class Wizardfrm
         End If
     End Sub
     Private Sub TxtSiteName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtSiteName.KeyDown
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             BtnNext_Click(sender, e)
         End If
     End Sub
     Private Sub TxtPass_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPass.KeyDown
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             BtnNext_Click(sender, e)
         End If
     End Sub
