@@ -58,7 +58,7 @@ Public Class ChangeDirfrm
         changeDir = TxtChangeDir.Text
 
         ' An empty path keeps the dialog open, so Ok never hands back an empty changeDir.
-        If changeDir.Length.ToString <> 0 Then
+        If changeDir.Length <> 0 Then
             Me.Close()
         Else
             MessageBox.Show("Path not specified", "EazyFTP MEssages")

@@ -205,7 +205,7 @@ Partial Public Class EazyMain
             ' so a later dialog does not pick up a stale name.
             dname = strMakedir
             strMakedir = ""
-            Dim itm, i As Integer
+            Dim i As Integer
             Dim nodevalue1 As String
             If dname.Length = 0 Then Exit Sub
 
@@ -332,11 +332,8 @@ Partial Public Class EazyMain
 
     Private Sub mnuUpload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUpload.Click
         System.Windows.Forms.Application.DoEvents()
-        Dim lvColumn As ColumnHeader
         Dim I As Integer
-        Dim CPST As String
         Dim Lvi As ListViewItem
-        Dim TempClientPath As String
         Try
             LblConGif.Visible = True
             LblTab.Text = "Please Wait..Server Responding"

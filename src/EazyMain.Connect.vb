@@ -342,8 +342,6 @@ Partial Public Class EazyMain
                 ' SetFileIcons always gets a path ending in "\", or the Linux root "/".
                 If ClientPath.EndsWith("\") = False And ClientPath.EndsWith("/") = False Then
                     ClientPath += "\"
-                Else
-                    ClientPath = ClientPath
                 End If
 
                 SetFileIcons(ClientPath)
@@ -361,7 +359,6 @@ Partial Public Class EazyMain
         oParent.Tag = oParent.FullPath.Substring(8).Replace("/\", "/")
 
         Dim oDir As IO.DirectoryInfo
-        Dim oFile As IO.FileInfo
         'ROOT PATH
         Dim oCurrentDirInfo As New IO.DirectoryInfo(CStr(oParent.Tag).TrimEnd("/"c) & "\")
         Dim oNewNode As TreeNode
@@ -449,37 +446,30 @@ Partial Public Class EazyMain
 
             ' Each line goes in at the end of the log, whatever the user has selected there.
             rtbMessages.Select(rtbMessages.TextLength, 0)
-            Dim LogTxt As String
             If colorCode = 1 Then
                 ' Setting SelectionColor before SelectedText colours only the inserted text.
                 ' Earlier lines keep their colours.
                 rtbMessages.SelectionColor = Color.FromArgb(LogToclrA, LogToclrR, LogToclrG, LogToclrB)
                 rtbMessages.SelectedText = "<From Server :>" & SvrResponse
-                LogTxt = "<From Server :>" & SvrResponse
 
 
             ElseIf colorCode = 2 Then
                 rtbMessages.SelectionColor = Color.FromArgb(LogFromclrA, LogFromclrR, LogFromclrG, LogFromclrB)
                 rtbMessages.SelectedText = "<To Server :>" & SvrResponse
-                LogTxt = "<To Server :>" & SvrResponse
 
             ElseIf colorCode = 3 Then
                 rtbMessages.SelectionColor = Color.FromArgb(LogErrorclrA, LogErrorclrR, LogErrorclrG, LogErrorclrB)
                 rtbMessages.SelectedText = "<Error Messages:>" & SvrResponse
-                LogTxt = "<Error Messages :>" & SvrResponse
 
             ElseIf colorCode = 4 Then
                 rtbMessages.SelectionColor = Color.FromArgb(LogStatusclrA, LogStatusclrR, LogStatusclrG, LogStatusclrB)
                 rtbMessages.SelectedText = "<Status :>" & SvrResponse
-                LogTxt = "<Status :>" & SvrResponse
 
             ElseIf colorCode = 5 Then
                 rtbMessages.SelectionColor = Color.FromArgb(LogSessionclrA, LogSessionclrR, LogSessionclrG, LogSessionclrB)
                 rtbMessages.SelectedText = "<Session :>" & SvrResponse
-                LogTxt = "<Session :>" & SvrResponse
 
             End If
-            Dim Length As String = Len(rtbMessages.Text)
             rtbMessages.SelectionStart = rtbMessages.MaxLength
         Catch
             Err.Clear()

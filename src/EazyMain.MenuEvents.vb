@@ -314,7 +314,6 @@ Partial Public Class EazyMain
         ' An exact duplicate is skipped, so reconnecting to a listed site neither re-adds it nor
         ' moves it.
         If Not RecentFilesAry.Contains(strSites) Then
-            Dim Count As Integer = RecentFilesAry.Count
             ' The list holds at most 10 entries. Adding an 11th removes the oldest at index 0, so
             ' every entry shifts down one slot and the newest ends at index 9.
             If RecentFilesAry.Count = 10 Then
@@ -371,9 +370,7 @@ Partial Public Class EazyMain
     ''' is none. xmldoc must already be loaded before this is called.
     ''' </summary>
     Public Function BrowserIntegration(ByVal StrPass As String) As String
-        Dim xmlElem As Xml.XmlElement
         Dim nodeList As Xml.XmlNodeList
-        Dim count As Integer
 
         nodeList = xmldoc.GetElementsByTagName(StrPass)
         If nodeList.Count > 0 Then
@@ -419,8 +416,7 @@ Partial Public Class EazyMain
     End Sub
 
     Private Sub mnuToolTitle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuToolTitle.Click
-        Dim ArrtxtDetails As ArrayList = New ArrayList
-        Dim i, Cnt As Integer
+        Dim i As Integer
         ' The checked state records which height is in use: 40 when unchecked, 53 when checked.
         ' Each click switches to the other.
         If mnuToolTitle.Checked = True Then

@@ -385,9 +385,7 @@ Partial Public Class EazyMain
 
             ' A trailing backslash is added so that the path and the item name join directly, e.g.
             ' "C:\Data" and "a.txt" give "C:\Data\a.txt".
-            If GlobalMod.ClientPath.EndsWith("\") = True Then
-                GlobalMod.ClientPath = GlobalMod.ClientPath
-            Else
+            If GlobalMod.ClientPath.EndsWith("\") = False Then
                 GlobalMod.ClientPath = GlobalMod.ClientPath & "\"
                 TxtClientPath.Text = GlobalMod.ClientPath
             End If

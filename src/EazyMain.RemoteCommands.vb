@@ -52,8 +52,6 @@ Partial Public Class EazyMain
     Private Sub schTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles schTimer.Tick
         Try
             System.Windows.Forms.Application.DoEvents()
-            Dim xmldom As New XmlDocument
-            Dim i As Integer = 0
             Dim elem As XmlElement
             Dim xmlDoc As New XmlDocument
             Dim GroupName As String
@@ -220,7 +218,6 @@ Partial Public Class EazyMain
                MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.No Then
                 Exit Sub
             End If
-            Dim strpath As String
             Dim DelFolder As Integer
             Dim folname As String
             Dim k As Integer
@@ -480,7 +477,6 @@ Partial Public Class EazyMain
         System.Windows.Forms.Application.DoEvents()
     End Sub
     Public Sub MovetoTransfered(ByVal transtype As String)
-        Dim cnt As Integer = LVTransfered.Items.Count
         Dim item As ListViewItem
         ' STOR rows get icon 7 and the remote path. Everything else is recorded as a download with
         ' icon 6 and SavePath. Columns are name, size, path and time.
@@ -538,11 +534,10 @@ Partial Public Class EazyMain
 #Region "Quick Connect Info"
     Private Sub QuickConnectInfo(ByVal sessiondetails As String)
         If sessiondetails <> "" Then
-            Dim field As String = sessiondetails
             Dim QuickArray As Array
             ' Expects "host|port|user|password". Fewer than four fields throws, and extra fields
             ' are ignored.
-            QuickArray = field.Split("|")
+            QuickArray = sessiondetails.Split("|")
             CmbHostAddress.Text = QuickArray(0)
             TxtPort.Text = QuickArray(1)
             TxtUser.Text = QuickArray(2)

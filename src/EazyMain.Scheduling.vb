@@ -141,10 +141,9 @@ Partial Public Class EazyMain
     Public Sub DeleteSchGroups()
         Dim doc As New Xml.XmlDocument
         Dim dleNode As Xml.XmlElement
-        Dim ct, j As Integer
+        Dim ct As Integer
         Dim x, strListGrps As String
         Dim Schdgrouparray As Array
-        Dim nodindx As Integer
         Try
             If QueueGrps.Count > 0 Then
                 ' With no resolver, the document's DTD and external references are not fetched
@@ -169,9 +168,6 @@ Partial Public Class EazyMain
                     Next
                 Next
                 QueueGrps.RemoveAt(0)
-                For Each x In QueueGrps
-
-                Next
 
 
                 doc.Save(Application.StartupPath & "\SchTimer.xml")
@@ -289,8 +285,7 @@ Partial Public Class EazyMain
                     End If
 
                 ElseIf GlobalMod.fileMode = "Execute" Then
-                    Dim proc As Process
-                    proc = System.Diagnostics.Process.Start(viewpath)
+                    System.Diagnostics.Process.Start(viewpath)
 
                 ElseIf GlobalMod.fileMode = "Editor" Then
 
@@ -302,7 +297,6 @@ Partial Public Class EazyMain
     End Sub
 
     Public Sub Reconnect()
-        Dim Lgstring As String
         Dim LogStatus As String
         Dim intIndex As Integer
 

@@ -563,9 +563,9 @@ Partial Public Class EazyMain
                 istr = istr & "\" & LVClient.SelectedItems(0).Text
             End If
             If str = "E" Then
-                Dim pr As System.Diagnostics.Process = System.Diagnostics.Process.Start(istr)
+                System.Diagnostics.Process.Start(istr)
             Else
-                Dim pr As System.Diagnostics.Process = System.Diagnostics.Process.Start("Notepad.exe", """" & istr & """")
+                System.Diagnostics.Process.Start("Notepad.exe", """" & istr & """")
             End If
         Catch
             Err.Clear()

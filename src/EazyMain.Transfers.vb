@@ -6,7 +6,7 @@ Partial Public Class EazyMain
     '**********Implementation for Folder Uploading Process->04Dec2007******************
     Private Sub FolderUpDown(ByVal FolderPath As String, ByVal svpath As String)
         Try
-            Dim i, leng, ItemCount As Integer
+            Dim leng, ItemCount As Integer
             Dim strtemp As String
             Dim ItemList As ArrayList
             Dim FolderList As ArrayList
@@ -77,9 +77,7 @@ Partial Public Class EazyMain
                                 newfrms.LblFile.Text = sfilePath & " Already exists do  you want to overwrite"
                                 newfrms.btnOverwrite.Focus()
                                 newfrms.ShowDialog()
-                                ' Checked becomes the string "True" or "False" and is converted
-                                ' back to Boolean on assignment.
-                                Me.AllFlag = newfrms.ChkAll.Checked.ToString
+                                Me.AllFlag = newfrms.ChkAll.Checked
                             End If
                         ElseIf FileOptions = "Skip" Then
                             optFlag = False
@@ -164,7 +162,7 @@ Partial Public Class EazyMain
     ''' Returns False when the list is empty.
     ''' </summary>
     Private Function checkforFolder(ByVal fname As String, ByVal lv As ListView) As Boolean
-        Dim i, fileidex As Integer
+        Dim fileidex As Integer
         Dim bolFileExist As Boolean
         For fileidex = 0 To lv.Items.Count - 1
             If fname = lv.Items(fileidex).Text Then
@@ -182,8 +180,6 @@ Partial Public Class EazyMain
         Try
             Dim fExist, bolFileExist As Boolean
             Dim strExt As String
-            Dim strform As String()
-            Dim okvalue As Boolean
             Dim fileidex, dotindx, bslash As Integer
             If LVQueue.Items.Count > 0 Then
                 StrFilePathName = LVQueue.Items(0).Text
@@ -214,8 +210,6 @@ Partial Public Class EazyMain
                             strExt = StrFileName.Substring(dotindx + 1).ToLower
                             strExt = CheckExtension(strExt)
                             StrFileName = StrFileName.Substring(0, dotindx) & "." & strExt
-                        Else
-                            StrFileName = StrFileName
                         End If
                         For fileidex = 0 To lvserverfiles.Items.Count - 1
                             ' The check uses the rebuilt name, so an existing remote file is only
@@ -245,7 +239,7 @@ Partial Public Class EazyMain
                                         newfrms.LblFile.Text = StrFileName & " Already exists do  you want to rename"
                                         newfrms.btnOverwrite.Focus()
                                         newfrms.ShowDialog()
-                                        Me.AllFlag = newfrms.ChkAll.Checked.ToString
+                                        Me.AllFlag = newfrms.ChkAll.Checked
                                         newfrms.Dispose()
                                     End If
                                     If optFlag = True Then
@@ -428,7 +422,7 @@ Partial Public Class EazyMain
     ''' </summary>
     Public Sub DownloadingFiles()
         Try
-            Dim i, fileidex As Integer
+            Dim fileidex As Integer
             Dim bolfileexist As Boolean
 
             Dim strExt As String
@@ -468,7 +462,7 @@ Partial Public Class EazyMain
                                 newfrms.LblFile.Text = StrFileName & "Already exists do  you want to rename"
                                 newfrms.btnOverwrite.Focus()
                                 newfrms.ShowDialog()
-                                Me.AllFlag = newfrms.ChkAll.Checked.ToString
+                                Me.AllFlag = newfrms.ChkAll.Checked
                             End If
                             If optFlag = True Then
                                 DisplayMessages("File Overwritten upon User Confirmation" & vbCrLf, 5)
@@ -574,7 +568,7 @@ Partial Public Class EazyMain
                             newfrm.LblFile.Text = SaveFolderPath & " Already exists do  you want to overwrite"
                             newfrm.btnOverwrite.Focus()
                             newfrm.ShowDialog()
-                            Me.AllFlag = newfrm.ChkAll.Checked.ToString
+                            Me.AllFlag = newfrm.ChkAll.Checked
                         End If
                         If optFlag = True Then
                             System.IO.Directory.Delete(SavingPath & SaveFolderPath, True)
@@ -729,8 +723,7 @@ Partial Public Class EazyMain
 
     '********************Viewing Files Menu item on Right click event on server********
     Private Sub mnuSView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSView.Click
-        Dim strViewstring, strExt, strSendCom As String
-        Dim fileindex As Integer
+        Dim strExt, strSendCom As String
         Dim dotindx As Integer
         If lvserverfiles.SelectedItems.Count = 0 Then Exit Sub
         LblConGif.Visible = True

@@ -477,18 +477,16 @@ Partial Public Class Sessionfrm
     Private Sub btnListSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnListSave.Click
         Dim strToSave As String
         Try
-            ' Checked.ToString gives "True" or "False", and CBool turns it back into the same
-            ' Boolean.
-            clientLastTime = CBool(chkclntLastTime.Checked.ToString)
-            serverFileGroup = CBool(chksvrFileGroup.Checked.ToString)
-            serverowner = CBool(chksvrowner.Checked.ToString)
-            serverattributes = CBool(chksvrAttributes.Checked.ToString)
-            serverLastAccess = CBool(chksvrLastAccess.Checked.ToString)
-            serverFileSize = CBool(chksvrFileSize.Checked.ToString)
-            serverFileName = CBool(chksvrFileName.Checked.ToString)
-            clientFileName = CBool(ChkClntFileName.Checked.ToString)
-            clientFileSize = CBool(ChkclntFileSize.Checked.ToString)
-            clientLastAccess = CBool(chkclntLastAccess.Checked.ToString)
+            clientLastTime = chkclntLastTime.Checked
+            serverFileGroup = chksvrFileGroup.Checked
+            serverowner = chksvrowner.Checked
+            serverattributes = chksvrAttributes.Checked
+            serverLastAccess = chksvrLastAccess.Checked
+            serverFileSize = chksvrFileSize.Checked
+            serverFileName = chksvrFileName.Checked
+            clientFileName = ChkClntFileName.Checked
+            clientFileSize = ChkclntFileSize.Checked
+            clientLastAccess = chkclntLastAccess.Checked
             viewtype = CmbClient.Text
 
             SessionFlag = "ListChanged"

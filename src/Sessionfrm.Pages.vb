@@ -30,7 +30,6 @@ Partial Public Class Sessionfrm
     End Sub
 
     Private Sub Sessionfrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim intnode As Integer
         ' The form sees key presses before the focused control does.
         KeyPreview = True
         ' Sessions.xml is read from the program folder, the same path SaveSessionInfo writes to.
@@ -41,7 +40,6 @@ Partial Public Class Sessionfrm
         ' The title colours are rebuilt from their stored ARGB components.
         LblTitle.BackColor = Color.FromArgb(TBCclrA, TBCclrR, TBCclrG, TBCclrB)
         LblTitle.ForeColor = Color.FromArgb(TFCclrA, TFCclrR, TFCclrG, TFCclrB)
-        intnode = SessionTV.Nodes.IndexOf(SessionTV.SelectedNode)
         CheckTitle("Customize Options")
     End Sub
 
@@ -305,14 +303,8 @@ Partial Public Class Sessionfrm
         Catch
             ' On any parse failure the log path falls back to the program folder and logging shows
             ' as off.
-            Dim ipAddress As String = ""
-            Dim logstatus As String = "OFF"
             txtLogSave.Text = Application.StartupPath
-            If logstatus = "ON" Then
-                ChkLog.Checked = True
-            Else
-                ChkLog.Checked = False
-            End If
+            ChkLog.Checked = False
         End Try
     End Sub
    

@@ -123,8 +123,8 @@ Partial Public Class Sessionfrm
                 'While connection error is found numbers of retry are concatenated with values of 
                 'Complete transfer drop-down, Open on task-tray and Show Icons in Assistance window checklist
                 'and stored in sessiontable
-                systemtray = CBool(chkSystray.Checked.ToString)
-                AssIcons = CBool(chkIcons.Checked.ToString)
+                systemtray = chkSystray.Checked
+                AssIcons = chkIcons.Checked
                 ConRetry = CInt(txtRetry.Text)
                 CompleteStatus = cmbcomplete.Text
                 Dim value As String = txtRetry.Text & "|" & cmbcomplete.Text & "|" & systemtray & "|" & AssIcons
