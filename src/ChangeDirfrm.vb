@@ -44,7 +44,7 @@ Public Class ChangeDirfrm
 
 
     End Sub
-    Private Sub FileProfrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ChangeDirfrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Lets Escape reach the form's KeyDown while the text box has focus.
         Me.KeyPreview = True

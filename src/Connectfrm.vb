@@ -30,7 +30,7 @@ Public Class Connectfrm
         GlobalMod.Frmflag = False
         Me.Close()
     End Sub
-    Private Sub Connect_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Connectfrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         Me.LblTitle.BackColor = Color.FromArgb(TBCclrA, TBCclrR, TBCclrG, TBCclrB)
         Me.LblTitle.ForeColor = Color.FromArgb(TFCclrA, TFCclrR, TFCclrG, TFCclrB)
@@ -403,7 +403,7 @@ Public Class Connectfrm
                 EditQC.txtHostAddress.Text = LblHostAddress.Text
                 EditQC.txtUserName.Text = LblUserName.Text
                 EditQC.txtPwd.Text = LblPwdDup.Text
-                Editqc.txtPort.Text = lblPort.Text
+                EditQC.txtPort.Text = LblPort.Text
                 EditQC.TxtLocal.Text = LblLocalPath.Text
                 EditQC.TxtServer.Text = LblServerPath.Text
                 If LblLoginType.Text = "Normal" Then
@@ -422,7 +422,7 @@ Public Class Connectfrm
                 LblUserName.Text = strUser
                 LblPwd.Text = strPwd
                 LblPwdDup.Text = strPwd
-                Lblport.Text = CStr(intPort)
+                LblPort.Text = CStr(intPort)
                 LblLoginType.Text = StrLoginType
                 LblLocalPath.Text = strLocalPath
                 LblServerPath.Text = strServerPath
@@ -439,7 +439,7 @@ Public Class Connectfrm
                 Next
                 'Update the Treeview
                 TV.SelectedNode.Text = LblSiteName.Text
-                Str = {LblSiteName.Text, "~", LblHostAddress.Text, "~", LblUserName.Text, "~", LblPwdDup.Text, "~", Lblport.Text, "~", LblLoginType.Text, "~", LblLocalPath.Text, "~", LblServerPath.Text}
+                Str = {LblSiteName.Text, "~", LblHostAddress.Text, "~", LblUserName.Text, "~", LblPwdDup.Text, "~", LblPort.Text, "~", LblLoginType.Text, "~", LblLocalPath.Text, "~", LblServerPath.Text}
                 FrmData = String.Concat(Str)
                 'Update the existing file with the new Values
                 FileOpen(1, Application.StartupPath & "\" & TV.SelectedNode.FullPath, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)

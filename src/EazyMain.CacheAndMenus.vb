@@ -320,9 +320,9 @@ Partial Public Class EazyMain
     End Sub
 
     Private Sub EazyMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Dim spflg As Splashfrm
-        spflg = New Splashfrm
-        spflg.Close()
+        Dim spfrm As Splashfrm
+        spfrm = New Splashfrm
+        spfrm.Close()
         Closechanges()
         ' Hiding the tray icon before the form closes stops it from lingering in the notification
         ' area.
@@ -398,7 +398,7 @@ Partial Public Class EazyMain
             transferSchedule = False
 
             ' Auto-rename rules are loaded only once, when the list is still empty.
-            If AutoRenameArylist.Count = 0 Then LoadAutoRename(BrowserIntegration("AutoRename"))
+            If AutoRenameArylist.Count = 0 Then LoadAutoRename(GetSessionInfo("AutoRename"))
             System.Windows.Forms.Application.DoEvents()
             ' The keepalive is switched off before transfers start. It is not re-enabled in this
             ' method.

@@ -14,7 +14,7 @@ Partial Public Class EazyMain
 
 #End Region
 
-    Private Sub TestMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub EazyMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim strtype As String
         Me.WindowState = FormWindowState.Maximized
 
@@ -103,7 +103,7 @@ Partial Public Class EazyMain
         ' character 1 is not read. A value shorter than three characters, or no value, throws and
         ' gives "U" and "T".
         Try
-            strtype = BrowserIntegration("TransferMode")
+            strtype = GetSessionInfo("TransferMode")
             GlobalMod.typemode = strtype.Substring(0, 1)
             GlobalMod.DblClick = strtype.Substring(2, 1)
         Catch
@@ -119,15 +119,15 @@ Partial Public Class EazyMain
         ElseIf GlobalMod.typemode = "U" Then
             Call mnuAuto_Click(sender, e)
         End If
-        FileOptionsinfo(BrowserIntegration("FileTransferRules"))
-        TransferFontcolor(BrowserIntegration("TransferFontColor"))
-        ReconnectDetails(BrowserIntegration("Reconnect"))
-        KeepALiveinfo(BrowserIntegration("KeepAlive"))
+        FileOptionsinfo(GetSessionInfo("FileTransferRules"))
+        TransferFontcolor(GetSessionInfo("TransferFontColor"))
+        ReconnectDetails(GetSessionInfo("Reconnect"))
+        KeepALiveinfo(GetSessionInfo("KeepAlive"))
         ' KeepaliveTimer is declared without New, so AddHandler needs it already assigned. Keep
         ' this after KeepALiveinfo.
         AddHandler KeepaliveTimer.Elapsed, New System.Timers.ElapsedEventHandler(AddressOf KeepAliveTimerFired)
         KeepaliveTimer.SynchronizingObject = Me
-        ConnectionRules(BrowserIntegration("ConnectionRules"))
+        ConnectionRules(GetSessionInfo("ConnectionRules"))
         ' The start folder is listed once ConnectionRules has read the associated icons setting.
         FindAllDrives()
         ' The special folder is shown only when FindAllDrives leaves the client list empty.
@@ -135,15 +135,15 @@ Partial Public Class EazyMain
             SetFileIcons(GlobalMod.GetSpecialFolder(0))
             ClientPath = GlobalMod.GetSpecialFolder(0)
         End If
-        ProxyRules(BrowserIntegration("Proxy"))
-        GlobalMod.EnableSchedule = BrowserIntegration("Scheduler")
-        Titlecolor(BrowserIntegration("TitleColor"))
-        ListViewDetails(BrowserIntegration("List"))
+        ProxyRules(GetSessionInfo("Proxy"))
+        GlobalMod.EnableSchedule = GetSessionInfo("Scheduler")
+        Titlecolor(GetSessionInfo("TitleColor"))
+        ListViewDetails(GetSessionInfo("List"))
 
-        DomainNames(BrowserIntegration("QuickConnect"))
-        SoundFiles(BrowserIntegration("Sounds"))
+        DomainNames(GetSessionInfo("QuickConnect"))
+        SoundFiles(GetSessionInfo("Sounds"))
 
-        LogTextColor(BrowserIntegration("LogColor"))
+        LogTextColor(GetSessionInfo("LogColor"))
 
         ' The connect dialog opens last, after every preference above has been applied.
         Call mnuConnect_Click(sender, e)

@@ -99,7 +99,7 @@ Partial Public Class EazyMain
         ' Binary, Ascii and Auto always draw without an icon.
         COOLMenusOfficeXP2.DrawItem(e, sender, Nothing)
     End Sub
-    Private Sub MesaureModeMenus(ByVal sender As Object, ByVal e As System.Windows.Forms.MeasureItemEventArgs) Handles mnuBinary.MeasureItem, mnuAscii.MeasureItem, mnuAuto.MeasureItem
+    Private Sub MeasureModeMenus(ByVal sender As Object, ByVal e As System.Windows.Forms.MeasureItemEventArgs) Handles mnuBinary.MeasureItem, mnuAscii.MeasureItem, mnuAuto.MeasureItem
         COOLMenusOfficeXP2.MeasureItem(e, sender)
     End Sub
     'HANDLES SERVER MENUS
@@ -226,13 +226,13 @@ Partial Public Class EazyMain
                     objftp.clearbufferdata(226)
                     ' For a path of /pub the command is "CWD /pub" followed by CR LF, which is the
                     ' line ending FTP commands require.
-                    Dim Siqcommand As String = "CWD " + ServerTV.Tag + vbCrLf
-                    DisplayMessages(Siqcommand, MsgType.CRes)
+                    Dim cwdcommand As String = "CWD " + ServerTV.Tag + vbCrLf
+                    DisplayMessages(cwdcommand, MsgType.CRes)
                     ' The mode is set before the command is sent, so it is already in place when
                     ' the CWD reply is handled. Keep this order.
                     objftp.ChangeMode("isSetCurrentDirectory")
                     TxtServerpath.Text = ServerTV.Tag
-                    objftp.SendFTPCommands(Siqcommand, "CWD")
+                    objftp.SendFTPCommands(cwdcommand, "CWD")
 
                 End If
                 LblConGif.Visible = False
@@ -366,13 +366,13 @@ Partial Public Class EazyMain
 
     End Sub
     ''' <summary>
-    ''' This returns the text of the first element whose tag name equals StrPass, or "" when there
+    ''' This returns the text of the first element whose tag name equals Node, or "" when there
     ''' is none. xmldoc must already be loaded before this is called.
     ''' </summary>
-    Public Function BrowserIntegration(ByVal StrPass As String) As String
+    Public Function GetSessionInfo(ByVal Node As String) As String
         Dim nodeList As Xml.XmlNodeList
 
-        nodeList = xmldoc.GetElementsByTagName(StrPass)
+        nodeList = xmldoc.GetElementsByTagName(Node)
         If nodeList.Count > 0 Then
             Return nodeList(0).InnerText
         Else
@@ -380,7 +380,7 @@ Partial Public Class EazyMain
         End If
     End Function
 
-    Private Sub mniIRegister_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuIRegister.Click
+    Private Sub mnuIRegister_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuIRegister.Click
         mnuRegister_Click(sender, e)
     End Sub
 

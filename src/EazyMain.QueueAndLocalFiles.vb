@@ -29,23 +29,23 @@ Partial Public Class EazyMain
     Private Sub SortQueue()
         Try
             Dim i As Integer
-            Dim DirectoryQue As ArrayList
-            Dim FormName As String
+            Dim DownFilesQue As ArrayList
+            Dim EntryName As String
             Dim startindex As Integer
             Dim TotalCnt As Integer = LVQueue.Items.Count
             Dim filesQue As New ArrayList
-            DirectoryQue = New ArrayList
+            DownFilesQue = New ArrayList
 
             For i = 0 To TotalCnt - 1
 
                 If LVQueue.Items(i).SubItems(2).Text = "Download" Then
 
                     startindex = LVQueue.Items(i).SubItems(3).Text.LastIndexOf("/")
-                    FormName = LVQueue.Items(i).SubItems(3).Text.Substring(startindex + 1)
+                    EntryName = LVQueue.Items(i).SubItems(3).Text.Substring(startindex + 1)
                     ' A name with no dot counts as a folder: "pub/docs" goes to the folder lists,
                     ' "pub/a.txt" to the file list. If there is no "/", LastIndexOf gives -1 and
                     ' the whole text is tested.
-                    If InStr(FormName, ".") = 0 Then
+                    If InStr(EntryName, ".") = 0 Then
                         ' Adding Download only Code 
                         DownFolderLst.Add(LVQueue.Items(i).Text & "," & LVQueue.Items(i).SubItems(1).Text & "," & LVQueue.Items(i).SubItems(2).Text & "," & LVQueue.Items(i).SubItems(3).Text & "," & LVQueue.Items(i).SubItems(4).Text & "," & LVQueue.Items(i).SubItems(5).Text & "," & LVQueue.Items(i).SubItems(6).Text)
 
@@ -53,16 +53,16 @@ Partial Public Class EazyMain
                         SelectedItemAryLst.Add(LVQueue.Items(i).SubItems(3).Text & "|" & LVQueue.Items(i).Text)
                     Else
                         ' Adding Download 
-                        DirectoryQue.Add(LVQueue.Items(i).Text & "," & LVQueue.Items(i).SubItems(1).Text & "," & LVQueue.Items(i).SubItems(2).Text & "," & LVQueue.Items(i).SubItems(3).Text & "," & LVQueue.Items(i).SubItems(4).Text & "," & LVQueue.Items(i).SubItems(5).Text & "," & LVQueue.Items(i).SubItems(6).Text)
+                        DownFilesQue.Add(LVQueue.Items(i).Text & "," & LVQueue.Items(i).SubItems(1).Text & "," & LVQueue.Items(i).SubItems(2).Text & "," & LVQueue.Items(i).SubItems(3).Text & "," & LVQueue.Items(i).SubItems(4).Text & "," & LVQueue.Items(i).SubItems(5).Text & "," & LVQueue.Items(i).SubItems(6).Text)
                     End If
 
                 Else
 
                     startindex = LVQueue.Items(i).Text.LastIndexOf("/")
-                    FormName = LVQueue.Items(i).Text.Substring(startindex + 1)
+                    EntryName = LVQueue.Items(i).Text.Substring(startindex + 1)
                     ' Uploads test the item text (column 0) rather than column 3, with the same
                     ' no-dot rule for folders.
-                    If InStr(FormName, ".") = 0 Then
+                    If InStr(EntryName, ".") = 0 Then
                         upFolderLst.Add(LVQueue.Items(i).Text & "," & LVQueue.Items(i).SubItems(1).Text & "," & LVQueue.Items(i).SubItems(2).Text & "," & LVQueue.Items(i).SubItems(3).Text & "," & LVQueue.Items(i).SubItems(4).Text & "," & LVQueue.Items(i).SubItems(5).Text & "," & LVQueue.Items(i).SubItems(6).Text)
 
                         'Addupload List contains folder name with corresponding 
@@ -82,12 +82,12 @@ Partial Public Class EazyMain
             LVQueue.Items.Clear()
 
             'adding the download files Items
-            DisplayQueueItem(DirectoryQue)
+            DisplayQueueItem(DownFilesQue)
             'adding the upload files Items
             DisplayQueueItem(filesQue)
 
             ' QueueFilesCount covers only the file rows; folder rows are counted separately below.
-            QueueFilesCount = DirectoryQue.Count + filesQue.Count
+            QueueFilesCount = DownFilesQue.Count + filesQue.Count
 
             'adding the download Directory Items
             DisplayQueueItem(DownFolderLst)

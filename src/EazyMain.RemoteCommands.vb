@@ -145,12 +145,12 @@ Partial Public Class EazyMain
     Public Sub RemoveDirectory(ByVal strDirName As String)
         LblConGif.Visible = True
         LblTab.Text = "Please Wait..Server Responding"
-        Dim mkDir As String
-        mkDir = "RMD " & strDirName & vbCrLf
+        Dim rmdCmd As String
+        rmdCmd = "RMD " & strDirName & vbCrLf
         deleteNode(TxtServerpath.Text)
-        DisplayMessages(mkDir, MsgType.CRes)
+        DisplayMessages(rmdCmd, MsgType.CRes)
         objftp.ChangeMode("isRemoveDirectory")
-        objftp.SendFTPCommands(mkDir, "RMD")
+        objftp.SendFTPCommands(rmdCmd, "RMD")
         LblConGif.Visible = False
         LblTab.Text = ""
     End Sub
@@ -564,14 +564,14 @@ Partial Public Class EazyMain
     Private Sub mnuLSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuLSave.Click
         Try
             Dim leng As Integer
-            Dim filename As String = BrowserIntegration("Log")
-            If filename.Length = 0 Then
+            Dim logsetting As String = GetSessionInfo("Log")
+            If logsetting.Length = 0 Then
                 Exit Sub
             End If
             ' Everything before the last "|" is the folder. With no "|" at all, Substring gets -1
             ' and throws, and the Catch ends the save silently.
-            leng = filename.LastIndexOf("|")
-            Dim SaveFilePath As String = filename.Substring(0, leng)
+            leng = logsetting.LastIndexOf("|")
+            Dim SaveFilePath As String = logsetting.Substring(0, leng)
             If SaveFilePath <> "" Then
                 ' The name is strServerAddress followed by the date in dd-MM-yy form, so a second
                 ' save for the same server on the same day overwrites the first.

@@ -20,7 +20,7 @@ Partial Public Class EazyMain
     ''' </summary>
     Private Sub schedulingprocess()
 
-        Dim strDate As String
+        Dim slashpos As Integer
         KeepaliveTimer.Enabled = False
         If LVQueue.Items.Count > 0 Then
             LblConGif.Visible = True
@@ -56,11 +56,10 @@ Partial Public Class EazyMain
                         End If
                     Else
                         ' The download path is split at its last "/" to get the folder, for
-                        ' example "/pub/docs/a.txt" gives index 9 and folder "/pub/docs". The
-                        ' Integer index is held in a String and converted back for Substring, so
-                        ' the path must contain a "/".
-                        strDate = LVQueue.Items.Item(0).SubItems(3).Text.LastIndexOf("/")
-                        Dim remotefilepath As String = LVQueue.Items.Item(0).SubItems(3).Text.Substring(0, strDate)
+                        ' example "/pub/docs/a.txt" gives index 9 and folder "/pub/docs", so the
+                        ' path must contain a "/".
+                        slashpos = LVQueue.Items.Item(0).SubItems(3).Text.LastIndexOf("/")
+                        Dim remotefilepath As String = LVQueue.Items.Item(0).SubItems(3).Text.Substring(0, slashpos)
                         ' With SaveFlag set, the download is saved to the local path named in the
                         ' queue row.
                         If GlobalMod.SaveFlag = True Then
@@ -105,8 +104,8 @@ Partial Public Class EazyMain
                     If LVQueue.Items.Item(0).SubItems(2).Text = "Upload" Then
                         GlobalMod.strServerPath = LVQueue.Items.Item(0).SubItems(3).Text
                     Else
-                        strDate = LVQueue.Items.Item(0).SubItems(3).Text.LastIndexOf("/")
-                        GlobalMod.strServerPath = LVQueue.Items.Item(0).SubItems(3).Text.Substring(0, strDate)
+                        slashpos = LVQueue.Items.Item(0).SubItems(3).Text.LastIndexOf("/")
+                        GlobalMod.strServerPath = LVQueue.Items.Item(0).SubItems(3).Text.Substring(0, slashpos)
                     End If
                     GlobalMod.intPort = 21
 
@@ -122,8 +121,8 @@ Partial Public Class EazyMain
                 If LVQueue.Items.Item(0).SubItems(2).Text = "Upload" Then
                     GlobalMod.strServerPath = LVQueue.Items.Item(0).SubItems(3).Text
                 Else
-                    strDate = LVQueue.Items.Item(0).SubItems(3).Text.LastIndexOf("/")
-                    GlobalMod.strServerPath = LVQueue.Items.Item(0).SubItems(3).Text.Substring(0, strDate)
+                    slashpos = LVQueue.Items.Item(0).SubItems(3).Text.LastIndexOf("/")
+                    GlobalMod.strServerPath = LVQueue.Items.Item(0).SubItems(3).Text.Substring(0, slashpos)
                 End If
                 GlobalMod.intPort = 21
 
@@ -306,11 +305,11 @@ Partial Public Class EazyMain
             ' disconnect and ftpconnect reopens it.
             TB.Tag = "Reconnect"
             Disconnect()
-            Dim ip As Object = BrowserIntegration("Log")
+            Dim logsetting As String = GetSessionInfo("Log")
             ' The log setting is the text after the last "|". "ON" clears the message pane before
             ' the new session.
-            intIndex = ip.LastIndexOf("|")
-            LogStatus = ip.Substring(intIndex + 1)
+            intIndex = logsetting.LastIndexOf("|")
+            LogStatus = logsetting.Substring(intIndex + 1)
             If LogStatus = "ON" Then
                 rtbMessages.Clear()
             End If
@@ -327,7 +326,7 @@ Partial Public Class EazyMain
     End Sub
 
     Public Sub Disconnect()
-        Dim y As String
+        Dim quitcmd As String
         Try
             LblConGif.Visible = True
             LblTab.Text = "Please Wait..Server Responding"
@@ -342,7 +341,7 @@ Partial Public Class EazyMain
                 End If
                 KeepaliveTimer.Enabled = False
                 objftp.clearbufferdata(226)
-                y = "QUIT" & ControlChars.CrLf
+                quitcmd = "QUIT" & ControlChars.CrLf
                 DisplayMessages("Disconnecting" & ControlChars.CrLf, 4)
                 If GlobalMod.Frmflag = False Then
                     ' Disconnect keeps strServerPath only while TB.Tag is "Reconnect"; otherwise
@@ -356,7 +355,7 @@ Partial Public Class EazyMain
                 TB.Tag = ""
                 GlobalMod.ConnectMode = "Disconnect"
                 objftp.ChangeMode("isQuit")
-                objftp.SendFTPCommands(y, "QUIT")
+                objftp.SendFTPCommands(quitcmd, "QUIT")
                 lvserverfiles.Items.Clear()
                 lblstatus.Text = ""
                 TxtServerpath.Text = ""

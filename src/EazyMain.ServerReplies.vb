@@ -85,10 +85,10 @@ Partial Public Class EazyMain
                                         DisplayMessages(ComStr, MsgType.CRes)
                                         .SendFTPCommands(ComStr, "USER")
                                     Else
-                                        Dim obj As New MakeDirfrm
-                                        obj.lblDirectoryName.Text = "UserName"
-                                        obj.LblTitle.Text = "Enter UserName"
-                                        obj.ShowDialog()
+                                        Dim prompt As New MakeDirfrm
+                                        prompt.lblDirectoryName.Text = "UserName"
+                                        prompt.LblTitle.Text = "Enter UserName"
+                                        prompt.ShowDialog()
                                         ' An empty name ends URL mode and closes the session.
                                         If strUser <> "" Then
 
@@ -122,11 +122,11 @@ Partial Public Class EazyMain
                                         Application.DoEvents()
                                         .SendFTPCommands(ComStr, "PASS")
                                     Else
-                                        Dim obj As New MakeDirfrm
-                                        obj.lblDirectoryName.Text = "Password"
-                                        obj.LblTitle.Text = "Enter Password"
-                                        obj.TxtFolder.PasswordChar = "*"
-                                        obj.ShowDialog()
+                                        Dim prompt As New MakeDirfrm
+                                        prompt.lblDirectoryName.Text = "Password"
+                                        prompt.LblTitle.Text = "Enter Password"
+                                        prompt.TxtFolder.PasswordChar = "*"
+                                        prompt.ShowDialog()
                                         If strPwd <> "" Then
                                             .Password = GlobalMod.strPwd
 

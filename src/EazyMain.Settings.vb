@@ -10,7 +10,7 @@ Imports System.Media
 Partial Public Class EazyMain
     Inherits System.Windows.Forms.Form
 
-    Private c As Integer
+    Private KeepAliveCmdIndex As Integer
 
     ''' <summary>
     ''' Expects "A,R,G,B|A,R,G,B", background first, then foreground. Each component goes to
@@ -18,13 +18,13 @@ Partial Public Class EazyMain
     ''' </summary>
     Public Sub Titlecolor(ByVal tc As String)
         Try
-            Dim Logo() As String = tc.Split("|")
-            Dim Tbc() As String = Logo(0).Split(",")
+            Dim Tcparts() As String = tc.Split("|")
+            Dim Tbc() As String = Tcparts(0).Split(",")
             TBCclrA = Tbc(0)
             TBCclrR = Tbc(1)
             TBCclrG = Tbc(2)
             TBCclrB = Tbc(3)
-            Dim Tfc() As String = Logo(1).Split(",")
+            Dim Tfc() As String = Tcparts(1).Split(",")
             TFCclrA = Tfc(0)
             TFCclrR = Tfc(1)
             TFCclrG = Tfc(2)
@@ -126,15 +126,15 @@ Partial Public Class EazyMain
             objftp.clearbufferdata(226)
             ' A command is sent only while connected and with KeepAlive "ON".
             If ConnectFlag = True And KeepAlive = "ON" Then
-                Dim keepalivecmd As String = keepAliveCmdsarylist(c) + vbCrLf
+                Dim keepalivecmd As String = keepAliveCmdsarylist(KeepAliveCmdIndex) + vbCrLf
                 DisplayMessages(keepalivecmd, MsgType.CRes)
                 objftp.ChangeMode("isOptionCommands")
-                objftp.SendFTPCommands(keepalivecmd, CType(keepAliveCmdsarylist(c), String))
+                objftp.SendFTPCommands(keepalivecmd, CType(keepAliveCmdsarylist(KeepAliveCmdIndex), String))
                 ' Commands are sent in turn and wrap around. With 3 commands, ticks send items 0,
                 ' 1, 2, 0, 1 and so on.
-                c += 1
-                If keepAliveCmdsarylist.Count = c Then
-                    c = 0
+                KeepAliveCmdIndex += 1
+                If keepAliveCmdsarylist.Count = KeepAliveCmdIndex Then
+                    KeepAliveCmdIndex = 0
                 End If
             End If
         Catch
@@ -202,41 +202,41 @@ Partial Public Class EazyMain
 
 
             Else
-                Dim FChmm() As String = fc.Split("|")
-                Dim hmmm As String = FChmm(0)
-                Dim CSFc As String = FChmm(1)
+                Dim Fcparts() As String = fc.Split("|")
+                Dim Colorfc As String = Fcparts(0)
+                Dim Listfc As String = Fcparts(1)
 
 
-                Dim CSFCHmm As String = FChmm(2)
+                Dim CSfc As String = Fcparts(2)
 
-                Dim QTFCHmm As String = FChmm(3)
-                Dim Logfc As String = FChmm(4)
-                If CSFc = "" Then
+                Dim QTfc As String = Fcparts(3)
+                Dim Logfc As String = Fcparts(4)
+                If Listfc = "" Then
                 Else
-                    Dim fndinfo() As String = CSFc.Split(",")
+                    Dim fndinfo() As String = Listfc.Split(",")
                     fntname = fndinfo(0)
                     fntsize = fndinfo(1)
                     fntstyle = CInt(fndinfo(2))
                 End If
-                If hmmm = "" Then
+                If Colorfc = "" Then
                 Else
-                    Dim Fcolorpart() As String = hmmm.Split(",")
+                    Dim Fcolorpart() As String = Colorfc.Split(",")
                     clrA = CInt(Fcolorpart(0))
                     clrR = CInt(Fcolorpart(1))
                     clrG = CInt(Fcolorpart(2))
                     clrB = CInt(Fcolorpart(3))
                 End If
 
-                If CSFCHmm = "" Then
+                If CSfc = "" Then
                 Else
-                    Dim CSfndinfo() As String = CSFCHmm.Split(",")
+                    Dim CSfndinfo() As String = CSfc.Split(",")
                     CSfntname = CSfndinfo(0)
                     CSfntsize = CSfndinfo(1)
                     CSfntstyle = CInt(CSfndinfo(2))
                 End If
-                If QTFCHmm = "" Then
+                If QTfc = "" Then
                 Else
-                    Dim QTfndinfo() As String = QTFCHmm.Split(",")
+                    Dim QTfndinfo() As String = QTfc.Split(",")
                     QTfntname = QTfndinfo(0)
                     QTfntsize = QTfndinfo(1)
                     QTfntstyle = CInt(QTfndinfo(2))

@@ -128,7 +128,7 @@ Partial Public Class EazyMain
     ''' objects keep their places. Item colour and font are not swapped.
     ''' </summary>
     Private Sub SortByFileSizeAscendingServer(ByVal lview As ListView, ByVal idx As Integer)
-        Dim icon, size, ffdate, attrib, rights, Owner As String, icindex As Integer
+        Dim fname, size, ffdate, attrib, fowner, fgroup As String, icindex As Integer
         Dim k, j As Integer
         Dim txt1, txt2
         Try
@@ -147,13 +147,13 @@ Partial Public Class EazyMain
                         txt2 = CDate(lview.Items.Item(k).SubItems(2).Text)
                     End If
                     If txt1 > txt2 Then
-                        icon = lview.Items.Item(j).Text
+                        fname = lview.Items.Item(j).Text
                         icindex = lview.Items.Item(j).ImageIndex
                         size = lview.Items.Item(j).SubItems(1).Text
                         ffdate = lview.Items.Item(j).SubItems(2).Text
                         attrib = lview.Items.Item(j).SubItems(3).Text
-                        rights = lview.Items.Item(j).SubItems(4).Text
-                        Owner = lview.Items.Item(j).SubItems(5).Text
+                        fowner = lview.Items.Item(j).SubItems(4).Text
+                        fgroup = lview.Items.Item(j).SubItems(5).Text
                         lview.Items.Item(j).Text = lview.Items.Item(k).Text
                         lview.Items.Item(j).ImageIndex = lview.Items.Item(k).ImageIndex
                         lview.Items.Item(j).SubItems(1).Text = lview.Items.Item(k).SubItems(1).Text
@@ -162,13 +162,13 @@ Partial Public Class EazyMain
                         lview.Items.Item(j).SubItems(4).Text = lview.Items.Item(k).SubItems(4).Text
                         lview.Items.Item(j).SubItems(5).Text = lview.Items.Item(k).SubItems(5).Text
 
-                        lview.Items.Item(k).Text = icon
+                        lview.Items.Item(k).Text = fname
                         lview.Items.Item(k).ImageIndex = icindex
                         lview.Items.Item(k).SubItems(1).Text = size
                         lview.Items.Item(k).SubItems(2).Text = ffdate
                         lview.Items.Item(k).SubItems(3).Text = attrib
-                        lview.Items.Item(k).SubItems(4).Text = rights
-                        lview.Items.Item(k).SubItems(5).Text = Owner
+                        lview.Items.Item(k).SubItems(4).Text = fowner
+                        lview.Items.Item(k).SubItems(5).Text = fgroup
                     End If
                 Next
             Next
@@ -182,7 +182,7 @@ Partial Public Class EazyMain
     ''' list's columns. Column 0 compares the name text directly.
     ''' </summary>
     Private Sub SortByFileSizeAscendingClient(ByVal lview As ListView, ByVal idx As Integer)
-        Dim icon, size, ffdate, type As String, k As Integer, icindex As Integer
+        Dim fname, size, ffdate, ftime As String, k As Integer, icindex As Integer
         Dim j As Integer
         Dim txt1, txt2
         Try
@@ -202,10 +202,10 @@ Partial Public Class EazyMain
                         txt2 = CDate(lview.Items.Item(k).SubItems(3).Text)
                     End If
                     If txt1 > txt2 Then
-                        icon = lview.Items.Item(j).Text
+                        fname = lview.Items.Item(j).Text
                         size = lview.Items.Item(j).SubItems(1).Text
                         ffdate = lview.Items.Item(j).SubItems(2).Text
-                        type = lview.Items.Item(j).SubItems(3).Text
+                        ftime = lview.Items.Item(j).SubItems(3).Text
                         icindex = lview.Items.Item(j).ImageIndex
 
                         lview.Items.Item(j).Text = lview.Items.Item(k).Text
@@ -214,10 +214,10 @@ Partial Public Class EazyMain
                         lview.Items.Item(j).SubItems(3).Text = lview.Items.Item(k).SubItems(3).Text
                         lview.Items.Item(j).ImageIndex = lview.Items.Item(k).ImageIndex
 
-                        lview.Items.Item(k).Text = icon
+                        lview.Items.Item(k).Text = fname
                         lview.Items.Item(k).SubItems(1).Text = size
                         lview.Items.Item(k).SubItems(2).Text = ffdate
-                        lview.Items.Item(k).SubItems(3).Text = type
+                        lview.Items.Item(k).SubItems(3).Text = ftime
                         lview.Items.Item(k).ImageIndex = icindex
                     End If
                 Next
@@ -232,7 +232,7 @@ Partial Public Class EazyMain
     ''' each pass holding the largest remaining value.
     ''' </summary>
     Private Sub SortByFileSizeDescendingServer(ByVal lview As ListView, ByVal idx As Integer)
-        Dim icon, size, ffdate, attrib, rights, Owner As String, icindex As Integer
+        Dim fname, size, ffdate, attrib, fowner, fgroup As String, icindex As Integer
         Dim j As Integer, k As Integer
         Dim txt1, txt2
         Try
@@ -246,13 +246,13 @@ Partial Public Class EazyMain
                         txt2 = CDate(lview.Items.Item(k).SubItems(2).Text)
                     End If
                     If txt1 < txt2 Then
-                        icon = lview.Items.Item(j).Text
+                        fname = lview.Items.Item(j).Text
                         icindex = lview.Items.Item(j).ImageIndex
                         size = lview.Items.Item(j).SubItems(1).Text
                         ffdate = lview.Items.Item(j).SubItems(2).Text
                         attrib = lview.Items.Item(j).SubItems(3).Text
-                        rights = lview.Items.Item(j).SubItems(4).Text
-                        Owner = lview.Items.Item(j).SubItems(5).Text
+                        fowner = lview.Items.Item(j).SubItems(4).Text
+                        fgroup = lview.Items.Item(j).SubItems(5).Text
 
                         lview.Items.Item(j).Text = lview.Items.Item(k).Text
                         lview.Items.Item(j).ImageIndex = lview.Items.Item(k).ImageIndex
@@ -262,13 +262,13 @@ Partial Public Class EazyMain
                         lview.Items.Item(j).SubItems(4).Text = lview.Items.Item(k).SubItems(4).Text
                         lview.Items.Item(j).SubItems(5).Text = lview.Items.Item(k).SubItems(5).Text
 
-                        lview.Items.Item(k).Text = icon
+                        lview.Items.Item(k).Text = fname
                         lview.Items.Item(k).ImageIndex = icindex
                         lview.Items.Item(k).SubItems(1).Text = size
                         lview.Items.Item(k).SubItems(2).Text = ffdate
                         lview.Items.Item(k).SubItems(3).Text = attrib
-                        lview.Items.Item(k).SubItems(4).Text = rights
-                        lview.Items.Item(k).SubItems(5).Text = Owner
+                        lview.Items.Item(k).SubItems(4).Text = fowner
+                        lview.Items.Item(k).SubItems(5).Text = fgroup
                     End If
                 Next
             Next
@@ -281,7 +281,7 @@ Partial Public Class EazyMain
     ''' Mirror of SortByFileSizeAscendingClient with the comparison reversed.
     ''' </summary>
     Private Sub SortByFileSizeDescendingClient(ByVal lview As ListView, ByVal idx As Integer)
-        Dim icon, size, ffdate, type As String, k As Integer, icindex As Integer
+        Dim fname, size, ffdate, ftime As String, k As Integer, icindex As Integer
         Dim j As Integer
         Dim txt1, txt2
         Try
@@ -301,10 +301,10 @@ Partial Public Class EazyMain
                         txt2 = CDate(lview.Items.Item(k).SubItems(3).Text)
                     End If
                     If txt1 < txt2 Then
-                        icon = lview.Items.Item(j).Text
+                        fname = lview.Items.Item(j).Text
                         size = lview.Items.Item(j).SubItems(1).Text
                         ffdate = lview.Items.Item(j).SubItems(2).Text
-                        type = lview.Items.Item(j).SubItems(3).Text
+                        ftime = lview.Items.Item(j).SubItems(3).Text
                         icindex = lview.Items.Item(j).ImageIndex
 
                         lview.Items.Item(j).Text = lview.Items.Item(k).Text
@@ -313,10 +313,10 @@ Partial Public Class EazyMain
                         lview.Items.Item(j).SubItems(3).Text = lview.Items.Item(k).SubItems(3).Text
                         lview.Items.Item(j).ImageIndex = lview.Items.Item(k).ImageIndex
 
-                        lview.Items.Item(k).Text = icon
+                        lview.Items.Item(k).Text = fname
                         lview.Items.Item(k).SubItems(1).Text = size
                         lview.Items.Item(k).SubItems(2).Text = ffdate
-                        lview.Items.Item(k).SubItems(3).Text = type
+                        lview.Items.Item(k).SubItems(3).Text = ftime
                         lview.Items.Item(k).ImageIndex = icindex
                     End If
                 Next
@@ -336,18 +336,18 @@ Partial Public Class EazyMain
         Dim iSize As String
         Dim iAttr As String
         Dim iModDate As String
-        Dim itext As Integer
-        Dim inoofsubitems As Integer
-        Dim j1, k1, iblue, iindex As Integer
+        Dim ialpha As Integer
+        Dim icount As Integer
+        Dim igreen, ired, iblue, iindex As Integer
         Dim i As Integer
         Dim ifontname As String
         Dim ifonstyle As FontStyle
         Dim ifontsize As Single
-        Dim idata As String
-        Dim idata1 As String
-        Dim isindex As String
+        Dim ifilename As String
+        Dim iowner As String
+        Dim igroup As String
         Try
-            inoofsubitems = Lview.Items.Count
+            icount = Lview.Items.Count
             If imgflag = False Then
                 iindex = 9
                 imgflag = True
@@ -356,9 +356,9 @@ Partial Public Class EazyMain
                 imgflag = False
             End If
             j = 0
-            While j <= inoofsubitems - 1
+            While j <= icount - 1
                 If Lview.Items.Item(j).ImageIndex = iindex Then
-                    idata = Lview.Items.Item(j).Text
+                    ifilename = Lview.Items.Item(j).Text
                     iSize = Lview.Items.Item(j).SubItems(1).Text
                     iModDate = Lview.Items.Item(j).SubItems(2).Text
                     iAttr = Lview.Items.Item(j).SubItems(3).Text
@@ -366,13 +366,13 @@ Partial Public Class EazyMain
                     ' Only the server list has sub-items 4 and 5. The client list carries just
                     ' sub-items 1 to 3, so reading 4 or 5 there would throw.
                     If (UCase(Lview.Name) = "LVSERVERFILES") Then
-                        idata1 = Lview.Items.Item(j).SubItems(4).Text
-                        isindex = Lview.Items.Item(j).SubItems(5).Text
+                        iowner = Lview.Items.Item(j).SubItems(4).Text
+                        igroup = Lview.Items.Item(j).SubItems(5).Text
                     End If
 
-                    itext = Lview.Items.Item(j).ForeColor.A
-                    k1 = Lview.Items.Item(j).ForeColor.R
-                    j1 = Lview.Items.Item(j).ForeColor.G
+                    ialpha = Lview.Items.Item(j).ForeColor.A
+                    ired = Lview.Items.Item(j).ForeColor.R
+                    igreen = Lview.Items.Item(j).ForeColor.G
                     iblue = Lview.Items.Item(j).ForeColor.B
 
                     ifontname = Lview.Items.Item(j).Font.Name
@@ -381,7 +381,7 @@ Partial Public Class EazyMain
 
 
                     ' Removing item j shifts every later item up by one. Stepping j back and
-                    ' shrinking inoofsubitems keeps the scan on items not yet visited. Re-added
+                    ' shrinking icount keeps the scan on items not yet visited. Re-added
                     ' items land past the shrunken limit, so the loop never picks them up again.
                     Lview.Items.Item(j).Remove()
                     If j = 0 Then
@@ -389,21 +389,21 @@ Partial Public Class EazyMain
                     Else
                         j = j - 1
                     End If
-                    inoofsubitems = inoofsubitems - 1
+                    icount = icount - 1
                     i = Lview.Items.Count
 
-                    Lview.Items.Add(idata, iindex)
+                    Lview.Items.Add(ifilename, iindex)
                     Lview.Items.Item(i).SubItems.Add(iSize)
                     Lview.Items.Item(i).SubItems.Add(iModDate)
                     Lview.Items.Item(i).SubItems.Add(iAttr)
                     If (UCase(Lview.Name) = "LVSERVERFILES") Then
-                        Lview.Items.Item(i).SubItems.Add(idata1)
-                        Lview.Items.Item(i).SubItems.Add(isindex)
+                        Lview.Items.Item(i).SubItems.Add(iowner)
+                        Lview.Items.Item(i).SubItems.Add(igroup)
                     End If
 
                     ' Colour and font belong to the removed item, so they are copied here. Without
                     ' this the re-added item would show the list defaults.
-                    Lview.Items.Item(i).ForeColor = Color.FromArgb(itext, k1, j1, iblue)
+                    Lview.Items.Item(i).ForeColor = Color.FromArgb(ialpha, ired, igreen, iblue)
                     Lview.Items.Item(i).Font = New Font(ifontname, ifontsize, ifonstyle)
 
                 Else
@@ -424,18 +424,18 @@ Partial Public Class EazyMain
         Dim iSize As String
         Dim iType As String
         Dim iModDate As String
-        Dim itext As Integer
-        Dim instr As String
-        Dim inoofsubitems As Integer
-        Dim j1, j2, j3 As Integer
+        Dim ialpha As Integer
+        Dim igroup As String
+        Dim icount As Integer
+        Dim ired, igreen, iblue As Integer
         Dim ifontname As String
         Dim ifonstyle As FontStyle
         Dim ifontsize As Single
-        Dim isel As String
+        Dim iowner As String
         Dim ifilename As String
         Dim imagio As Integer
         Try
-            inoofsubitems = lview.Items.Count
+            icount = lview.Items.Count
             imagio = 9
             If imgflag = False Then
                 imgflag = True
@@ -443,21 +443,21 @@ Partial Public Class EazyMain
                 imgflag = False
             End If
             j = 0
-            While j <= inoofsubitems - 1
+            While j <= icount - 1
                 If lview.Items.Item(j).ImageIndex <> 0 Then
                     ifilename = lview.Items.Item(j).Text
                     iSize = lview.Items(j).SubItems(1).Text
                     iModDate = lview.Items(j).SubItems(2).Text
                     iType = lview.Items(j).SubItems(3).Text
                     If (UCase(lview.Name) = "LVSERVERFILES") Then
-                        isel = lview.Items(j).SubItems(4).Text
-                        instr = lview.Items(j).SubItems(5).Text
+                        iowner = lview.Items(j).SubItems(4).Text
+                        igroup = lview.Items(j).SubItems(5).Text
                     End If
                     imagio = lview.Items(j).ImageIndex
-                    itext = lview.Items(j).ForeColor.A
-                    j1 = lview.Items(j).ForeColor.R
-                    j2 = lview.Items(j).ForeColor.G
-                    j3 = lview.Items(j).ForeColor.B
+                    ialpha = lview.Items(j).ForeColor.A
+                    ired = lview.Items(j).ForeColor.R
+                    igreen = lview.Items(j).ForeColor.G
+                    iblue = lview.Items(j).ForeColor.B
 
                     ifontname = lview.Items(j).Font.Name
                     ifontsize = lview.Items(j).Font.Size
@@ -471,7 +471,7 @@ Partial Public Class EazyMain
                     Else
                         j = j - 1
                     End If
-                    inoofsubitems = inoofsubitems - 1
+                    icount = icount - 1
                     i = lview.Items.Count
 
                     lview.Items.Add(ifilename, imagio)
@@ -479,10 +479,10 @@ Partial Public Class EazyMain
                     lview.Items(i).SubItems.Add(iModDate)
                     lview.Items(i).SubItems.Add(iType)
                     If (UCase(lview.Name) = "LVSERVERFILES") Then
-                        lview.Items(i).SubItems.Add(isel)
-                        lview.Items(i).SubItems.Add(instr)
+                        lview.Items(i).SubItems.Add(iowner)
+                        lview.Items(i).SubItems.Add(igroup)
                     End If
-                    lview.Items.Item(i).ForeColor = Color.FromArgb(itext, j1, j2, j3)
+                    lview.Items.Item(i).ForeColor = Color.FromArgb(ialpha, ired, igreen, iblue)
                     lview.Items.Item(i).Font = New Font(ifontname, ifontsize, ifonstyle)
 
                 Else
@@ -550,22 +550,22 @@ Partial Public Class EazyMain
     ''' file through its shell association, and any other value opens it in Notepad. Failures from
     ''' Process.Start are swallowed.
     ''' </summary>
-    Private Sub ExecuteClientFile(ByVal str As String)
-        Dim istr As String
+    Private Sub ExecuteClientFile(ByVal action As String)
+        Dim filepath As String
         Try
             If LVClient.SelectedItems.Count = 0 Then Exit Sub
-            istr = TxtClientPath.Text
+            filepath = TxtClientPath.Text
             ' A backslash is added only when missing: "C:\" with "a.txt" gives "C:\a.txt", and
             ' "C:\Docs" gives "C:\Docs\a.txt".
-            If istr.EndsWith("\") = True Then
-                istr = istr & LVClient.SelectedItems(0).Text
+            If filepath.EndsWith("\") = True Then
+                filepath = filepath & LVClient.SelectedItems(0).Text
             Else
-                istr = istr & "\" & LVClient.SelectedItems(0).Text
+                filepath = filepath & "\" & LVClient.SelectedItems(0).Text
             End If
-            If str = "E" Then
-                System.Diagnostics.Process.Start(istr)
+            If action = "E" Then
+                System.Diagnostics.Process.Start(filepath)
             Else
-                System.Diagnostics.Process.Start("Notepad.exe", """" & istr & """")
+                System.Diagnostics.Process.Start("Notepad.exe", """" & filepath & """")
             End If
         Catch
             Err.Clear()

@@ -526,13 +526,13 @@ Partial Public Class EazyMain
     ''' </summary>
     Private Sub DownloadFolders()
         Try
-            Dim fullpath, i, SaveFolderPath, SavingPath As String
+            Dim fullpath, folderentry, SaveFolderPath, SavingPath As String
             Dim retData2 As Array
             Dim newfrm As Statusfrm
 
-            For Each i In SelectedItemAryLst
+            For Each folderentry In SelectedItemAryLst
                 Dim ldelim As Char() = {"|"}
-                retData2 = i.Split(ldelim)
+                retData2 = folderentry.Split(ldelim)
                 fullpath = retData2(0)
                 ' The folder name is the last segment of the remote path. For example, "/pub/docs"
                 ' gives "docs".

@@ -97,19 +97,19 @@ Partial Public Class QuickConnectfrm
 		LblTitle.ForeColor = Color.FromArgb(TFCclrA, TFCclrR, TFCclrG, TFCclrB)
 	End Sub
 
-	Private Sub SiteIfo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSiteName.KeyDown, txtUserName.KeyDown, txtPwd.KeyDown, txtPort.KeyDown, txtHostAddress.KeyDown, TxtServer.KeyDown, TxtLocal.KeyDown
+	Private Sub SiteInfo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSiteName.KeyDown, txtUserName.KeyDown, txtPwd.KeyDown, txtPort.KeyDown, txtHostAddress.KeyDown, TxtServer.KeyDown, TxtLocal.KeyDown
 		If e.KeyCode = Keys.Enter Then
 			BtnAdd_Click(sender, e)
 		End If
 	End Sub
 
 	Private Sub btnLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLog.Click
-		Dim obj As New BrowseForFolder.BrowseForFolder()
-		obj.Description = "Select desired folder..."
-		obj.StartPath = BrowseForFolder.BrowseForFolder.Locations.Desktop
-		obj.Style = BrowseForFolder.BrowseForFolder.Styles.StatusText
-		If obj.ShowDialog = DialogResult.OK Then
-			TxtLocal.Text = obj.Path
+		Dim FolderBrowser As New BrowseForFolder.BrowseForFolder()
+		FolderBrowser.Description = "Select desired folder..."
+		FolderBrowser.StartPath = BrowseForFolder.BrowseForFolder.Locations.Desktop
+		FolderBrowser.Style = BrowseForFolder.BrowseForFolder.Styles.StatusText
+		If FolderBrowser.ShowDialog = DialogResult.OK Then
+			TxtLocal.Text = FolderBrowser.Path
 		End If
 	End Sub
 

@@ -56,7 +56,7 @@ Partial Class Sessionfrm
     Friend WithEvents btnLogcolorDefault As System.Windows.Forms.Button
     Friend WithEvents btnLogBackColor As System.Windows.Forms.Button
     Friend WithEvents lblLogBacKColor As System.Windows.Forms.Label
-    Friend WithEvents lbl0ne As System.Windows.Forms.Label
+    Friend WithEvents lblone As System.Windows.Forms.Label
     Friend WithEvents lblthree As System.Windows.Forms.Label
     Friend WithEvents lbltwo As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label

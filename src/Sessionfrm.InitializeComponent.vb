@@ -55,7 +55,7 @@ Partial Public Class Sessionfrm
         Me.grpSession = New System.Windows.Forms.GroupBox
         Me.LblFive = New System.Windows.Forms.Label
         Me.lblfour = New System.Windows.Forms.Label
-        Me.lbl0ne = New System.Windows.Forms.Label
+        Me.lblone = New System.Windows.Forms.Label
         Me.lblthree = New System.Windows.Forms.Label
         Me.lbltwo = New System.Windows.Forms.Label
         Me.lblOptionTitle = New System.Windows.Forms.Label
@@ -675,7 +675,7 @@ Partial Public Class Sessionfrm
         'grpSession
         '
         Me.grpSession.BackColor = System.Drawing.Color.GhostWhite
-        Me.grpSession.Controls.AddRange(New System.Windows.Forms.Control() {Me.LblFive, Me.lblfour, Me.lbl0ne, Me.lblthree, Me.lbltwo, Me.lblOptionTitle})
+        Me.grpSession.Controls.AddRange(New System.Windows.Forms.Control() {Me.LblFive, Me.lblfour, Me.lblone, Me.lblthree, Me.lbltwo, Me.lblOptionTitle})
         Me.grpSession.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.grpSession.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.grpSession.Location = New System.Drawing.Point(200, 83)
@@ -712,19 +712,19 @@ Partial Public Class Sessionfrm
         Me.lblfour.TabIndex = 46
         Me.lblfour.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'lbl0ne
+        'lblone
         '
-        Me.lbl0ne.BackColor = System.Drawing.Color.GhostWhite
-        Me.lbl0ne.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.lbl0ne.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl0ne.ForeColor = System.Drawing.Color.MediumBlue
-        Me.lbl0ne.Image = CType(resources.GetObject("lbl0ne.Image"), System.Drawing.Image)
-        Me.lbl0ne.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lbl0ne.Location = New System.Drawing.Point(72, 64)
-        Me.lbl0ne.Name = "lbl0ne"
-        Me.lbl0ne.Size = New System.Drawing.Size(176, 19)
-        Me.lbl0ne.TabIndex = 45
-        Me.lbl0ne.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblone.BackColor = System.Drawing.Color.GhostWhite
+        Me.lblone.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.lblone.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblone.ForeColor = System.Drawing.Color.MediumBlue
+        Me.lblone.Image = CType(resources.GetObject("lblone.Image"), System.Drawing.Image)
+        Me.lblone.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblone.Location = New System.Drawing.Point(72, 64)
+        Me.lblone.Name = "lblone"
+        Me.lblone.Size = New System.Drawing.Size(176, 19)
+        Me.lblone.TabIndex = 45
+        Me.lblone.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'lblthree
         '

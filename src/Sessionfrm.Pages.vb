@@ -63,14 +63,14 @@ Partial Public Class Sessionfrm
             Case "Log"
                 LblDescription.Text = "Specify the Log File to save the Log session commands"
                 grpLog.BringToFront()
-                GetLogDetails(BrowserIntegration("Log"))
+                GetLogDetails(GetSessionInfo("Log"))
             Case "Auto Rename"
                 GrpAutoRen.BringToFront()
                 LblDescription.Text = "EaZy FTP will atutomatically Rename a File to different filename. If you want a file .htm to be upload as .html , it can be done"
                 ' The list is read from the settings only while it is empty. After that, the add
                 ' and remove handlers keep it in step with the file.
                 If AutoRenameArylist.Count = 0 Then
-                    LoadAutoRename(BrowserIntegration("AutoRename"))
+                    LoadAutoRename(GetSessionInfo("AutoRename"))
                     autoRenameDetails()
                 Else
                     autoRenameDetails()
@@ -197,7 +197,7 @@ Partial Public Class Sessionfrm
             ' Clearing and reloading keeps AutoRenameArylist equal to what was just written to the
             ' file.
             AutoRenameArylist.Clear()
-            LoadAutoRename(BrowserIntegration("AutoRename"))
+            LoadAutoRename(GetSessionInfo("AutoRename"))
         Catch
             Err.Clear()
         End Try
@@ -223,7 +223,7 @@ Partial Public Class Sessionfrm
             Next
             SaveSessionInfo("AutoRename", filenames, 0)
             AutoRenameArylist.Clear()
-            LoadAutoRename(BrowserIntegration("AutoRename"))
+            LoadAutoRename(GetSessionInfo("AutoRename"))
         Catch
             Err.Clear()
         End Try

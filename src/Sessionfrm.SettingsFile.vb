@@ -4,12 +4,12 @@ Partial Public Class Sessionfrm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Returns the text of the first element named StrPass in Sessions.xml, read afresh so that it
+    ''' Returns the text of the first element named Node in Sessions.xml, read afresh so that it
     ''' gives what SaveSessionInfo has just written; "" when there is none.
     ''' </summary>
-    Public Function BrowserIntegration(ByVal StrPass As String) As String
+    Public Function GetSessionInfo(ByVal Node As String) As String
         xmldoc.Load(Application.StartupPath + "\Sessions.xml")
-        Dim nodeList As XmlNodeList = xmldoc.GetElementsByTagName(StrPass)
+        Dim nodeList As XmlNodeList = xmldoc.GetElementsByTagName(Node)
         If nodeList.Count > 0 Then Return nodeList(0).InnerText
         Return ""
     End Function
