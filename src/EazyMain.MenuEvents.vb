@@ -397,10 +397,10 @@ Partial Public Class EazyMain
     End Sub
 
     Private Sub mnuIStatus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuIStatus.Click
-        Dim StatusifForm As New Statusfrm
-        StatusifForm.StartPosition = FormStartPosition.CenterScreen
-        StatusifForm.StatusPan.BringToFront() 'THE DIALOG'S STATUS PANEL IS BROUGHT TO THE FRONT, OVER ITS OTHER PANELS
-        StatusifForm.Show() ' HERE STATUS INFORMATION FOR THE CURRENT TRANSFERRING FILE IS DISPLAYED BY USING A SEPERATE FORM THAT IS LOADED
+        Dim StatusForm As New Statusfrm
+        StatusForm.StartPosition = FormStartPosition.CenterScreen
+        StatusForm.StatusPan.BringToFront() 'THE DIALOG'S STATUS PANEL IS BROUGHT TO THE FRONT, OVER ITS OTHER PANELS
+        StatusForm.Show() ' HERE STATUS INFORMATION FOR THE CURRENT TRANSFERRING FILE IS DISPLAYED BY USING A SEPERATE FORM THAT IS LOADED
 
     End Sub
 

@@ -372,16 +372,16 @@ Partial Public Class EazyMain
 
     Private Sub mnuCRename_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCRename.Click
 
-        Dim Msgfrm As New MakeDirfrm
+        Dim RenameFileDlg As New MakeDirfrm
         Try
             If LVClient.SelectedItems.Count = 0 Then Exit Sub
             ' strMakedir is cleared before the dialog. If it is still empty afterwards, or equals
             ' the current name, nothing is renamed.
             GlobalMod.strMakedir = ""
-            Msgfrm.LblTitle.Text = "Rename Specification"
-            Msgfrm.lblDirectoryName.Text = "Rename to :"
-            Msgfrm.TxtFolder.Text = LVClient.SelectedItems(0).Text
-            Msgfrm.ShowDialog()
+            RenameFileDlg.LblTitle.Text = "Rename Specification"
+            RenameFileDlg.lblDirectoryName.Text = "Rename to :"
+            RenameFileDlg.TxtFolder.Text = LVClient.SelectedItems(0).Text
+            RenameFileDlg.ShowDialog()
 
             ' A trailing backslash is added so that the path and the item name join directly, e.g.
             ' "C:\Data" and "a.txt" give "C:\Data\a.txt".

@@ -111,9 +111,9 @@ Partial Public Class EazyMain
             KeepaliveTimer.Enabled = False
             objftp.clearbufferdata(226)
             Dim Foldername As String
-            Dim Dirlst As New MakeDirfrm
-            Dirlst.LblTitle.Text = "Directory Specification"
-            Dirlst.ShowDialog()
+            Dim MakeDirDlg As New MakeDirfrm
+            MakeDirDlg.LblTitle.Text = "Directory Specification"
+            MakeDirDlg.ShowDialog()
             Foldername = strMakedir
             ' strMakedir is cleared at once so the next dialog never sees this name.
             strMakedir = ""
