@@ -330,7 +330,7 @@ Partial Public Class EazyMain
             ' Local paths are resolved only while ServerDrill is True.
             If ServerDrill = True Then
                 If e.Node.ImageIndex = 0 Then
-                    ClientTV.Tag = GetSpecialFolder(0)
+                    ClientTV.Tag = GetSpecialFolder(CSIDL_DESKTOP)
                 Else
                     ' Substring(8) strips "Desktop\", e.g. "Desktop\C:\Temp" becomes "C:\Temp", and
                     ' "Desktop\/\home" becomes "/home" below the Linux root "/".

@@ -132,8 +132,8 @@ Partial Public Class EazyMain
         FindAllDrives()
         ' The special folder is shown only when FindAllDrives leaves the client list empty.
         If LVClient.Items.Count <= 0 Then
-            SetFileIcons(GlobalMod.GetSpecialFolder(0))
-            ClientPath = GlobalMod.GetSpecialFolder(0)
+            SetFileIcons(GlobalMod.GetSpecialFolder(CSIDL_DESKTOP))
+            ClientPath = GlobalMod.GetSpecialFolder(CSIDL_DESKTOP)
         End If
         ProxyRules(GetSessionInfo("Proxy"))
         GlobalMod.EnableSchedule = GetSessionInfo("Scheduler")
