@@ -335,17 +335,17 @@ Partial Public Class EazyMain
         Dim I As Integer
         Dim Lvi As ListViewItem
         Try
-            LblConGif.Visible = True
+            PicConGif.Visible = True
             LblTab.Text = "Please Wait..Server Responding"
             If ConnectFlag = False Then
-                LblConGif.Visible = False
+                PicConGif.Visible = False
                 LblTab.Text = ""
                 Exit Sub
             End If
             ' Uploads start only from the client list. When the server side is active, nothing
             ' happens.
             If CSFlg = "Server" Then
-                LblConGif.Visible = False
+                PicConGif.Visible = False
                 LblTab.Text = ""
                 Exit Sub
             End If
@@ -354,7 +354,7 @@ Partial Public Class EazyMain
             ClPath = TxtClientPath.Text
             If LVQueue.Items.Count > 0 Then
                 If MessageBox.Show("Do you want to clear the queue items and upload selected files", "Alert Message", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.No Then
-                    LblConGif.Visible = False
+                    PicConGif.Visible = False
                     LblTab.Text = ""
                     Exit Sub
                 End If
@@ -423,7 +423,7 @@ Partial Public Class EazyMain
             End If
 
             lvserverfiles.Focus()
-            LblConGif.Visible = False
+            PicConGif.Visible = False
             LblTab.Text = ""
             ' These menu items are only re-enabled on the normal path. An exception skips this
             ' block and leaves the wait indicator visible.

@@ -32,7 +32,7 @@ Partial Public Class EazyMain
             DisplayMessages("Date : " & CStr(Now) & vbCrLf, 4)
 
             Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-            LblConGif.Visible = True
+            PicConGif.Visible = True
             LblTab.Text = "Please Wait..Server Responding"
 
             With objftp
@@ -144,7 +144,7 @@ Partial Public Class EazyMain
         End Try
         ' Runs after the Try block even when an exception was swallowed, so the busy indicator is
         ' always hidden.
-        LblConGif.Visible = False
+        PicConGif.Visible = False
         LblTab.Text = ""
     End Sub
     ''' <summary>

@@ -211,7 +211,7 @@ Partial Public Class EazyMain
         Me.Label5 = New System.Windows.Forms.Label
         Me.Panel6 = New System.Windows.Forms.Panel
         Me.LblLogQue = New System.Windows.Forms.Label
-        Me.LblConGif = New System.Windows.Forms.PictureBox
+        Me.PicConGif = New System.Windows.Forms.PictureBox
         Me.LblConStatus = New System.Windows.Forms.Label
         Me.LblQueStatus = New System.Windows.Forms.Label
         Me.LblTransfered = New System.Windows.Forms.Label
@@ -1721,7 +1721,7 @@ Partial Public Class EazyMain
         '
         Me.Panel6.BackColor = System.Drawing.Color.FromArgb(CType(CType(148, Byte), Integer), CType(CType(163, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.Panel6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel6.Controls.AddRange(New System.Windows.Forms.Control() {Me.LblLogQue, Me.LblConGif, Me.LblConStatus, Me.LblQueStatus, Me.LblTransfered, Me.LblTab, Me.LblBack})
+        Me.Panel6.Controls.AddRange(New System.Windows.Forms.Control() {Me.LblLogQue, Me.PicConGif, Me.LblConStatus, Me.LblQueStatus, Me.LblTransfered, Me.LblTab, Me.LblBack})
         Me.Panel6.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel6.ForeColor = System.Drawing.SystemColors.ActiveCaption
         Me.Panel6.Location = New System.Drawing.Point(0, 321)
@@ -1741,16 +1741,16 @@ Partial Public Class EazyMain
         Me.LblLogQue.Text = "Log / Queue"
         Me.LblLogQue.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'LblConGif
+        'PicConGif
         '
-        Me.LblConGif.BackColor = System.Drawing.Color.Linen
-        Me.LblConGif.Image = CType(resources.GetObject("LblConGif.Image"), System.Drawing.Bitmap)
-        Me.LblConGif.Location = New System.Drawing.Point(560, 18)
-        Me.LblConGif.Name = "LblConGif"
-        Me.LblConGif.Size = New System.Drawing.Size(237, 7)
-        Me.LblConGif.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.LblConGif.TabIndex = 20
-        Me.LblConGif.TabStop = False
+        Me.PicConGif.BackColor = System.Drawing.Color.Linen
+        Me.PicConGif.Image = CType(resources.GetObject("PicConGif.Image"), System.Drawing.Bitmap)
+        Me.PicConGif.Location = New System.Drawing.Point(560, 18)
+        Me.PicConGif.Name = "PicConGif"
+        Me.PicConGif.Size = New System.Drawing.Size(237, 7)
+        Me.PicConGif.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PicConGif.TabIndex = 20
+        Me.PicConGif.TabStop = False
         '
         'LblConStatus
         '

@@ -191,7 +191,7 @@ Partial Public Class EazyMain
 
         Try
             objPermissionfrm = New Permissionfrm
-            LblConGif.Visible = True
+            PicConGif.Visible = True
             LblTab.Text = "Please Wait..Server Responding"
             If ConnectFlag = True Then
                 objftp.clearbufferdata(226)
@@ -217,11 +217,11 @@ Partial Public Class EazyMain
                 End If
             End If
 
-            LblConGif.Visible = False
+            PicConGif.Visible = False
             LblTab.Text = ""
 
         Catch
-            LblConGif.Visible = False
+            PicConGif.Visible = False
             LblTab.Text = ""
             Err.Clear()
         End Try
@@ -386,7 +386,7 @@ Partial Public Class EazyMain
 
         Dim UpperCmnd As String
 
-        LblConGif.Visible = True
+        PicConGif.Visible = True
         LblTab.Text = "Please Wait..Server Responding"
 
         If ConnectFlag = True Then
@@ -406,7 +406,7 @@ Partial Public Class EazyMain
             btnSUP.Enabled = False
             objftp.SendFTPCommands(UpperCmnd, "CWD")
         End If
-        LblConGif.Visible = False
+        PicConGif.Visible = False
         LblTab.Text = ""
     End Sub
 
@@ -596,7 +596,7 @@ Partial Public Class EazyMain
         Dim DblClickCmnd As String
         Try
 
-            LblConGif.Visible = True
+            PicConGif.Visible = True
             LblTab.Text = "Please Wait..Server Responding"
             ' Items with image index 9 are entered with CWD; all others go by the DblClick
             ' setting.
@@ -633,10 +633,10 @@ Partial Public Class EazyMain
 
                 End Select
             End If
-            LblConGif.Visible = False
+            PicConGif.Visible = False
             LblTab.Text = ""
         Catch
-            LblConGif.Visible = False
+            PicConGif.Visible = False
             LblTab.Text = ""
             Err.Clear()
         End Try

@@ -81,7 +81,7 @@ Partial Public Class EazyMain
                 End Select
 
         End Select
-        LblConGif.Visible = False
+        PicConGif.Visible = False
         LblTab.Text = ""
 
         Dim spfrm As New Splashfrm

@@ -211,7 +211,7 @@ Partial Public Class EazyMain
     Private Sub TxtServerpath_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtServerpath.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then
-                LblConGif.Visible = True
+                PicConGif.Visible = True
                 LblTab.Text = "Please Wait..Server Responding"
                 ' Nothing is sent unless a connection is open, and only the status label is
                 ' touched.
@@ -235,12 +235,12 @@ Partial Public Class EazyMain
                     objftp.SendFTPCommands(cwdcommand, "CWD")
 
                 End If
-                LblConGif.Visible = False
+                PicConGif.Visible = False
                 LblTab.Text = ""
             End If
         Catch ex As Exception
             ' Any exception here is dropped without a message to the user; the busy label goes.
-            LblConGif.Visible = False
+            PicConGif.Visible = False
             LblTab.Text = ""
             Err.Clear()
         End Try

@@ -278,7 +278,7 @@ Partial Public Class EazyMain
 #Region "Queue Icons"
 
     Private Sub QueueMenu_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles QueueMenu.Popup
-        If LblConGif.Visible = True Then
+        If PicConGif.Visible = True Then
             mnutransferque.Enabled = False
             mnuremoveque.Enabled = False
             mnuRemoveallque.Enabled = False
@@ -452,7 +452,7 @@ Partial Public Class EazyMain
 
                 ' Image index 9 is the folder image that SetFileIcons also uses, and such entries
                 ' cannot be viewed or executed. With nothing selected, SelectedItems(0) throws and
-                ' the Catch skips the LblConGif block below.
+                ' the Catch skips the PicConGif block below.
                 If lvserverfiles.SelectedItems(0).ImageIndex = 9 Then
 
                     mnuSView.Enabled = False
@@ -460,10 +460,10 @@ Partial Public Class EazyMain
 
                 End If
 
-                ' This block runs after the selection checks. While LblConGif is visible, download
+                ' This block runs after the selection checks. While PicConGif is visible, download
                 ' and list stay off; when it is hidden, they are turned back on whatever the
                 ' selection.
-                If LblConGif.Visible = True Then
+                If PicConGif.Visible = True Then
                     mnuDownload.Enabled = False
                     mnuSList.Enabled = False
                     btnSUP.Enabled = False
@@ -542,7 +542,7 @@ Partial Public Class EazyMain
 
     Private Sub ClientMenu_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClientMenu.Popup
 
-        ' Every item starts enabled. The checks below only turn items off, except the LblConGif
+        ' Every item starts enabled. The checks below only turn items off, except the PicConGif
         ' block at the end.
         mnuCView.Enabled = True
         mnuCExecute.Enabled = True
@@ -570,9 +570,9 @@ Partial Public Class EazyMain
             mnuCRename.Enabled = False
         End If
 
-        ' This runs last, so LblConGif alone decides mnuUpload and mnuCList, overriding the
+        ' This runs last, so PicConGif alone decides mnuUpload and mnuCList, overriding the
         ' connection and selection checks above.
-        If LblConGif.Visible = True Then
+        If PicConGif.Visible = True Then
             mnuUpload.Enabled = False
             mnuCList.Enabled = False
             btnSUP.Enabled = False

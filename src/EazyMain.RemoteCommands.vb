@@ -20,7 +20,7 @@ Partial Public Class EazyMain
 #Region "Delete Event's"
     Private Sub mnuSExecute_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSExecute.Click
         If lvserverfiles.SelectedItems.Count = 0 Then Exit Sub
-        LblConGif.Visible = True
+        PicConGif.Visible = True
         LblTab.Text = "Please Wait..Server Responding"
         If ConnectFlag = True Then
             ' Stopped before the command goes out. This method does not restart it.
@@ -45,7 +45,7 @@ Partial Public Class EazyMain
             objftp.ChangeMode("isViewFile")
             objftp.SendFTPCommands(MessageCommand, "TYPE")
         End If
-        LblConGif.Visible = False
+        PicConGif.Visible = False
         LblTab.Text = ""
     End Sub
 
@@ -125,7 +125,7 @@ Partial Public Class EazyMain
         End If
     End Sub
     Public Sub CreateDirectory(ByVal strDirName As String)
-        LblConGif.Visible = True
+        PicConGif.Visible = True
         LblTab.Text = "Please Wait..Server Responding"
         If ConnectFlag = True Then
             objftp.clearbufferdata(226)
@@ -135,7 +135,7 @@ Partial Public Class EazyMain
             objftp.ChangeMode("isCreateDirectory")
             objftp.SendFTPCommands(mkDir, "MKD")
         End If
-        LblConGif.Visible = False
+        PicConGif.Visible = False
         LblTab.Text = ""
     End Sub
     ''' <summary>
@@ -143,7 +143,7 @@ Partial Public Class EazyMain
     ''' connected.
     ''' </summary>
     Public Sub RemoveDirectory(ByVal strDirName As String)
-        LblConGif.Visible = True
+        PicConGif.Visible = True
         LblTab.Text = "Please Wait..Server Responding"
         Dim rmdCmd As String
         rmdCmd = "RMD " & strDirName & vbCrLf
@@ -151,7 +151,7 @@ Partial Public Class EazyMain
         DisplayMessages(rmdCmd, MsgType.CRes)
         objftp.ChangeMode("isRemoveDirectory")
         objftp.SendFTPCommands(rmdCmd, "RMD")
-        LblConGif.Visible = False
+        PicConGif.Visible = False
         LblTab.Text = ""
     End Sub
     Private Sub mnuSRename_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSRename.Click
@@ -159,7 +159,7 @@ Partial Public Class EazyMain
             If lvserverfiles.SelectedItems.Count = 0 Then
                 Exit Sub
             End If
-            LblConGif.Visible = True
+            PicConGif.Visible = True
             LblTab.Text = "Please Wait..Server Responding"
             If ConnectFlag = True Then
                 KeepaliveTimer.Enabled = False
@@ -175,7 +175,7 @@ Partial Public Class EazyMain
                 End If
                 RenameFileDlg.ShowDialog()
                 If strMakedir.Length = 0 Then
-                    LblConGif.Visible = False
+                    PicConGif.Visible = False
                     LblTab.Text = ""
                     Exit Sub
                 End If
@@ -186,19 +186,19 @@ Partial Public Class EazyMain
                 Else
                     MessageBox.Show("FileName not specified", "EaZyFtp Messages", _
                     MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    LblConGif.Visible = False
+                    PicConGif.Visible = False
                     LblTab.Text = ""
                     Exit Sub
                 End If
             End If
-            LblConGif.Visible = False
+            PicConGif.Visible = False
             LblTab.Text = ""
         Catch
             Err.Clear()
         End Try
     End Sub
     Public Sub RenameFile()
-        LblConGif.Visible = True
+        PicConGif.Visible = True
         LblTab.Text = "Please Wait..Server Responding"
         Dim strRen As String
         ' FTP renames in two steps. Only the RNFR step is sent here, and RNTO with strNewFileName
@@ -208,7 +208,7 @@ Partial Public Class EazyMain
         DisplayMessages(strRen, MsgType.CRes)
         objftp.ChangeMode("isRenameFile")
         objftp.SendFTPCommands(strRen, "RNFR")
-        LblConGif.Visible = False
+        PicConGif.Visible = False
         LblTab.Text = ""
     End Sub
     Private Sub mnuSDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSDelete.Click
@@ -305,7 +305,7 @@ Partial Public Class EazyMain
         End If
     End Sub
     Public Sub DeleteFile()
-        LblConGif.Visible = True
+        PicConGif.Visible = True
         LblTab.Text = "Please Wait..Server Responding"
         Dim Delcmd As String
         ' Callers must check that MoveFileArylist is not empty, since Item(0) throws otherwise.
@@ -315,7 +315,7 @@ Partial Public Class EazyMain
         DisplayMessages(Delcmd, MsgType.CRes)
         objftp.ChangeMode("isDeleteFile")
         objftp.SendFTPCommands(Delcmd, "DELE")
-        LblConGif.Visible = False
+        PicConGif.Visible = False
         LblTab.Text = ""
 
     End Sub
@@ -360,7 +360,7 @@ Partial Public Class EazyMain
     Private MoveProbe As Boolean
 
     Public Sub MoveFiles()
-        LblConGif.Visible = True
+        PicConGif.Visible = True
         LblTab.Text = "Please Wait..Server Responding"
         ' As in DeleteFile, only the first entry is sent, and an empty list throws.
         movefile = CStr(MoveFileArylist.Item(0))
@@ -370,7 +370,7 @@ Partial Public Class EazyMain
         DisplayMessages(cmd, MsgType.CRes)
         objftp.ChangeMode("isMoveFolder")
         objftp.SendFTPCommands(cmd, "RNFR")
-        LblConGif.Visible = False
+        PicConGif.Visible = False
         LblTab.Text = ""
     End Sub
 
@@ -379,7 +379,7 @@ Partial Public Class EazyMain
     End Sub
     Public Sub RefreshServer()
         Try
-            LblConGif.Visible = True
+            PicConGif.Visible = True
             LblTab.Text = "Please Wait..Server Responding"
             If ConnectFlag = True Then
                 KeepaliveTimer.Enabled = False
@@ -391,7 +391,7 @@ Partial Public Class EazyMain
                 objftp.ChangeMode("isConnect")
                 objftp.SendFTPCommands(cmd, "PWD")
             End If
-            LblConGif.Visible = False
+            PicConGif.Visible = False
             LblTab.Text = ""
         Catch
             Err.Clear()
@@ -419,12 +419,12 @@ Partial Public Class EazyMain
                 objftp.SendFTPCommands(cmd, "CWD")
             End If
         End If
-        LblConGif.Visible = False
+        PicConGif.Visible = False
         LblTab.Text = ""
 
     End Sub
     Private Sub ChangeDirectory(ByVal strchange As String)
-        LblConGif.Visible = True
+        PicConGif.Visible = True
         LblTab.Text = "Please Wait..Server Responding"
         If ConnectFlag = True Then
             KeepaliveTimer.Enabled = False
@@ -435,7 +435,7 @@ Partial Public Class EazyMain
             objftp.ChangeMode("isSetCurrentDirectory")
             objftp.SendFTPCommands(cmd, "CWD")
         End If
-        LblConGif.Visible = False
+        PicConGif.Visible = False
         LblTab.Text = ""
     End Sub
 #End Region
@@ -592,23 +592,23 @@ Partial Public Class EazyMain
         Select Case e.Button.ImageIndex
             Case 0
                 ' Server actions are ignored while the busy indicator is showing.
-                If LblConGif.Visible = False Then
+                If PicConGif.Visible = False Then
                     mnuSMakedir_Click(sender, e)
                 End If
             Case 1
-                If LblConGif.Visible = False Then
+                If PicConGif.Visible = False Then
                     mnuSDelete_Click(sender, e)
                 End If
             Case 2
-                If LblConGif.Visible = False Then
+                If PicConGif.Visible = False Then
                     mnuSChangedir_Click(sender, e)
                 End If
             Case 4
-                If LblConGif.Visible = False Then
+                If PicConGif.Visible = False Then
                     RefreshServer()
                 End If
             Case 3
-                If LblConGif.Visible = False Then
+                If PicConGif.Visible = False Then
                     mnuExecute_Click(sender, e)
                 End If
             Case 6

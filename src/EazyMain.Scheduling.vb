@@ -23,7 +23,7 @@ Partial Public Class EazyMain
         Dim slashpos As Integer
         KeepaliveTimer.Enabled = False
         If LVQueue.Items.Count > 0 Then
-            LblConGif.Visible = True
+            PicConGif.Visible = True
             LblTab.Text = "Please Wait..Server Responding"
 
             ' If already connected to the job's server, only the folder may need changing.
@@ -328,7 +328,7 @@ Partial Public Class EazyMain
     Public Sub Disconnect()
         Dim quitcmd As String
         Try
-            LblConGif.Visible = True
+            PicConGif.Visible = True
             LblTab.Text = "Please Wait..Server Responding"
             ' Nothing is sent when not connected. Only the busy indicator is reset below.
             If GlobalMod.ConnectFlag = True Then
@@ -373,7 +373,7 @@ Partial Public Class EazyMain
                 End If
 
             End If
-            LblConGif.Visible = False
+            PicConGif.Visible = False
             LblTab.Text = ""
         Catch
             Err.Clear()

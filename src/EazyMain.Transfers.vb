@@ -395,7 +395,7 @@ Partial Public Class EazyMain
             Call LblLogQue_Click(sender, e)
             transferSchedule = False
             Call schedulingprocess()
-            LblConGif.Visible = False
+            PicConGif.Visible = False
             LblTab.Text = ""
 
             ' Files are scheduled first, and selected folders are handled only after that.
@@ -726,7 +726,7 @@ Partial Public Class EazyMain
         Dim strExt, strSendCom As String
         Dim dotindx As Integer
         If lvserverfiles.SelectedItems.Count = 0 Then Exit Sub
-        LblConGif.Visible = True
+        PicConGif.Visible = True
         LblTab.Text = "Please Wait..Server Responding"
         If ConnectFlag = True Then
             ' The keepalive is stopped so that it cannot send commands while the view transfer is
@@ -758,7 +758,7 @@ Partial Public Class EazyMain
 
         End If
         ' The wait indicator is hidden when the handler returns, including when not connected.
-        LblConGif.Visible = False
+        PicConGif.Visible = False
         LblTab.Text = ""
     End Sub
 

@@ -110,11 +110,7 @@ Partial Public Class EazyMain
     Friend WithEvents mnuIDisconnect As System.Windows.Forms.MenuItem
     Friend WithEvents mnuISepOne As System.Windows.Forms.MenuItem
     Friend WithEvents mnuISepTwo As System.Windows.Forms.MenuItem
-    ''' <summary>
-    ''' Despite its prefix this is a PictureBox, not a Label, so Label-only members are not
-    ''' available on it.
-    ''' </summary>
-    Friend WithEvents LblConGif As System.Windows.Forms.PictureBox
+    Friend WithEvents PicConGif As System.Windows.Forms.PictureBox
     Friend WithEvents mnuRecentSites As System.Windows.Forms.MenuItem
     Friend WithEvents mnuRSites1 As System.Windows.Forms.MenuItem
     Friend WithEvents mnuRSites2 As System.Windows.Forms.MenuItem

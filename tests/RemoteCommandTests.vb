@@ -55,13 +55,13 @@ Public Class RemoteCommandTests
             SelectRemote(main, "file.txt")
             WhenShown(Of MakeDirfrm)(Sub(dialog) Click(dialog.BtnClose))
             main.mnuSRename.PerformClick()
-            Assert.False(main.LblConGif.Visible)
+            Assert.False(main.PicConGif.Visible)
             main.lvserverfiles.SelectedItems.Clear()
             Invoke(main, "ServerMenu_Popup", main.ServerMenu, EventArgs.Empty)
             Assert.False(main.mnuSCHMOD.Enabled)
             main.mnuSView.PerformClick()
             main.mnuSExecute.PerformClick()
-            Assert.False(main.LblConGif.Visible)
+            Assert.False(main.PicConGif.Visible)
             main.Disconnect()
         End Using
     End Sub
