@@ -111,7 +111,7 @@ Partial Public Class EazyMain
         Me.FileSize = New System.Windows.Forms.ColumnHeader
         Me.FileLastAccess = New System.Windows.Forms.ColumnHeader
         Me.Attributes = New System.Windows.Forms.ColumnHeader
-        Me.Owner = New System.Windows.Forms.ColumnHeader
+        Me.FileOwner = New System.Windows.Forms.ColumnHeader
         Me.FileGroup = New System.Windows.Forms.ColumnHeader
         Me.ServerMenu = New System.Windows.Forms.ContextMenu
         Me.mnuDownload = New System.Windows.Forms.MenuItem
@@ -969,7 +969,7 @@ Partial Public Class EazyMain
         Me.lvserverfiles.AllowDrop = True
         Me.lvserverfiles.BackColor = System.Drawing.Color.GhostWhite
         Me.lvserverfiles.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lvserverfiles.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.FileName, Me.FileSize, Me.FileLastAccess, Me.Attributes, Me.Owner, Me.FileGroup})
+        Me.lvserverfiles.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.FileName, Me.FileSize, Me.FileLastAccess, Me.Attributes, Me.FileOwner, Me.FileGroup})
         Me.lvserverfiles.ContextMenu = Me.ServerMenu
         Me.lvserverfiles.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lvserverfiles.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1001,9 +1001,9 @@ Partial Public Class EazyMain
         '
         Me.Attributes.Text = "Attributes"
         '
-        'Owner
+        'FileOwner
         '
-        Me.Owner.Text = "Owner"
+        Me.FileOwner.Text = "Owner"
         '
         'FileGroup
         '

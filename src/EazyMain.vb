@@ -199,11 +199,7 @@ Partial Public Class EazyMain
     Friend WithEvents mnuDisconnect As System.Windows.Forms.MenuItem
     Friend WithEvents StatusPan As System.Windows.Forms.Panel
     Friend WithEvents FileGroup As System.Windows.Forms.ColumnHeader
-    ''' <summary>
-    ''' A field named Owner hides the inherited Form.Owner property, so inside this class Owner
-    ''' means this column header. Reach the owning form through MyBase.Owner.
-    ''' </summary>
-    Friend WithEvents Owner As System.Windows.Forms.ColumnHeader
+    Friend WithEvents FileOwner As System.Windows.Forms.ColumnHeader
     Friend WithEvents Attributes As System.Windows.Forms.ColumnHeader
     Friend WithEvents FileLastAccess As System.Windows.Forms.ColumnHeader
     Friend WithEvents FileSize As System.Windows.Forms.ColumnHeader
