@@ -149,7 +149,7 @@ Partial Public Class EazyMain
     Friend WithEvents mnuSaveLog As System.Windows.Forms.MenuItem
     Friend WithEvents mnuClearLog As System.Windows.Forms.MenuItem
     ''' <summary>
-    ''' The progress bar, now the stand-in in stubs/ on a Windows Forms ProgressBar. Its Value
+    ''' The progress bar (the stand-in in stubs/, on a Windows Forms ProgressBar). Its Value
     ''' must stay between Min and Max, so clamp a computed value before assigning it.
     ''' </summary>
     Friend WithEvents PBar As AxMSComctlLib.AxProgressBar
